@@ -226,7 +226,7 @@ Namespace a
         ''' Parameterless constructor. It always passes the fixed name "Utangards_AM0001P".
         ''' </summary>
         Public Sub New()
-            MyClass.New("Utangards_AM0001P")
+            MyBase.New("Utangards_AM0001P")
         End Sub
 
         ''' <summary>
