@@ -59,7 +59,7 @@ Namespace ASNA.DataGate.Client
         Private ReadOnly bufferRow As DataRow
 
         Public Sub New(table As DataTable, dataSet As AdgDataSet)
-            bufferRow = table.NewRow()
+            bufferRow = ASNA.VisualRPG.Runtime.RecordStore.NewRow(table)
             dataSet.Views.Add(Me)
         End Sub
 
@@ -75,7 +75,7 @@ Namespace ASNA.DataGate.Client
         Private ReadOnly keyRow As DataRow
 
         Public Sub New(keyFormat As DataTable)
-            keyRow = keyFormat.NewRow()
+            keyRow = ASNA.VisualRPG.Runtime.RecordStore.NewRow(keyFormat)
         End Sub
 
         Public ReadOnly Property Row As DataRow
