@@ -79,8 +79,9 @@ Namespace ASNA.VisualRPG.Runtime
     End Class
 
     Public Class HelperFunctions
+        ''' <summary>RPG comparison: the shorter string is padded with blanks, then compared ordinally.</summary>
         Public Shared Function CompareStrings(a As String, b As String) As Integer
-            Return Math.Sign(String.CompareOrdinal(If(a, ""), If(b, "")))
+            Return ASNA.VisualRPG.Runtime.RecordStore.CompareValues(If(a, ""), If(b, ""))
         End Function
 
         ''' <summary>RPG %SUBST: length characters from the 1-based start, cut at the end of s.</summary>
