@@ -350,7 +350,7 @@ Partial Public Class Postnumer
     ''' <summary>
     ''' Close goes through FormClosing, which closes both files and unhooks the system event.
     ''' </summary>
-    Private Sub timer1_Tick(sender As Object, e As EventArgs)
+    Private Sub timer1_Tick(sender As Object, e As EventArgs) Handles timer1.Tick
         'Tengt UpDateTimer-falli - aðgerðin sem er framkvæmd þegar tíminn rennur út
         Close()     'Fara til baka
     End Sub
@@ -424,7 +424,7 @@ Partial Public Class Postnumer
             End With
         End Sub
 
-        Friend Overrides Sub ClearAM0005P1(ByVal clearKey As Boolean, ByVal clearNonKey As Boolean)
+        Friend Sub ClearAM0005P1(ByVal clearKey As Boolean, ByVal clearNonKey As Boolean)
             With parent
                 If Not clearKey Then
                     .APPONR = 0
@@ -443,7 +443,7 @@ Partial Public Class Postnumer
     ''' </summary>
     Private Class MemPonr_f
         Inherits MemoryFile
-        Private buffer As MemBuffers.Postnumer_MemPonr
+        Private buffer As b.Postnumer_MemPonr
         Private parent As Postnumer
 
         Public Sub New(ByVal t As Postnumer)
@@ -452,12 +452,12 @@ Partial Public Class Postnumer
         End Sub
 
         Protected Overrides Function allocateBuffer() As AdgDataSet
-            buffer = New MemBuffers.Postnumer_MemPonr()
+            buffer = New b.Postnumer_MemPonr()
             Return buffer
         End Function
 
         Protected Overrides Sub populateBuffer(ByVal format As String)
-            With buffer.afv
+            With buffer.mFmt
                 .mPonr = parent.mPonr
                 ' Stored trimmed and padded back to 21 on read. A 4-letter name shows as 4 letters
                 ' in the grid but returns to the form as 4 letters and 17 spaces.
@@ -467,7 +467,7 @@ Partial Public Class Postnumer
         End Sub
 
         Protected Overrides Sub populateBufferWithFields(ByVal format As String, ByVal eligibleFields() As String)
-            With buffer.afv
+            With buffer.mFmt
                 Dim i As Integer = 0
                 Do
                     eligibleFields(i) = eligibleFields(i).ToUpper()
@@ -480,14 +480,14 @@ Partial Public Class Postnumer
         End Sub
 
         Protected Overrides Sub populateFields()
-            With buffer.afv
+            With buffer.mFmt
                 parent.mPonr = .mPonr
                 parent.mPostfang = FixedString.AdjustRightLength(.mPostfang, 21)
                 parent.mRRN1 = .mRRN1
             End With
         End Sub
 
-        Friend Overrides Sub ClearMemFileFmt(ByVal clearFieldRef As Boolean, ByVal clearNonFieldRef As Boolean)
+        Friend Sub ClearMemFileFmt(ByVal clearFieldRef As Boolean, ByVal clearNonFieldRef As Boolean)
             With parent
                 If clearNonFieldRef Then
                     .mPonr = 0

@@ -119,7 +119,7 @@ Partial Public Class Sveitarfelag
         ''' Copies form fields into the record buffer before a write or update.
         ''' </summary>
         Protected Overrides Sub populateBuffer(ByVal recordFormat As String)
-            Dim rec As FileBuffers.Sveitarfelag_AM0004P.AM0004P1 = Me.buffer.RecordAM0004P1
+            Dim rec As FileBuffers.Sveitarfelag_AM0004P.AM0004P1 = Me.buffer.nt
             Dim form As Sveitarfelag = parent
             rec.ASSVNR = form.ASSVNR
             rec.ASSVFE = form.ASSVFE
@@ -127,7 +127,7 @@ Partial Public Class Sveitarfelag
         End Sub
 
         Protected Overrides Sub populateBufferWithFields(ByVal recordFormat As String, ByVal fields() As String)
-            Dim rec As FileBuffers.Sveitarfelag_AM0004P.AM0004P1 = Me.buffer.RecordAM0004P1
+            Dim rec As FileBuffers.Sveitarfelag_AM0004P.AM0004P1 = Me.buffer.nt
             Dim form As Sveitarfelag = parent
             Dim i9 As Integer = 0
             ' Do...Loop While runs its body before testing, so fields must hold at least one name
@@ -152,14 +152,14 @@ Partial Public Class Sveitarfelag
         ''' Copies the record just read into the form fields.
         ''' </summary>
         Protected Overrides Sub populateFields()
-            Dim rec As FileBuffers.Sveitarfelag_AM0004P.AM0004P1 = Me.buffer.RecordAM0004P1
+            Dim rec As FileBuffers.Sveitarfelag_AM0004P.AM0004P1 = Me.buffer.nt
             Dim form As Sveitarfelag = parent
             form.ASSVNR = rec.ASSVNR
             form.ASSVFE = rec.ASSVFE
             form.ASSVTG = rec.ASSVTG
         End Sub
 
-        Friend Overrides Sub ClearAM0004P1(ByVal all As Boolean, ByVal opt As Boolean)
+        Friend Sub ClearAM0004P1(ByVal all As Boolean, ByVal opt As Boolean)
             With parent
                 If Not all Then
                     .ASSVNR = "    "
@@ -186,7 +186,7 @@ Partial Public Class Sveitarfelag
         End Function
 
         Protected Overrides Sub populateBuffer(ByVal recordFormat As String)
-            Dim rec As MemoryFileBuffers.Sveitarfelag_MemSvfe.MemFileFmt = Me.buffer.RecordMemFileFmt
+            Dim rec As MemoryFileBuffers.Sveitarfelag_MemSvfe.MemFileFmt = Me.buffer.mFmt
             Dim form As Sveitarfelag = parent
             ' Trailing blanks are trimmed so the grid shows unpadded text.
             rec.mSvfe = form.mSvfe.TrimEnd()
@@ -196,7 +196,7 @@ Partial Public Class Sveitarfelag
         End Sub
 
         Protected Overrides Sub populateBufferWithFields(ByVal recordFormat As String, ByVal fields() As String)
-            Dim rec As MemoryFileBuffers.Sveitarfelag_MemSvfe.MemFileFmt = Me.buffer.RecordMemFileFmt
+            Dim rec As MemoryFileBuffers.Sveitarfelag_MemSvfe.MemFileFmt = Me.buffer.mFmt
             Dim form As Sveitarfelag = parent
             Dim i9 As Integer = 0
             Do
@@ -218,7 +218,7 @@ Partial Public Class Sveitarfelag
         End Sub
 
         Protected Overrides Sub populateFields()
-            Dim rec As MemoryFileBuffers.Sveitarfelag_MemSvfe.MemFileFmt = Me.buffer.RecordMemFileFmt
+            Dim rec As MemoryFileBuffers.Sveitarfelag_MemSvfe.MemFileFmt = Me.buffer.mFmt
             Dim form As Sveitarfelag = parent
             ' Pads back to the fixed widths (4, 30, 30) that the CharType attributes declare.
             form.mSvfe = FixedString.AdjustRightLength(rec.mSvfe, 4)
@@ -227,7 +227,7 @@ Partial Public Class Sveitarfelag
             form.mRRN1 = rec.mRRN1
         End Sub
 
-        Friend Overrides Sub ClearMemFileFmt(ByVal all As Boolean, ByVal opt As Boolean)
+        Friend Sub ClearMemFileFmt(ByVal all As Boolean, ByVal opt As Boolean)
             With parent
                 ' Fields are cleared only when opt is True. Otherwise the current values remain.
                 If opt Then
