@@ -15,7 +15,7 @@ Public Class SveitarfelagTests
     End Sub
 
     Public Sub Dispose() Implements IDisposable.Dispose
-        Form.Dispose()
+        If Not Form.IsDisposed Then Form.Close()
     End Sub
 
     Private Function Ctl(Of T)(name As String) As T
@@ -39,18 +39,18 @@ Public Class SveitarfelagTests
 
     ''' <summary>Another window deletes the record shown in its grid row.</summary>
     Private Sub DeleteElsewhere(row As Integer)
-        Using other As New Sveitarfelag()
-            other.Show()
-            Dim grid As DataGridView = Member(Of DataGridView)(other, "dataGridSvfe")
-            grid.CurrentCell = grid.Rows(row).Cells(0)
-            Member(Of ToolStripMenuItem)(other, "toolStripMnyEyda").PerformClick()
-            Member(Of Button)(other, "btnDelete").PerformClick()
-        End Using
+        Dim other As New Sveitarfelag()
+        other.Show()
+        Dim grid As DataGridView = Member(Of DataGridView)(other, "dataGridSvfe")
+        grid.CurrentCell = grid.Rows(row).Cells(0)
+        Member(Of ToolStripMenuItem)(other, "toolStripMnyEyda").PerformClick()
+        Member(Of Button)(other, "btnDelete").PerformClick()
+        other.Close()
     End Sub
 
     <Fact>
     Public Sub ListsFirst501InKeyOrder()
-        Form.Dispose()
+        Form.Close()
         Data.Seed("AM0004P1", Enumerable.Range(1, 505).Reverse().Select(Function(i) "ASSVNR=" & i.ToString("D4") & "|ASSVFE=Hreppur " & i).ToArray())
         Using f As New Sveitarfelag()
             f.Show()
