@@ -133,6 +133,7 @@ Partial Public Class Postnumer
         Me.dataGridPonr.Margin = New System.Windows.Forms.Padding(2)
         Me.dataGridPonr.Name = "dataGridPonr"
         Me.dataGridPonr.ReadOnly = True
+        Me.dataGridPonr.AllowUserToAddRows = False  ' no new-record line: it also hid the last row each time the list was refilled
         Me.dataGridPonr.RowHeadersVisible = False
         Me.dataGridPonr.RowHeadersWidth = 72
         Me.dataGridPonr.RowTemplate.Height = 24

@@ -306,6 +306,7 @@ Partial Public Class Sveitarfelag
         Me.dataGridSvfe.Margin = New System.Windows.Forms.Padding(4, 4, 4, 4)
         Me.dataGridSvfe.Name = "dataGridSvfe"
         Me.dataGridSvfe.ReadOnly = True
+        Me.dataGridSvfe.AllowUserToAddRows = False  ' no new-record line: it also hid the last row each time the list was refilled
         Me.dataGridSvfe.RowHeadersVisible = False
         Me.dataGridSvfe.RowHeadersWidth = 72
         Me.dataGridSvfe.RowTemplate.Height = 24

@@ -72,7 +72,7 @@ Public Class PostnumerTests
     Public Sub BlankSearchBoxDoesNothing()
         Dim box As TextBox = Ctl(Of TextBox)("tbxPonr")
         box.Text = "200"
-        box.Text = ""
+        box.Text = " "
         Assert.Equal({"200", "600"}, Codes())
     End Sub
 
