@@ -1,11 +1,11 @@
 Imports ASNA.VisualRPG.Runtime
 
-Imports AM0001FyrBuffer = Buffers.Horfinna_AM0001Fyr
-Imports AM0003PBuffer = Buffers.Horfinna_AM0003P
-Imports AM0004PBuffer = Buffers.Horfinna_AM0004P
-Imports AM0005PBuffer = Buffers.Horfinna_AM0005P
-Imports AM0008PBuffer = Buffers.Horfinna_AM0008P
-Imports AM0016PBuffer = Buffers.Horfinna_AM0016P
+Imports AM0001FyrBuffer = a.Horfinna_AM0001Fyr
+Imports AM0003PBuffer = a.Horfinna_AM0003P
+Imports AM0004PBuffer = a.Horfinna_AM0004P
+Imports AM0005PBuffer = a.Horfinna_AM0005P
+Imports AM0008PBuffer = a.Horfinna_AM0008P
+Imports AM0016PBuffer = a.Horfinna_AM0016P
 
 Namespace BrinoRen
 Partial Public Class Horfinna
@@ -19,7 +19,7 @@ Partial Public Class Horfinna
       ''' a caller passes True to keep the current key values. The non-key fields below are reset on
       ''' every call.
       ''' </summary>
-      Friend Overrides Sub ClearAM0001P1(Optional ByVal NoKeyFields As Boolean = False, _
+      Friend Sub ClearAM0001P1(Optional ByVal NoKeyFields As Boolean = False, _
                                          Optional ByVal NoIndicators As Boolean = False)
 
          If Not ( (NoKeyFields) ) Then ' Reset the key fields
@@ -135,7 +135,7 @@ Partial Public Class Horfinna
       Protected Overrides Sub populateBuffer(ByVal fieldList As String)
 
          ' Set all fields from the corresponding class fields
-         With buffer.Record
+         With buffer.lc
             .ATEINK = F_ATEINK
             .ATKENN = F_ATKENN
             .ATNAFN = F_ATNAFN
@@ -183,7 +183,7 @@ Partial Public Class Horfinna
 
          ' Only fields whose names appear in fieldNames are copied. Every other buffer field keeps
          ' whatever it last held, whether from an earlier read or an earlier populate call.
-         With buffer.Record
+         With buffer.lc
             ' The names are uppercased in place, so the caller's array comes back changed and
             ' matching ignores case: "f_ateink" selects F_ATEINK. The Do loop runs its body before
             ' it tests the bound, so fieldNames must hold at least one element, and no element may
@@ -323,7 +323,7 @@ Partial Public Class Horfinna
       Protected Overrides Sub populateFields()
 
          ' Set class fields to corresponding buffer fields
-         With buffer.Record
+         With buffer.lc
             F_ATEINK = .ATEINK
             F_ATKENN = .ATKENN
             F_ATNAFN = .ATNAFN
@@ -370,7 +370,7 @@ Partial Public Class Horfinna
       ''' Same rules as AM0001L_f.ClearAM0001P1, but applied to the F_ fields. Passing True for
       ''' NoKeyFields keeps all six key fields, and the non-key fields are always reset.
       ''' </summary>
-      Friend Overrides Sub ClearAM0001P1(Optional ByVal NoKeyFields As Boolean = False, _
+      Friend Sub ClearAM0001P1(Optional ByVal NoKeyFields As Boolean = False, _
                                          Optional ByVal NoIndicators As Boolean = False)
 
          If Not ( (NoKeyFields) ) Then ' Reset the key fields
@@ -481,7 +481,7 @@ Partial Public Class Horfinna
       Protected Overrides Sub populateBuffer(ByVal fieldList As String)
 
          ' Set all fields from the corresponding class fields
-         With buffer.Record
+         With buffer.ld
             .ATISNR = ATISNR
             .ATISLY = ATISLY
          End With
@@ -492,7 +492,7 @@ Partial Public Class Horfinna
 
          ' Same preconditions as in AM0001Fyr_f: at least one name, no Nothing element, and the
          ' array is uppercased in place. Names here carry no prefix.
-         With buffer.Record
+         With buffer.ld
             Dim i As Int32 = -1
             Do
                i = i + 1
@@ -511,7 +511,7 @@ Partial Public Class Horfinna
       Protected Overrides Sub populateFields()
 
          ' Set class fields to corresponding buffer fields
-         With buffer.Record
+         With buffer.ld
             ATISNR = .ATISNR
             ATISLY = .ATISLY
          End With
@@ -520,7 +520,7 @@ Partial Public Class Horfinna
       ''' <summary>
       ''' ATISNR becomes five blanks unless NoKeyFields is True. ATISLY is blanked on every call.
       ''' </summary>
-      Friend Overrides Sub ClearAM0003P1(Optional ByVal NoKeyFields As Boolean = False, _
+      Friend Sub ClearAM0003P1(Optional ByVal NoKeyFields As Boolean = False, _
                                          Optional ByVal NoIndicators As Boolean = False)
 
          If Not ( (NoKeyFields) ) Then ' Reset the key fields
@@ -590,7 +590,7 @@ Partial Public Class Horfinna
       Protected Overrides Sub populateBuffer(ByVal fieldList As String)
 
          ' Set all fields from the corresponding class fields
-         With buffer.Record
+         With buffer.le
             .ASSVNR = ASSVNR
             .ASSVFE = ASSVFE
             .ASSVTG = ASSVTG
@@ -601,7 +601,7 @@ Partial Public Class Horfinna
       Protected Overrides Sub populateBufferWithFields(ByVal formatName As String, ByVal fieldNames() As String)
 
          ' The array must hold at least one non-Nothing name, and it is uppercased in place.
-         With buffer.Record
+         With buffer.le
             Dim i As Int32 = -1
             Do
                i = i + 1
@@ -623,14 +623,14 @@ Partial Public Class Horfinna
       Protected Overrides Sub populateFields()
 
          ' Set class fields to corresponding buffer fields
-         With buffer.Record
+         With buffer.le
             ASSVNR = .ASSVNR
             ASSVFE = .ASSVFE
             ASSVTG = .ASSVTG
          End With
       End Sub
 
-      Friend Overrides Sub ClearAM0004P1(Optional ByVal NoKeyFields As Boolean = False, _
+      Friend Sub ClearAM0004P1(Optional ByVal NoKeyFields As Boolean = False, _
                                          Optional ByVal NoIndicators As Boolean = False)
 
          If Not ( (NoKeyFields) ) Then ' Reset the key fields
@@ -703,7 +703,7 @@ Partial Public Class Horfinna
       Protected Overrides Sub populateBuffer(ByVal fieldList As String)
 
          ' Set all fields from the corresponding class fields
-         With buffer.Record
+         With buffer.lf
             .APPONR = APPONR
             .APPOST = APPOST
             .APUMBO = APUMBO
@@ -714,7 +714,7 @@ Partial Public Class Horfinna
       Protected Overrides Sub populateBufferWithFields(ByVal formatName As String, ByVal fieldNames() As String)
 
          ' The array must hold at least one non-Nothing name, and it is uppercased in place.
-         With buffer.Record
+         With buffer.lf
             Dim i As Int32 = -1
             Do
                i = i + 1
@@ -736,14 +736,14 @@ Partial Public Class Horfinna
       Protected Overrides Sub populateFields()
 
          ' Set class fields to corresponding buffer fields
-         With buffer.Record
+         With buffer.lf
             APPONR = .APPONR
             APPOST = .APPOST
             APUMBO = .APUMBO
          End With
       End Sub
 
-      Friend Overrides Sub ClearAM0005P1(Optional ByVal NoKeyFields As Boolean = False, _
+      Friend Sub ClearAM0005P1(Optional ByVal NoKeyFields As Boolean = False, _
                                          Optional ByVal NoIndicators As Boolean = False)
 
          If Not ( (NoKeyFields) ) Then ' Reset the key fields
@@ -816,7 +816,7 @@ Partial Public Class Horfinna
       Protected Overrides Sub populateBuffer(ByVal fieldList As String)
 
          ' Set all fields from the corresponding class fields
-         With buffer.Record
+         With buffer.lg
             .AMKENN = AMKENN
             .AMAUTH = AMAUTH
             .AMTEXT = AMTEXT
@@ -832,7 +832,7 @@ Partial Public Class Horfinna
       Protected Overrides Sub populateBufferWithFields(ByVal formatName As String, ByVal fieldNames() As String)
 
          ' The array must hold at least one non-Nothing name, and it is uppercased in place.
-         With buffer.Record
+         With buffer.lg
             Dim i As Int32 = -1
             Do
                i = i + 1
@@ -869,7 +869,7 @@ Partial Public Class Horfinna
       Protected Overrides Sub populateFields()
 
          ' Set class fields to corresponding buffer fields
-         With buffer.Record
+         With buffer.lg
             AMKENN = .AMKENN
             AMAUTH = .AMAUTH
             AMTEXT = .AMTEXT
@@ -881,7 +881,7 @@ Partial Public Class Horfinna
          End With
       End Sub
 
-      Friend Overrides Sub ClearAM0008P1(Optional ByVal NoKeyFields As Boolean = False, _
+      Friend Sub ClearAM0008P1(Optional ByVal NoKeyFields As Boolean = False, _
                                          Optional ByVal NoIndicators As Boolean = False)
 
          ' All five key fields are reset or kept together; this method cannot clear only some of
@@ -956,7 +956,7 @@ Partial Public Class Horfinna
       Protected Overrides Sub populateBuffer(ByVal fieldList As String)
 
          ' Set all fields from the corresponding class fields
-         With buffer.Record
+         With buffer.lh
             .ALKENN = ALKENN
             .ALTEXT = ALTEXT
             .ALSTDD = ALSTDD

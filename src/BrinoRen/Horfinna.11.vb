@@ -51,7 +51,7 @@ Partial Public Class Horfinna
         ''' Writes every field into the record, which is the reverse of populateFields.
         ''' </summary>
         Protected Overrides Sub populateBuffer(tableName As String)
-            With buffer.AM0011P1Record
+            With buffer.li
                 .ATSKEN = ATSKEN
                 .ATSIMI = ATSIMI
                 .ATSIST = ATSIST
@@ -67,7 +67,7 @@ Partial Public Class Horfinna
         ''' held, so a partial write leaves the earlier values in place.
         ''' </summary>
         Protected Overrides Sub populateBufferWithFields(tableName As String, fields() As String)
-            With buffer.AM0011P1Record
+            With buffer.li
                 Dim i As Integer = 0
                 ' Do...Loop While runs the body once before testing, so fields must hold at least
                 ' one name; an empty array throws IndexOutOfRangeException at fields(0). The names
@@ -109,7 +109,7 @@ Partial Public Class Horfinna
         ''' touch.
         ''' </summary>
         Protected Overrides Sub populateFields()
-            Dim row As FileData.Horfinna_AM0011P.AM0011P1 = buffer.AM0011P1Record
+            Dim row As FileData.Horfinna_AM0011P.AM0011P1 = buffer.li
             ATSKEN = row.ATSKEN
             ATSIMI = row.ATSIMI
             ATSIST = row.ATSIST
@@ -125,7 +125,7 @@ Partial Public Class Horfinna
         ''' True they are kept and only the remaining fields are reset. orSmuga has no effect in
         ''' this method.
         ''' </summary>
-        Friend Overrides Sub ClearAM0011P1(smuga As Boolean,
+        Friend Sub ClearAM0011P1(smuga As Boolean,
                                 orSmuga As Boolean)
 
             If Not (smuga) Then
@@ -171,7 +171,7 @@ Partial Public Class Horfinna
         End Function
 
         Protected Overrides Sub populateBuffer(tableName As String)
-            With buffer.AM0014P1Record
+            With buffer.AM0014P1Format
                 .AREKST = AREKST
                 .ARSKYR = ARSKYR
             End With
@@ -182,7 +182,7 @@ Partial Public Class Horfinna
         ''' place, and unlisted fields keep their old record values.
         ''' </summary>
         Protected Overrides Sub populateBufferWithFields(tableName As String, fields() As String)
-            With buffer.AM0014P1Record
+            With buffer.AM0014P1Format
                 Dim i As Integer = 0
                 Do
                     fields(i) = fields(i).ToUpper
@@ -198,7 +198,7 @@ Partial Public Class Horfinna
         End Sub
 
         Protected Overrides Sub populateFields()
-            Dim row As FileData.Horfinna_AM0014P.AM0014P1 = buffer.AM0014P1Record
+            Dim row As FileData.Horfinna_AM0014P.AM0014P1 = buffer.AM0014P1Format
             AREKST = row.AREKST
             ARSKYR = row.ARSKYR
         End Sub
@@ -207,7 +207,7 @@ Partial Public Class Horfinna
         ''' <summary>
         ''' AREKST is reset only when smuga is False. ARSKYR is blanked on every call.
         ''' </summary>
-        Friend Overrides Sub ClearAM0014P1(smuga As Boolean,
+        Friend Sub ClearAM0014P1(smuga As Boolean,
                                 orSmuga As Boolean)
 
             If Not (smuga) Then
@@ -245,7 +245,7 @@ Partial Public Class Horfinna
         End Function
 
         Protected Overrides Sub populateBuffer(tableName As String)
-            With buffer.AM0015P1Record
+            With buffer.AM0015P1Format
                 .ATSIST = ATSIST
                 .ATSITE = ATSITE
             End With
@@ -255,7 +255,7 @@ Partial Public Class Horfinna
         ''' Same rules as AM0011P_f: fields needs at least one name and is upper-cased in place.
         ''' </summary>
         Protected Overrides Sub populateBufferWithFields(tableName As String, fields() As String)
-            With buffer.AM0015P1Record
+            With buffer.AM0015P1Format
                 Dim i As Integer = 0
                 Do
                     fields(i) = fields(i).ToUpper
@@ -271,7 +271,7 @@ Partial Public Class Horfinna
         End Sub
 
         Protected Overrides Sub populateFields()
-            Dim row As FileData.Horfinna_AM0015P.AM0015P1 = buffer.AM0015P1Record
+            Dim row As FileData.Horfinna_AM0015P.AM0015P1 = buffer.AM0015P1Format
             ATSIST = row.ATSIST
             ATSITE = row.ATSITE
         End Sub
@@ -281,7 +281,7 @@ Partial Public Class Horfinna
         ''' ATSIST is kept when smuga is True, whereas AM0011P_f clears its ATSIST on every call.
         ''' The same field name follows different reset rules in the two files.
         ''' </summary>
-        Friend Overrides Sub ClearAM0015P1(smuga As Boolean,
+        Friend Sub ClearAM0015P1(smuga As Boolean,
                                 orSmuga As Boolean)
 
             If Not (smuga) Then
@@ -304,7 +304,7 @@ Partial Public Class Horfinna
         ''' place, and unlisted record fields are left unchanged.
         ''' </summary>
         Protected Overrides Sub populateBufferWithFields(tableName As String, fields() As String)
-            With buffer.AM0016P1Record
+            With buffer.lh
                 Dim i As Integer = 0
                 Do
                     fields(i) = fields(i).ToUpper
@@ -338,7 +338,7 @@ Partial Public Class Horfinna
         ''' Overwrites all seven fields from the current AM0016P1 record.
         ''' </summary>
         Protected Overrides Sub populateFields()
-            Dim row As FileData.Horfinna_AM0016P.AM0016P1 = buffer.AM0016P1Record
+            Dim row As FileData.Horfinna_AM0016P.AM0016P1 = buffer.lh
             ALKENN = row.ALKENN
             ALTEXT = row.ALTEXT
             ALSTDD = row.ALSTDD
@@ -353,7 +353,7 @@ Partial Public Class Horfinna
         ''' When smuga is False, ALKENN and the four numeric fields ALSTAA, ALSTMM, ALSTDD and
         ''' ALSTTT are zeroed. ALTEXT and ALSTUS are blanked on every call.
         ''' </summary>
-        Friend Overrides Sub ClearAM0016P1(smuga As Boolean,
+        Friend Sub ClearAM0016P1(smuga As Boolean,
                                 orSmuga As Boolean)
 
             If Not (smuga) Then
@@ -396,7 +396,7 @@ Partial Public Class Horfinna
         End Function
 
         Protected Overrides Sub populateBuffer(tableName As String)
-            With buffer.AM0018P1Record
+            With buffer.AM0018P1Format
                 .AMARTAL = AMARTAL
                 .AMDAGS = AMDAGS
                 .AMTIMI = AMTIMI
@@ -410,7 +410,7 @@ Partial Public Class Horfinna
         ''' Same rules as AM0011P_f: fields needs at least one name and is upper-cased in place.
         ''' </summary>
         Protected Overrides Sub populateBufferWithFields(tableName As String, fields() As String)
-            With buffer.AM0018P1Record
+            With buffer.AM0018P1Format
                 Dim i As Integer = 0
                 Do
                     fields(i) = fields(i).ToUpper
@@ -438,7 +438,7 @@ Partial Public Class Horfinna
         End Sub
 
         Protected Overrides Sub populateFields()
-            Dim row As FileData.Horfinna_AM0018P.AM0018P1 = buffer.AM0018P1Record
+            Dim row As FileData.Horfinna_AM0018P.AM0018P1 = buffer.AM0018P1Format
             AMARTAL = row.AMARTAL
             AMDAGS = row.AMDAGS
             AMTIMI = row.AMTIMI
@@ -452,7 +452,7 @@ Partial Public Class Horfinna
         ''' AMARTAL, AMDAGS and AMTIMI survive when smuga is True. AMDAGSC, AMFJOLDI and AMSKRA are
         ''' reset on every call.
         ''' </summary>
-        Friend Overrides Sub ClearAM0018P1(smuga As Boolean,
+        Friend Sub ClearAM0018P1(smuga As Boolean,
                                 orSmuga As Boolean)
 
             If Not (smuga) Then
@@ -495,7 +495,7 @@ Partial Public Class Horfinna
         End Function
 
         Protected Overrides Sub populateBuffer(tableName As String)
-            With buffer.AM0050P1Record
+            With buffer.lm
                 .ALKENN = ALKENN
                 .ALSNAF = ALSNAF
                 .ALBNAF = ALBNAF
@@ -506,7 +506,7 @@ Partial Public Class Horfinna
         ''' Same rules as AM0011P_f: fields needs at least one name and is upper-cased in place.
         ''' </summary>
         Protected Overrides Sub populateBufferWithFields(tableName As String, fields() As String)
-            With buffer.AM0050P1Record
+            With buffer.lm
                 Dim i As Integer = 0
                 Do
                     fields(i) = fields(i).ToUpper
@@ -525,7 +525,7 @@ Partial Public Class Horfinna
         End Sub
 
         Protected Overrides Sub populateFields()
-            Dim row As FileData.Horfinna_AM0050P.AM0050P1 = buffer.AM0050P1Record
+            Dim row As FileData.Horfinna_AM0050P.AM0050P1 = buffer.lm
             ALKENN = row.ALKENN
             ALSNAF = row.ALSNAF
             ALBNAF = row.ALBNAF
@@ -535,7 +535,7 @@ Partial Public Class Horfinna
         ''' <summary>
         ''' Only ALKENN is kept when smuga is True. Both name fields are blanked on every call.
         ''' </summary>
-        Friend Overrides Sub ClearAM0050P1(smuga As Boolean,
+        Friend Sub ClearAM0050P1(smuga As Boolean,
                                 orSmuga As Boolean)
 
             If Not (smuga) Then
@@ -581,7 +581,7 @@ Partial Public Class Horfinna
         ''' as 10 characters. Non-string fields are copied as they are.
         ''' </summary>
         Protected Overrides Sub populateBuffer(tableName As String)
-            With buffer.MemFile1FmtRecord
+            With buffer.H1Format
                 Dim P = parent
                 ' TrimEnd is called on the form's strings, so none of them may be Nothing.
                 ' ClearMemFile1Fmt sets them to spaces, not Nothing.
@@ -604,7 +604,7 @@ Partial Public Class Horfinna
         ''' "XATKENNSTRIK".
         ''' </summary>
         Protected Overrides Sub populateBufferWithFields(tableName As String, fields() As String)
-            With buffer.MemFile1FmtRecord
+            With buffer.H1Format
                 Dim P = parent
                 Dim i As Integer = 0
                 Do
@@ -649,7 +649,7 @@ Partial Public Class Horfinna
         ''' Changing a width means changing both places.
         ''' </summary>
         Protected Overrides Sub populateFields()
-            Dim row As MemoryData.Horfinna_MemFileH1.MemFile1Fmt = buffer.MemFile1FmtRecord
+            Dim row As MemoryData.Horfinna_MemFileH1.MemFile1Fmt = buffer.H1Format
             Dim P = parent
             P.xATKENNStrik = FixedString.AdjustRightLength(row.xATKENNStrik, 11)
             P.xATKENN = FixedString.AdjustRightLength(row.xATKENN, 10)
@@ -667,7 +667,7 @@ Partial Public Class Horfinna
         ''' Only orSmuga decides: when it is True every field is reset, and when it is False nothing
         ''' changes. smuga is not consulted. Booleans become False and numbers 0.
         ''' </summary>
-        Friend Overrides Sub ClearMemFile1Fmt(smuga As Boolean, orSmuga As Boolean)
+        Friend Sub ClearMemFile1Fmt(smuga As Boolean, orSmuga As Boolean)
             Dim P = parent
             If orSmuga Then
                 P.xATKENNStrik = "           "
@@ -709,7 +709,7 @@ Partial Public Class Horfinna
         ''' is stored as "" and read back as one space.
         ''' </summary>
         Protected Overrides Sub populateBuffer(tableName As String)
-            With buffer.MemFile2FmtRecord
+            With buffer.H2Format
                 Dim P = parent
                 .yATSIMI = P.yATSIMI.TrimEnd
                 .yTEGUND = P.yTEGUND.TrimEnd
@@ -725,7 +725,7 @@ Partial Public Class Horfinna
         ''' below.
         ''' </summary>
         Protected Overrides Sub populateBufferWithFields(tableName As String, fields() As String)
-            With buffer.MemFile2FmtRecord
+            With buffer.H2Format
                 Dim P = parent
                 Dim i As Integer = 0
                 Do
@@ -757,7 +757,7 @@ Partial Public Class Horfinna
         ''' The widths 15, 8, 40, 8 and 1 equal the blank lengths in ClearMemFile2Fmt.
         ''' </summary>
         Protected Overrides Sub populateFields()
-            Dim row As MemoryData.Horfinna_MemFileH2.MemFile2Fmt = buffer.MemFile2FmtRecord
+            Dim row As MemoryData.Horfinna_MemFileH2.MemFile2Fmt = buffer.H2Format
             Dim P = parent
             P.yATSIMI = FixedString.AdjustRightLength(row.yATSIMI, 15)
             P.yTEGUND = FixedString.AdjustRightLength(row.yTEGUND, 8)
@@ -770,7 +770,7 @@ Partial Public Class Horfinna
         ''' <summary>
         ''' Resets only when orSmuga is True. smuga is not consulted.
         ''' </summary>
-        Friend Overrides Sub ClearMemFile2Fmt(smuga As Boolean, orSmuga As Boolean)
+        Friend Sub ClearMemFile2Fmt(smuga As Boolean, orSmuga As Boolean)
             Dim P = parent
             If orSmuga Then
                 P.yATSIMI = "               "
@@ -808,7 +808,7 @@ Partial Public Class Horfinna
         ''' spaces is stored as "" and read back as 8 spaces.
         ''' </summary>
         Protected Overrides Sub populateBuffer(tableName As String)
-            With buffer.MemFile3FmtRecord
+            With buffer.H3Format
                 Dim P = parent
                 .xAMTEXT = P.xAMTEXT.TrimEnd
                 .xAMDAGS = P.xAMDAGS.TrimEnd
@@ -821,7 +821,7 @@ Partial Public Class Horfinna
         ''' fields needs at least one name and is upper-cased in place.
         ''' </summary>
         Protected Overrides Sub populateBufferWithFields(tableName As String, fields() As String)
-            With buffer.MemFile3FmtRecord
+            With buffer.H3Format
                 Dim P = parent
                 Dim i As Integer = 0
                 Do
@@ -847,7 +847,7 @@ Partial Public Class Horfinna
         ''' The widths 50, 8 and 10 equal the blank lengths in ClearMemFile3Fmt.
         ''' </summary>
         Protected Overrides Sub populateFields()
-            Dim row As MemoryData.Horfinna_MemFileH3.MemFile3Fmt = buffer.MemFile3FmtRecord
+            Dim row As MemoryData.Horfinna_MemFileH3.MemFile3Fmt = buffer.H3Format
             Dim P = parent
             P.xAMTEXT = FixedString.AdjustRightLength(row.xAMTEXT, 50)
             P.xAMDAGS = FixedString.AdjustRightLength(row.xAMDAGS, 8)
@@ -858,7 +858,7 @@ Partial Public Class Horfinna
         ''' <summary>
         ''' Resets only when orSmuga is True.
         ''' </summary>
-        Friend Overrides Sub ClearMemFile3Fmt(smuga As Boolean, orSmuga As Boolean)
+        Friend Sub ClearMemFile3Fmt(smuga As Boolean, orSmuga As Boolean)
             Dim P = parent
             If orSmuga Then
                 P.xAMTEXT = "                                                  "
@@ -894,7 +894,7 @@ Partial Public Class Horfinna
         ''' throws.
         ''' </summary>
         Protected Overrides Sub populateBuffer(tableName As String)
-            With buffer.MemFileLoggFmtHRecord
+            With buffer.xALFmtH
                 Dim P = parent
                 .xALTEXT = P.xALTEXT.TrimEnd
                 .xALDAGS = P.xALDAGS.TrimEnd
@@ -909,7 +909,7 @@ Partial Public Class Horfinna
         ''' earlier values.
         ''' </summary>
         Protected Overrides Sub populateBufferWithFields(tableName As String, fields() As String)
-            With buffer.MemFileLoggFmtHRecord
+            With buffer.xALFmtH
                 Dim P = parent
                 Dim i As Integer = 0
                 Do

@@ -7,7 +7,7 @@ Partial Public Class Horfinna
     Partial Private Class MemFileLoggH_f : Inherits MemoryFile
 
         Protected Overrides Sub populateFields()
-            With buffer.afu
+            With buffer.xALFmtH
                 ' Each text field is fitted to a fixed width: 30, 8, 8 and 20 characters. These
                 ' widths must match the space literals used when clearing.
                 parent.xALTEXT = FixedString.AdjustRightLength(.xALTEXT, 30)
@@ -18,7 +18,7 @@ Partial Public Class Horfinna
             End With
         End Sub
 
-        Friend Overrides Sub ClearMemFileLoggFmtH(ByVal retainVariablePrefixedFlds As Boolean, ByVal retainHfldPrefixedFlds As Boolean)
+        Friend Sub ClearMemFileLoggFmtH(ByVal retainVariablePrefixedFlds As Boolean, ByVal retainHfldPrefixedFlds As Boolean)
             With parent
                 If retainHfldPrefixedFlds Then
                     ' Each space literal matches its field's width in populateFields, so cleared

@@ -17,8 +17,8 @@ Partial Public Class Horfinna
     End Sub
 
     Public Sub New()
-        IndicatorLR = "0"c
-        IndicatorRT = "0"c
+        Indicator1 = "0"c
+        Indicator2 = "0"c
         ' New Char(99) makes 100 slots, indexes 0 to 99, matching the loop bound. All of them
         ' start as "0"c.
         Indicators = New Char(99) {}
@@ -27,8 +27,13 @@ Partial Public Class Horfinna
             Indicators(i) = "0"c
             i += 1
         Loop While i < 100
+        fh = Indicators
         InitializeFiles()
         InitializeComponent()
+        MemFileH1 = New MemFileH1_f(Me) : MemFileH2 = New MemFileH2_f(Me) : MemFileH3 = New MemFileH3_f(Me) : MemFileLoggH = New MemFileLoggH_f(Me)
+        FDAGS = New FDAGS_DS() : UDAGS = New UDAGS_DS() : FRA = New FRA_DS() : TIL = New TIL_DS()
+        BakColorGrar = New DataGridViewCellStyle() : BakcolorHvitur = New DataGridViewCellStyle() : BakcolorBlar = New DataGridViewCellStyle()
+        NAARR = New String(30) {}
         BakColorGrar.BackColor = Color.LightGray
         BakcolorHvitur.BackColor = Color.White
         BakcolorBlar.BackColor = Color.LightBlue

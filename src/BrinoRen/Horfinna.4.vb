@@ -18,9 +18,9 @@ Partial Public Class Horfinna
             ' Each field makes its own search active by setting its flag to "1" and the other two
             ' to "0"; the flags choose the file in Fletta and the highlighted column in
             ' dataGrid1_CellFormatting.
-            agy = "0"c
-            aha = "1"c
-            ahb = "0"c
+            PhoneEntry = "0"c
+            NameEntry = "1"c
+            AddressEntry = "0"c
         End If
     End Sub
 
@@ -31,9 +31,9 @@ Partial Public Class Horfinna
             If HelperFunctions.CompareStrings(Heimchk, "ekkert") = 0 Then
                 Heimchk = "                     "
             End If
-            agy = "0"c
-            aha = "0"c
-            ahb = "1"c
+            PhoneEntry = "0"c
+            NameEntry = "0"c
+            AddressEntry = "1"c
         End If
     End Sub
 
@@ -49,29 +49,29 @@ Partial Public Class Horfinna
 
         ' Only the first flag that is "1" is used. The Seek positions the chosen file before
         ' MemFileH1 is cleared and refilled.
-        If agy = "1"c Then
+        If PhoneEntry = "1"c Then
 
-            AM0020P.KeyAM0020P1.ATKENN = Kennchk
-            AM0020P.KeyAM0020P1.KeyPartCount = 1
-            AM0020P.Seek("*FILE", AM0020P.KeyAM0020P1, 47)
+            CType(AM0020P, AM0020P_f).KeyAM0020P1.ATKENN = Kennchk
+            CType(AM0020P, AM0020P_f).KeyAM0020P1.KeyPartCount = 1
+            AM0020P.Seek("*FILE", CType(AM0020P, AM0020P_f).KeyAM0020P1, 47)
 
-        ElseIf aha = "1"c Then
+        ElseIf NameEntry = "1"c Then
 
             ' "00000" is laid over the right end of NafnUt before it becomes the ATRANA key.
             NafnUt = MemUnit.MergeRight("00000", NafnUt)
-            AM0024L.KeyAM0020P1.ATRANA = NafnUt
-            AM0024L.KeyAM0020P1.KeyPartCount = 1
-            AM0024L.Seek("*FILE", AM0024L.KeyAM0020P1, 47)
+            CType(AM0024L, AM0024L_f).KeyAM0020P1.ATRANA = NafnUt
+            CType(AM0024L, AM0024L_f).KeyAM0020P1.KeyPartCount = 1
+            AM0024L.Seek("*FILE", CType(AM0024L, AM0024L_f).KeyAM0020P1, 47)
 
-        ElseIf ahb = "1"c Then
+        ElseIf AddressEntry = "1"c Then
             ' Only the first character is upper-cased: Teng takes the first letter of the
             ' upper-cased address, which is laid back over position one of Heimchk, so
             ' "laugavegur" becomes "Laugavegur" in the key.
             Teng = MemUnit.MergeLeft(Heimchk.ToUpper(), Teng)
             Heimchk = MemUnit.MergeLeft(Teng, Heimchk)
-            AM0023L.KeyAM0020P1.ATHEIM = Heimchk
-            AM0023L.KeyAM0020P1.KeyPartCount = 1
-            AM0023L.Seek("*FILE", AM0023L.KeyAM0020P1, 47)
+            CType(AM0023L, AM0023L_f).KeyAM0020P1.ATHEIM = Heimchk
+            CType(AM0023L, AM0023L_f).KeyAM0020P1.KeyPartCount = 1
+            AM0023L.Seek("*FILE", CType(AM0023L, AM0023L_f).KeyAM0020P1, 47)
 
 
         End If
@@ -179,20 +179,20 @@ Partial Public Class Horfinna
     End Sub
 
     ''' <summary>
-    ''' Highlights the column of the active search: agy column 0, aha column 2, ahb column 3. Column
+    ''' Highlights the column of the active search: PhoneEntry column 0, NameEntry column 2, AddressEntry column 3. Column
     ''' 1 is never changed.
     ''' </summary>
     Private Sub dataGrid1_CellFormatting(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellFormattingEventArgs)
 
-        If agy = "1"c Then
+        If PhoneEntry = "1"c Then
             dataGrid1.Columns(0).DefaultCellStyle.BackColor = Color.LemonChiffon
             dataGrid1.Columns(2).DefaultCellStyle.BackColor = Color.White
             dataGrid1.Columns(3).DefaultCellStyle.BackColor = Color.White
-        ElseIf aha = "1"c Then
+        ElseIf NameEntry = "1"c Then
             dataGrid1.Columns(0).DefaultCellStyle.BackColor = Color.White
             dataGrid1.Columns(2).DefaultCellStyle.BackColor = Color.LemonChiffon
             dataGrid1.Columns(3).DefaultCellStyle.BackColor = Color.White
-        ElseIf ahb = "1"c Then
+        ElseIf AddressEntry = "1"c Then
             dataGrid1.Columns(0).DefaultCellStyle.BackColor = Color.White
             dataGrid1.Columns(2).DefaultCellStyle.BackColor = Color.White
             dataGrid1.Columns(3).DefaultCellStyle.BackColor = Color.LemonChiffon
@@ -274,16 +274,16 @@ Partial Public Class Horfinna
         MemFileH3.DataSet.Clear()
 
 
-        AM0008P.KeyAM0008P1.AMKENN = Globals.xgblKennitala
-        AM0008P.KeyAM0008P1.KeyPartCount = 1
-        AM0008P.Seek("*FILE", AM0008P.KeyAM0008P1, 47)
+        CType(AM0008P, AM0008P_f).KeyAM0008P1.AMKENN = Globals.xgblKennitala
+        CType(AM0008P, AM0008P_f).KeyAM0008P1.KeyPartCount = 1
+        AM0008P.Seek("*FILE", CType(AM0008P, AM0008P_f).KeyAM0008P1, 47)
 
         ahe = "0"c
 
-        AM0008P.KeyAM0008P1.AMKENN = Globals.xgblKennitala
-        AM0008P.KeyAM0008P1.KeyPartCount = 1
+        CType(AM0008P, AM0008P_f).KeyAM0008P1.AMKENN = Globals.xgblKennitala
+        CType(AM0008P, AM0008P_f).KeyAM0008P1.KeyPartCount = 1
 
-        AM0008P.ReadEqualKey("*FILE", AM0008P.KeyAM0008P1, False, False)
+        AM0008P.ReadEqualKey("*FILE", CType(AM0008P, AM0008P_f).KeyAM0008P1, False, False)
         ' The flag is reset to "0" just before, so only the %eof of this read decides whether the
         ' loop stops.
         ahe = If(ahe = "0"c AndAlso Not Convert.ToBoolean(Thread.GetData(Thread.GetNamedDataSlot("%eof"))), "0"c, "1"c)
@@ -305,9 +305,9 @@ Partial Public Class Horfinna
 
             ahe = "0"c
 
-            AM0008P.KeyAM0008P1.AMKENN = Globals.xgblKennitala
-            AM0008P.KeyAM0008P1.KeyPartCount = 1
-            AM0008P.ReadEqualKey("*FILE", AM0008P.KeyAM0008P1, False, False)
+            CType(AM0008P, AM0008P_f).KeyAM0008P1.AMKENN = Globals.xgblKennitala
+            CType(AM0008P, AM0008P_f).KeyAM0008P1.KeyPartCount = 1
+            AM0008P.ReadEqualKey("*FILE", CType(AM0008P, AM0008P_f).KeyAM0008P1, False, False)
             ahe = If(ahe = "0"c AndAlso Not Convert.ToBoolean(Thread.GetData(Thread.GetNamedDataSlot("%eof"))), "0"c, "1"c)
 
         End While
@@ -329,26 +329,26 @@ Partial Public Class Horfinna
 
         treeFjolsk.Nodes.Clear()
 
-        AM0001L.KeyAM0001P1.ATFJSK = Globals.xgblFjolsk
-        AM0001L.KeyAM0001P1.KeyPartCount = 1
-        AM0001L.Seek("AM0001P1", AM0001L.KeyAM0001P1, 47)
+        CType(AM0001L, AM0001L_f).KeyAM0001P1.ATFJSK = Globals.xgblFjolsk
+        CType(AM0001L, AM0001L_f).KeyAM0001P1.KeyPartCount = 1
+        AM0001L.Seek("AM0001P1", CType(AM0001L, AM0001L_f).KeyAM0001P1, 47)
 
 
         agz = "0"c
 
-        AM0001L.KeyAM0001P1.ATFJSK = Globals.xgblFjolsk
-        AM0001L.KeyAM0001P1.KeyPartCount = 1
+        CType(AM0001L, AM0001L_f).KeyAM0001P1.ATFJSK = Globals.xgblFjolsk
+        CType(AM0001L, AM0001L_f).KeyAM0001P1.KeyPartCount = 1
 
-        AM0001L.ReadEqualKey("AM0001P1", AM0001L.KeyAM0001P1, False, False)
+        AM0001L.ReadEqualKey("AM0001P1", CType(AM0001L, AM0001L_f).KeyAM0001P1, False, False)
         agz = If(agz = "0"c AndAlso Not Convert.ToBoolean(Thread.GetData(Thread.GetNamedDataSlot("%eof"))), "0"c, "1"c)
 
 
         If agz = "1"c Then
 
             ahf = "0"c
-            AM0020P.KeyAM0020P1.ATKENN = Globals.xgblFjolsk
-            AM0020P.KeyAM0020P1.KeyPartCount = 1
-            AM0020P.ChainKey("*FILE", AM0020P.KeyAM0020P1, False)
+            CType(AM0020P, AM0020P_f).KeyAM0020P1.ATKENN = Globals.xgblFjolsk
+            CType(AM0020P, AM0020P_f).KeyAM0020P1.KeyPartCount = 1
+            AM0020P.ChainKey("*FILE", CType(AM0020P, AM0020P_f).KeyAM0020P1, False)
             ahf = If(ahf = "0"c AndAlso Not Convert.ToBoolean(Thread.GetData(Thread.GetNamedDataSlot("%notfound"))), "0"c, "1"c)
 
             If ahf = "0"c Then
@@ -380,9 +380,9 @@ Partial Public Class Horfinna
                 treeFjolsk.Nodes(CInt(node)).ForeColor = Color.MidnightBlue
 
                 ahg = "0"c
-                AM0005P.KeyAM0005P1.APPONR = ATPONR
-                AM0005P.KeyAM0005P1.KeyPartCount = 1
-                AM0005P.ChainKey("*FILE", AM0005P.KeyAM0005P1, False)
+                CType(AM0005P, AM0005P_f).KeyAM0005P1.APPONR = ATPONR
+                CType(AM0005P, AM0005P_f).KeyAM0005P1.KeyPartCount = 1
+                AM0005P.ChainKey("*FILE", CType(AM0005P, AM0005P_f).KeyAM0005P1, False)
                 ahg = If(ahg = "0"c AndAlso Not Convert.ToBoolean(Thread.GetData(Thread.GetNamedDataSlot("%notfound"))), "0"c, "1"c)
                 If ahg = "0"c Then
                     treeFjolsk.Nodes(CInt(node)).Nodes.Add(ATHEIM.Trim() & " " & FixedDecimal.ConvertToString(ATPONR, 3, 0, False) & " - " & APPOST)
@@ -423,9 +423,9 @@ Partial Public Class Horfinna
 
 
                 agz = "0"c
-                AM0001L.KeyAM0001P1.ATFJSK = Globals.xgblFjolsk
-                AM0001L.KeyAM0001P1.KeyPartCount = 1
-                AM0001L.ReadEqualKey("AM0001P1", AM0001L.KeyAM0001P1, False, False)
+                CType(AM0001L, AM0001L_f).KeyAM0001P1.ATFJSK = Globals.xgblFjolsk
+                CType(AM0001L, AM0001L_f).KeyAM0001P1.KeyPartCount = 1
+                AM0001L.ReadEqualKey("AM0001P1", CType(AM0001L, AM0001L_f).KeyAM0001P1, False, False)
                 agz = If(agz = "0"c AndAlso Not Convert.ToBoolean(Thread.GetData(Thread.GetNamedDataSlot("%eof"))), "0"c, "1"c)
 
             End While
@@ -448,14 +448,14 @@ Partial Public Class Horfinna
 
         wStartNode = 2
 
-        AM0001Fyr.KeyAM0001P1.ATFJSK = Globals.xgblFjolskLeit
-        AM0001Fyr.KeyAM0001P1.KeyPartCount = 1
-        AM0001Fyr.Seek("*FILE", AM0001Fyr.KeyAM0001P1, 47)
+        CType(AM0001Fyr, AM0001Fyr_f).KeyAM0001P1.ATFJSK = Globals.xgblFjolskLeit
+        CType(AM0001Fyr, AM0001Fyr_f).KeyAM0001P1.KeyPartCount = 1
+        AM0001Fyr.Seek("*FILE", CType(AM0001Fyr, AM0001Fyr_f).KeyAM0001P1, 47)
 
         ahh = "0"c
-        AM0001Fyr.KeyAM0001P1.ATFJSK = Globals.xgblFjolskLeit
-        AM0001Fyr.KeyAM0001P1.KeyPartCount = 1
-        AM0001Fyr.ReadEqualKey("*FILE", AM0001Fyr.KeyAM0001P1, False, False)
+        CType(AM0001Fyr, AM0001Fyr_f).KeyAM0001P1.ATFJSK = Globals.xgblFjolskLeit
+        CType(AM0001Fyr, AM0001Fyr_f).KeyAM0001P1.KeyPartCount = 1
+        AM0001Fyr.ReadEqualKey("*FILE", CType(AM0001Fyr, AM0001Fyr_f).KeyAM0001P1, False, False)
         ahh = If(ahh = "0"c AndAlso Not Convert.ToBoolean(Thread.GetData(Thread.GetNamedDataSlot("%eof"))), "0"c, "1"c)
 
         wKomidFyrstaFyrirtaeki = False
@@ -468,9 +468,9 @@ Partial Public Class Horfinna
             If HelperFunctions.CompareStrings(F_ATEINK, "E") = 0 Then
 
                 ahh = "0"c
-                AM0001Fyr.KeyAM0001P1.ATFJSK = Globals.xgblFjolskLeit
-                AM0001Fyr.KeyAM0001P1.KeyPartCount = 1
-                AM0001Fyr.ReadEqualKey("*FILE", AM0001Fyr.KeyAM0001P1, False, False)
+                CType(AM0001Fyr, AM0001Fyr_f).KeyAM0001P1.ATFJSK = Globals.xgblFjolskLeit
+                CType(AM0001Fyr, AM0001Fyr_f).KeyAM0001P1.KeyPartCount = 1
+                AM0001Fyr.ReadEqualKey("*FILE", CType(AM0001Fyr, AM0001Fyr_f).KeyAM0001P1, False, False)
                 ahh = If(ahh = "0"c AndAlso Not Convert.ToBoolean(Thread.GetData(Thread.GetNamedDataSlot("%eof"))), "0"c, "1"c)
 
             Else
@@ -508,9 +508,9 @@ Partial Public Class Horfinna
                 treeFjolsk.Nodes(CInt(node)).Nodes(4).Nodes(CInt(i)).ForeColor = Color.MidnightBlue
 
                 ahg = "0"c
-                AM0005P.KeyAM0005P1.APPONR = F_ATPONR
-                AM0005P.KeyAM0005P1.KeyPartCount = 1
-                AM0005P.ChainKey("*FILE", AM0005P.KeyAM0005P1, False)
+                CType(AM0005P, AM0005P_f).KeyAM0005P1.APPONR = F_ATPONR
+                CType(AM0005P, AM0005P_f).KeyAM0005P1.KeyPartCount = 1
+                AM0005P.ChainKey("*FILE", CType(AM0005P, AM0005P_f).KeyAM0005P1, False)
                 ahg = If(ahg = "0"c AndAlso Not Convert.ToBoolean(Thread.GetData(Thread.GetNamedDataSlot("%notfound"))), "0"c, "1"c)
 
                 If ahg = "0"c Then
@@ -524,9 +524,9 @@ Partial Public Class Horfinna
                 i = FixedDecimal.Truncate(i + 1, 3, 0, False)
 
                 ahh = "0"c
-                AM0001Fyr.KeyAM0001P1.ATFJSK = Globals.xgblFjolskLeit
-                AM0001Fyr.KeyAM0001P1.KeyPartCount = 1
-                AM0001Fyr.ReadEqualKey("*FILE", AM0001Fyr.KeyAM0001P1, False, False)
+                CType(AM0001Fyr, AM0001Fyr_f).KeyAM0001P1.ATFJSK = Globals.xgblFjolskLeit
+                CType(AM0001Fyr, AM0001Fyr_f).KeyAM0001P1.KeyPartCount = 1
+                AM0001Fyr.ReadEqualKey("*FILE", CType(AM0001Fyr, AM0001Fyr_f).KeyAM0001P1, False, False)
                 ahh = If(ahh = "0"c AndAlso Not Convert.ToBoolean(Thread.GetData(Thread.GetNamedDataSlot("%eof"))), "0"c, "1"c)
 
             End If

@@ -35,7 +35,7 @@ Partial Public Class Horfinna
         ''' offsets 2-3. The char array size, the offsets and the value 4 in Length and DSLength
         ''' must all change together.
         ''' </summary>
-        Public Function Dump() As String
+        Public Function Dump() As String Implements IDS2.Dump
 
             Dim RetVal(3) As Char
             HelperFunctions.GetZoned(UMANU, RetVal, 0, 2, 0)
@@ -53,7 +53,7 @@ Partial Public Class Horfinna
         ''' <summary>
         ''' This builds the same four-character image as Dump.
         ''' </summary>
-        Public Function DumpToBuffer() As String
+        Public Function DumpToBuffer() As String Implements IDS2.DumpToBuffer
             Dim RetVal(3) As Char
             HelperFunctions.GetZoned(UMANU, RetVal, 0, 2, 0)
             HelperFunctions.GetZoned(UDAGU, RetVal, 2, 2, 0)
@@ -66,7 +66,7 @@ Partial Public Class Horfinna
         ''' thrown. A Nothing source fails at the length check with NullReferenceException.
         ''' Characters past the fourth are ignored, so a longer record can be passed whole.
         ''' </summary>
-        Public Sub Load(ByVal Source As String)
+        Public Sub Load(ByVal Source As String) Implements IDS2.Load
 
             If Source.Length < 4 Then
                 Throw New InvalidSourceLengthException
@@ -85,7 +85,7 @@ Partial Public Class Horfinna
         ''' <summary>
         ''' This parses the same layout and applies the same length rule as Load.
         ''' </summary>
-        Public Sub LoadFromBuffer(ByVal Source As String)
+        Public Sub LoadFromBuffer(ByVal Source As String) Implements IDS2.LoadFromBuffer
             If Source.Length < 4 Then
                 Throw New InvalidSourceLengthException
             End If
@@ -101,7 +101,7 @@ Partial Public Class Horfinna
         ''' <summary>
         ''' Clear sets both parts to zero rather than to blanks.
         ''' </summary>
-        Public Sub Clear()
+        Public Sub Clear() Implements IDS2.Clear
 
             UMANU = 0
             UDAGU = 0
@@ -183,7 +183,7 @@ Partial Public Class Horfinna
         ''' The offsets and the array size of 300 must match the CharType widths and the DSLength
         ''' attribute. Adding a line means growing all of them.
         ''' </summary>
-        Public Function Dump() As String
+        Public Function Dump() As String Implements IDS2.Dump
 
             Dim RetVal(299) As Char
             FixedString.GetChars(LIN01, RetVal, 0, 50)
@@ -202,7 +202,7 @@ Partial Public Class Horfinna
 
         End Function
 
-        Public Function DumpToBuffer() As String
+        Public Function DumpToBuffer() As String Implements IDS2.DumpToBuffer
             Dim RetVal(299) As Char
             FixedString.GetChars(LIN01, RetVal, 0, 50)
             FixedString.GetChars(LIN02, RetVal, 50, 50)
@@ -218,7 +218,7 @@ Partial Public Class Horfinna
         ''' The source must hold at least 300 characters. Extra characters are ignored, and a
         ''' Nothing source throws NullReferenceException at the length check.
         ''' </summary>
-        Public Sub Load(ByVal Source As String)
+        Public Sub Load(ByVal Source As String) Implements IDS2.Load
 
             If Source.Length < 300 Then
                 Throw New InvalidSourceLengthException
@@ -237,7 +237,7 @@ Partial Public Class Horfinna
 
         End Sub
 
-        Public Sub LoadFromBuffer(ByVal Source As String)
+        Public Sub LoadFromBuffer(ByVal Source As String) Implements IDS2.LoadFromBuffer
             If Source.Length < 300 Then
                 Throw New InvalidSourceLengthException
             End If
@@ -258,7 +258,7 @@ Partial Public Class Horfinna
         ''' Clear resets to the same 50-blank values as initFields, so a cleared instance dumps to
         ''' 300 spaces.
         ''' </summary>
-        Public Sub Clear()
+        Public Sub Clear() Implements IDS2.Clear
 
             LIN01 = "                                                  "
             LIN02 = "                                                  "
@@ -337,7 +337,7 @@ Partial Public Class Horfinna
             LUT06 = "                                                  "
         End Sub
 
-        Public Function Dump() As String
+        Public Function Dump() As String Implements IDS2.Dump
 
             Dim RetVal(299) As Char
             FixedString.GetChars(LUT01, RetVal, 0, 50)
@@ -356,7 +356,7 @@ Partial Public Class Horfinna
 
         End Function
 
-        Public Function DumpToBuffer() As String
+        Public Function DumpToBuffer() As String Implements IDS2.DumpToBuffer
             Dim RetVal(299) As Char
             FixedString.GetChars(LUT01, RetVal, 0, 50)
             FixedString.GetChars(LUT02, RetVal, 50, 50)
@@ -371,7 +371,7 @@ Partial Public Class Horfinna
         ''' <summary>
         ''' The source must hold at least 300 characters. Extra characters are ignored.
         ''' </summary>
-        Public Sub Load(ByVal Source As String)
+        Public Sub Load(ByVal Source As String) Implements IDS2.Load
 
             If Source.Length < 300 Then
                 Throw New InvalidSourceLengthException
@@ -389,7 +389,7 @@ Partial Public Class Horfinna
 
         End Sub
 
-        Public Sub LoadFromBuffer(ByVal Source As String)
+        Public Sub LoadFromBuffer(ByVal Source As String) Implements IDS2.LoadFromBuffer
             If Source.Length < 300 Then
                 Throw New InvalidSourceLengthException
             End If
@@ -406,7 +406,7 @@ Partial Public Class Horfinna
 
         End Sub
 
-        Public Sub Clear()
+        Public Sub Clear() Implements IDS2.Clear
 
             LUT01 = "                                                  "
             LUT02 = "                                                  "
@@ -462,7 +462,7 @@ Partial Public Class Horfinna
         Inherits DBFile
 
         ''' <summary>
-        ''' buffer is created only in allocateBuffer. The populate methods all read buffer.kx, so
+        ''' buffer is created only in allocateBuffer. The populate methods all read buffer.FormatAM0001P1, so
         ''' they rely on allocateBuffer having run first.
         ''' </summary>
         Private buffer As Horfinna_AM0001P
@@ -499,7 +499,7 @@ Partial Public Class Horfinna
         ''' </summary>
         Protected Overrides Sub populateBuffer(ByVal format As String)
 
-            With buffer.kx
+            With buffer.FormatAM0001P1
 
                 .ATEINK = Horfinna.ATEINK
                 .ATKENN = Horfinna.ATKENN
@@ -552,7 +552,7 @@ Partial Public Class Horfinna
         ''' </summary>
         Protected Overrides Sub populateBufferWithFields(ByVal format As String, ByVal fields As String())
 
-            With buffer.kx
+            With buffer.FormatAM0001P1
 
                 ' The loop body runs before the test, so fields needs at least one entry. An empty
                 ' array raises IndexOutOfRangeException, and a Nothing entry raises
@@ -617,7 +617,7 @@ Partial Public Class Horfinna
         ''' </summary>
         Protected Overrides Sub populateFields()
 
-            With buffer.kx
+            With buffer.FormatAM0001P1
 
                 Horfinna.ATEINK = .ATEINK
                 Horfinna.ATKENN = .ATKENN
@@ -667,7 +667,7 @@ Partial Public Class Horfinna
         ''' ATKENN is the only field kept when excludeKeys is True. Every other field is always
         ''' reset: text to blanks and numbers to 0.
         ''' </summary>
-        Friend Overrides Sub ClearAM0001P1(ByVal excludeKeys As Boolean, ByVal excludePartitioningKeys As Boolean)
+        Friend Sub ClearAM0001P1(ByVal excludeKeys As Boolean, ByVal excludePartitioningKeys As Boolean)
 
             If Not excludeKeys Then
                 Horfinna.ATKENN = 0

@@ -85,7 +85,7 @@ Partial Public Class Horfinna
       End With
     End Sub
 
-    Friend Overrides Sub ClearAM0020P1(pResetKeys As Boolean, pResetNonKeys As Boolean)
+    Friend Sub ClearAM0020P1(pResetKeys As Boolean, pResetNonKeys As Boolean)
       ' ATKENN is reset only when pResetKeys is False. A call with pResetKeys True leaves it as it
       ' is.
       If Not pResetKeys Then
@@ -208,7 +208,7 @@ Partial Public Class Horfinna
       End With
     End Sub
 
-    Friend Overrides Sub ClearAM0020P1(pResetKeys As Boolean, pResetNonKeys As Boolean)
+    Friend Sub ClearAM0020P1(pResetKeys As Boolean, pResetNonKeys As Boolean)
       ' Here ATHEIM and ATRANA are the fields reset only when pResetKeys is False.
       If Not pResetKeys Then
         If pResetNonKeys Then
@@ -326,7 +326,7 @@ Partial Public Class Horfinna
       End With
     End Sub
 
-    Friend Overrides Sub ClearAM0020P1(pResetKeys As Boolean, pResetNonKeys As Boolean)
+    Friend Sub ClearAM0020P1(pResetKeys As Boolean, pResetNonKeys As Boolean)
       ' Here only ATRANA depends on pResetKeys being False.
       If Not pResetKeys Then
         If pResetNonKeys Then
@@ -354,10 +354,10 @@ Partial Public Class Horfinna
   Partial Public Class AM0001L_f
     Inherits DBFile
 
-    Private buffer As Horfinna_AM0001L
+    Private buffer As Horfinna_AM0001Fyr
 
-    Public KeyAM0001P1 As Horfinna_AM0001L.AM0001P1.Key
-    Public KezAM0001P1 As Horfinna_AM0001L.AM0001P1.Key
+    Public KeyAM0001P1 As Horfinna_AM0001Fyr.AM0001P1.Key
+    Public KezAM0001P1 As Horfinna_AM0001Fyr.AM0001P1.Key
 
     ''' <summary>
     ''' Only the file name "AM0001L" is fixed here.
@@ -370,9 +370,9 @@ Partial Public Class Horfinna
     ''' KeyAM0001P1 and KezAM0001P1 stay Nothing until this runs, and each call replaces them.
     ''' </summary>
     Protected Overrides Function allocateBuffer() As AdgDataSet
-      buffer = New Horfinna_AM0001L()
-      KeyAM0001P1 = New Horfinna_AM0001L.AM0001P1.Key()
-      KezAM0001P1 = New Horfinna_AM0001L.AM0001P1.Key()
+      buffer = New Horfinna_AM0001Fyr()
+      KeyAM0001P1 = New Horfinna_AM0001Fyr.AM0001P1.Key()
+      KezAM0001P1 = New Horfinna_AM0001Fyr.AM0001P1.Key()
       Return buffer
     End Function
 
@@ -381,7 +381,7 @@ Partial Public Class Horfinna
     ''' lists do not line up with the other three classes.
     ''' </summary>
     Protected Overrides Sub populateBuffer(pRRN As String)
-      With buffer.lb
+      With buffer.lc
         .ATEINK = ATEINK
         .ATKENN = ATKENN
         .ATNAFN = ATNAFN
@@ -425,7 +425,7 @@ Partial Public Class Horfinna
     End Sub
 
     Protected Overrides Sub populateBufferWithFields(pRRN As String, pFieldNames As String())
-      With buffer.lb
+      With buffer.lc
         Dim idx = 0
         ' The body runs before the length test, so an empty pFieldNames cannot be passed. Entries
         ' are upper-cased in place.
@@ -433,7 +433,7 @@ Partial Public Class Horfinna
           pFieldNames(idx) = pFieldNames(idx).ToUpper
           idx += 1
         Loop While idx < pFieldNames.Length
-        ' Fields not named keep their previous value in buffer.lb.
+        ' Fields not named keep their previous value in buffer.lc.
         If Array.IndexOf(pFieldNames, "ATEINK") >= 0 Then .ATEINK = ATEINK
         If Array.IndexOf(pFieldNames, "ATKENN") >= 0 Then .ATKENN = ATKENN
         If Array.IndexOf(pFieldNames, "ATNAFN") >= 0 Then .ATNAFN = ATNAFN
@@ -477,10 +477,10 @@ Partial Public Class Horfinna
     End Sub
 
     ''' <summary>
-    ''' Loads all 39 screen fields from buffer.lb, in the same order as populateBuffer.
+    ''' Loads all 39 screen fields from buffer.lc, in the same order as populateBuffer.
     ''' </summary>
     Protected Overrides Sub populateFields()
-      With buffer.lb
+      With buffer.lc
         ATEINK = .ATEINK
         ATKENN = .ATKENN
         ATNAFN = .ATNAFN

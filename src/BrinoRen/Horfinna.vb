@@ -1,4 +1,4 @@
-Imports ASNA.VisualRPG.Runtime
+﻿Imports ASNA.VisualRPG.Runtime
 
 Namespace BrinoRen
 Partial Public Class Horfinna
@@ -23,6 +23,10 @@ Partial Public Class Horfinna
     ' Indicator
     '*************************************************************************
     <IndicatorType()> Protected Indicator2 As Char
+
+    ' fh is the indicator array the file calls and the InNN properties use: the same array as Indicators.
+    Protected fh() As Char
+    Private ATfinna, eofEof, PhoneEntry, NameEntry, AddressEntry, AnnFindst, SimiFindst, agz, ahc, ahe, ahf, ahg, ahh, ahi, ahj, ahk, ahl As Char
 
 #End Region
 
