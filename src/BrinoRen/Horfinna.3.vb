@@ -291,7 +291,7 @@ Partial Public Class Horfinna
 
     End Sub
 
-    Private Sub IOKENN_KeyDown_1(sender As Object, e As KeyEventArgs)
+    Private Sub IOKENN_KeyDown_1(sender As Object, e As KeyEventArgs) Handles IOKENN.KeyDown
         ' Typing in one search box clears and un-highlights the other two, so only one criterion
         ' is set when Enter is pressed.
         IOKENN.BackColor = Color.LemonChiffon
@@ -392,7 +392,7 @@ Partial Public Class Horfinna
 
     End Sub
 
-    Private Sub IONAFN_KeyDown_1(sender As Object, e As KeyEventArgs)
+    Private Sub IONAFN_KeyDown_1(sender As Object, e As KeyEventArgs) Handles IONAFN.KeyDown
         IOKENN.BackColor = Color.White
         IOKENN.Text = ""
         IONAFN.BackColor = Color.LemonChiffon
@@ -403,7 +403,7 @@ Partial Public Class Horfinna
                 ' The literal "ekkert" searches with an all-blank name, and Rodun runs only for a
                 ' typed name.
                 If HelperFunctions.CompareStrings(IONAFN.Text, "ekkert") = 0 Then
-                    NafnInn = "                               "
+                    NafnUt = "                               "
                 Else
                     ' Fixed at 31 characters, the width of xATNAFN.
                     NafnInn = FixedString.AdjustRightLength(IONAFN.Text.Trim(), 31)
@@ -423,7 +423,7 @@ Partial Public Class Horfinna
 
     End Sub
 
-    Private Sub IOHEIMA_KeyDown_1(sender As Object, e As KeyEventArgs)
+    Private Sub IOHEIMA_KeyDown_1(sender As Object, e As KeyEventArgs) Handles IOHEIMA.KeyDown
         IOKENN.BackColor = Color.White
         IOKENN.Text = ""
         IONAFN.BackColor = Color.White
@@ -450,7 +450,7 @@ Partial Public Class Horfinna
         End If
     End Sub
 
-    Private Sub IOKENN_LostFocus_1(sender As Object, e As EventArgs)
+    Private Sub IOKENN_LostFocus_1(sender As Object, e As EventArgs) Handles IOKENN.LostFocus
         Dim TestKennitala As String = " "
         '-----Skoðum hvort að bara séu tölustafir í kennitölusvæðinu .....
         wBokstafurIKennitolu = False

@@ -5,11 +5,11 @@ Namespace BrinoRen
 Partial Public Class Horfinna
     Inherits System.Windows.Forms.Form
 
-    Private Sub IONafn_LostFocus_1(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub IONafn_LostFocus_1(ByVal sender As Object, ByVal e As System.EventArgs) Handles IONAFN.LostFocus
         If HelperFunctions.CompareStrings(IONAFN.Text, " ") <> 0 Then
             ' An entry of "ekkert" blanks the name instead of searching on it.
             If HelperFunctions.CompareStrings(IONAFN.Text, "ekkert") = 0 Then
-                NafnInn = "                               "
+                NafnUt = "                               "
             Else
                 ' Trimmed, then cut or blank-padded to 31 characters.
                 NafnInn = FixedString.AdjustRightLength(IONAFN.Text.Trim(), 31)
@@ -24,7 +24,7 @@ Partial Public Class Horfinna
         End If
     End Sub
 
-    Private Sub IOHeima_LostFocus_1(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub IOHeima_LostFocus_1(ByVal sender As Object, ByVal e As System.EventArgs) Handles IOHEIMA.LostFocus
         ' Padded to 21 characters so the blank test compares against 21 blanks.
         Heimchk = FixedString.AdjustRightLength(IOHEIMA.Text, 21)
         If HelperFunctions.CompareStrings(Heimchk, "                     ") <> 0 Then
@@ -83,7 +83,7 @@ Partial Public Class Horfinna
     End Sub
 
 
-    Private Sub btnLeita_Click_1(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub btnLeita_Click_1(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnLeita.Click
 
         If HelperFunctions.CompareStrings(IOKENN.Text, " ") = 0 AndAlso HelperFunctions.CompareStrings(IONAFN.Text, " ") = 0 AndAlso HelperFunctions.CompareStrings(IOHEIMA.Text, " ") = 0 Then
             MessageBox.Show(Me, "Setja þarf inn kennitölu, nafn eða heimili", "Vantar í leitarsvæðin", MessageBoxButtons.OK)
@@ -182,7 +182,7 @@ Partial Public Class Horfinna
     ''' Highlights the column of the active search: PhoneEntry column 0, NameEntry column 2, AddressEntry column 3. Column
     ''' 1 is never changed.
     ''' </summary>
-    Private Sub dataGrid1_CellFormatting(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellFormattingEventArgs)
+    Private Sub dataGrid1_CellFormatting(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellFormattingEventArgs) Handles dataGrid1.CellFormatting
 
         If PhoneEntry = "1"c Then
             dataGrid1.Columns(0).DefaultCellStyle.BackColor = Color.LemonChiffon
@@ -201,11 +201,11 @@ Partial Public Class Horfinna
 
     End Sub
 
-    Private Sub btnBuid_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub btnBuid_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnBuid.Click
         Me.Close()
     End Sub
 
-    Private Sub dataGrid1_DoubleClick(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub dataGrid1_DoubleClick(ByVal sender As Object, ByVal e As System.EventArgs) Handles dataGrid1.DoubleClick
 
         ' wRRN1 holds the row's record number in MemFileH1, so the chain re-reads that row's
         ' fields before NaiAdila shows them.
@@ -222,19 +222,19 @@ Partial Public Class Horfinna
     End Sub
 
 
-    Private Sub IOKENN_MouseHover_1(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub IOKENN_MouseHover_1(ByVal sender As Object, ByVal e As System.EventArgs) Handles IOKENN.MouseHover
         MSG.Text = "Aðalleit eftir kennitölu, hægt að bæta póstnúmeri við leit !"
     End Sub
 
-    Private Sub IONAFN_MouseHover_1(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub IONAFN_MouseHover_1(ByVal sender As Object, ByVal e As System.EventArgs) Handles IONAFN.MouseHover
         MSG.Text = "Aðalleit eftir nafni og eftirnafni, hægt að bæta póstnúmeri við leit !"
     End Sub
 
-    Private Sub IOHEIMA_MouseHover_1(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub IOHEIMA_MouseHover_1(ByVal sender As Object, ByVal e As System.EventArgs) Handles IOHEIMA.MouseHover
         MSG.Text = "Aðalleit eftir heimili, hægt að bæta póstnúmeri við leit !"
     End Sub
 
-    Private Sub Form2_MouseHover(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub Form2_MouseHover(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.MouseHover
         MSG.Text = "Sláðu inn kennitölu eða leitaðu eftir nafni og tvísmelltu á þá línu sem þú vilt skoða !"
     End Sub
 
@@ -242,11 +242,11 @@ Partial Public Class Horfinna
         MSG.Text = "Bara er hægt að nota póstnúmer sem viðbótarleitarskilyrði !"
     End Sub
 
-    Private Sub dataGrid1_MouseHover(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub dataGrid1_MouseHover(ByVal sender As Object, ByVal e As System.EventArgs) Handles dataGrid1.MouseHover
         MSG.Text = "Allar færslur birtast hér sem finnast m.v. leitarskilyrðin!"
     End Sub
 
-    Private Sub dataGrid1_Scroll(ByVal sender As Object, ByVal e As System.Windows.Forms.ScrollEventArgs)
+    Private Sub dataGrid1_Scroll(ByVal sender As Object, ByVal e As System.Windows.Forms.ScrollEventArgs) Handles dataGrid1.Scroll
 
         wTeljaskroll = FixedDecimal.Truncate(wTeljaskroll + 1, 5, 0, False)
 

@@ -426,7 +426,7 @@ Partial Public Class Horfinna
     End Sub
 
 
-    Private Sub dataGrid2_MouseClick(sender As Object, e As MouseEventArgs)
+    Private Sub dataGrid2_MouseClick(sender As Object, e As MouseEventArgs) Handles dataGrid2.MouseClick
         groupBoxSimi.Visible = False
 
     End Sub

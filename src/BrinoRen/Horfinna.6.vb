@@ -25,11 +25,11 @@ Partial Public Class Horfinna
         cbogSimaTeg.SelectedIndex = AVRConvert.ToInt32(x)
     End Sub
 
-    Private Sub dataGrid2_CellFormatting(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellFormattingEventArgs)
+    Private Sub dataGrid2_CellFormatting(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellFormattingEventArgs) Handles dataGrid2.CellFormatting
 
     End Sub
 
-    Private Sub dataGrid2_CellMouseClick(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellMouseEventArgs)
+    Private Sub dataGrid2_CellMouseClick(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellMouseEventArgs) Handles dataGrid2.CellMouseClick
         ' Keeps the clicked row index, cut to 5 digits, before the panel is refilled.
         wlina = FixedDecimal.Truncate(AVRConvert.ToDecimal(dataGrid2.CurrentRow.Index), 5, 0, False)
         LoadSimaData()
@@ -62,7 +62,7 @@ Partial Public Class Horfinna
         ATSIBR = MemUnit.MemUnitsToDecimal(MemUnit.MergeRight(MemUnit.CharToMemUnitsSigned(wANNALL100), MemUnit.DecimalToMemUnitsSigned(ATSIBR, 6, 0)), 6, 0)
     End Sub
 
-    Private Sub toolStripMnuBreyta_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub toolStripMnuBreyta_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles toolStripMnuBreyta.Click
         ' A zero yRRN1 means there is no phone record to act on, so the panel is not opened.
         If yRRN1 = CDec(0) Then
             Dim WindowTarget As IWin32Window = Me
@@ -90,7 +90,7 @@ Partial Public Class Horfinna
         btnSimiEyda.Visible = False
     End Sub
 
-    Private Sub toolStripMnyEyda_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub toolStripMnyEyda_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles toolStripMnyEyda.Click
         If yRRN1 = CDec(0) Then
             Dim WindowTarget As IWin32Window = Me
             MessageBox.Show(WindowTarget, "Engar færslur til að eyða", _
@@ -113,7 +113,7 @@ Partial Public Class Horfinna
         btnSimiEyda.Visible = True
     End Sub
 
-    Private Sub toolStripMnuNy_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub toolStripMnuNy_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles toolStripMnuNy.Click
         groupBoxSimi.Text = "Stofna færslu í símaskrá"
         txtwNumer.Enabled = True
         txtwLysing.Enabled = True
@@ -134,7 +134,7 @@ Partial Public Class Horfinna
         txtwNumer.SelectAll()
     End Sub
 
-    Private Sub dataGrid2_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs)
+    Private Sub dataGrid2_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles dataGrid2.MouseDown
         mouseposX = CShort(e.X)
         mouseposY = CShort(e.Y)
         ' Hiding the panel on mouse down means a following cell click finds it hidden, and
@@ -163,7 +163,7 @@ Partial Public Class Horfinna
             ahc = If(If(ahc = "0"c, Convert.ToBoolean(Thread.GetData(Thread.GetNamedDataSlot("%eof"))), True), "1"c, "0"c)
         Loop
     End Sub
-    Private Sub btnChange_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub btnChange_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnChange.Click
         wSimanumer = CDec(0)
         ' An empty box is refused with a message. A single space is handled below by leaving
         ' silently.
@@ -241,7 +241,7 @@ Partial Public Class Horfinna
         End If
     End Sub
 
-    Private Sub btnSimiEyda_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub btnSimiEyda_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnSimiEyda.Click
         ' The record to delete is found by the number loaded into the panel, not by the box, which
         ' is disabled in delete mode.
         wSimanumer = MemUnit.MemUnitsToDecimal(MemUnit.MergeRight(MemUnit.CharToMemUnitsSigned(yATSIMI.Trim()), MemUnit.DecimalToMemUnitsSigned(wSimanumer, 15, 0)), 15, 0)
@@ -285,7 +285,7 @@ Partial Public Class Horfinna
         End If
     End Sub
 
-    Private Sub btnSimiAdd_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub btnSimiAdd_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnSimiAdd.Click
         wSimanumer = CDec(0)
         If HelperFunctions.CompareStrings(txtwNumer.Text, " ") = 0 OrElse HelperFunctions.CompareStrings(txtwNumer.Text, "") = 0 Then
             Dim WindowTarget As IWin32Window = Me
@@ -387,7 +387,7 @@ Partial Public Class Horfinna
             i = FixedDecimal.Truncate(i + 1D, 3, 0, False)
         Loop
     End Sub
-    Private Sub btnAddAnnall_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub btnAddAnnall_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnAddAnnall.Click
         If HelperFunctions.CompareStrings(txtAnnall.Text, "") = 0 Then
             Dim WindowTarget As IWin32Window = Me
             MessageBox.Show(WindowTarget, "Þú þarft að setja einhvern texta í færsluna", _
@@ -415,28 +415,28 @@ Partial Public Class Horfinna
         GetAnnall()
     End Sub
 
-    Private Sub dataGrid1_CellClick(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs)
+    Private Sub dataGrid1_CellClick(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles dataGrid1.CellClick
         ' The clicked column is stored globally for use elsewhere.
         Globals.xgblDalkur = FixedDecimal.Truncate(AVRConvert.ToDecimal(e.ColumnIndex), 5, 0, False)
     End Sub
 
-    Private Sub mnuAfritaNafn_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub mnuAfritaNafn_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuAfritaNafn.Click
         Clipboard.SetDataObject(xATNAFN.Trim())
     End Sub
 
-    Private Sub MnuAfritaLinu_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub MnuAfritaLinu_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MnuAfritaLinu.Click
         Clipboard.SetText(xATKENN & " " & xATNAFN.Trim() & "  " & xATHEIM.Trim())
     End Sub
 
-    Private Sub MnuAfritaKtolu_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub MnuAfritaKtolu_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MnuAfritaKtolu.Click
         Clipboard.SetText(xATKENN.Trim())
     End Sub
 
-    Private Sub mnuAfritaKtoluNafn_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub mnuAfritaKtoluNafn_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuAfritaKtoluNafn.Click
         Clipboard.SetText(xATKENN & " " & xATNAFN.Trim())
     End Sub
 
-    Private Sub dataGrid1_MouseClick(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs)
+    Private Sub dataGrid1_MouseClick(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles dataGrid1.MouseClick
 
         ' Reads the relative record number from the hidden wRRN1 cell and positions MemFileH1 on
         ' that row.
@@ -459,7 +459,7 @@ Partial Public Class Horfinna
         timer1.Enabled = True
     End Sub
 
-    Private Sub timer1_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub timer1_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles timer1.Tick
         ' The first tick closes the form; no further ticks follow.
         Me.Close()
     End Sub

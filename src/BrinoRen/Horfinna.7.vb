@@ -91,7 +91,7 @@ Partial Public Class Horfinna
     ''' column and header is gray. Centering depends on the exact header text, so renaming the
     ''' "Stofnað" or "Klukkan" headers loses their centering.
     ''' </summary>
-    Private Sub dataGridLoggH_CellFormatting_1(sender As Object, e As DataGridViewCellFormattingEventArgs)
+    Private Sub dataGridLoggH_CellFormatting_1(sender As Object, e As DataGridViewCellFormattingEventArgs) Handles dataGridLoggH.CellFormatting
         dataGridLoggH.Columns(e.ColumnIndex).DefaultCellStyle.ForeColor = Color.Gray
         dataGridLoggH.Columns(e.ColumnIndex).HeaderCell.Style.ForeColor = Color.Gray
         If HelperFunctions.CompareStrings(dataGridLoggH.Columns(e.ColumnIndex).HeaderText.ToString(), "Stofnað") = 0 Then
