@@ -34,6 +34,7 @@ Partial Public Class Horfinna
         FDAGS = New FDAGS_DS() : UDAGS = New UDAGS_DS() : FRA = New FRA_DS() : TIL = New TIL_DS()
         BakColorGrar = New DataGridViewCellStyle() : BakcolorHvitur = New DataGridViewCellStyle() : BakcolorBlar = New DataGridViewCellStyle()
         NAARR = New String(30) {}
+        TESTKTAL = " " : wKennChar = Space(10) : wFj_KennChar = Space(10) : wDags6 = Space(6) : xAMTEXT = Space(50) : xALTEXT = Space(30)
         BakColorGrar.BackColor = Color.LightGray
         BakcolorHvitur.BackColor = Color.White
         BakcolorBlar.BackColor = Color.LightBlue
@@ -153,7 +154,7 @@ Partial Public Class Horfinna
         '  Hér þarf að fara að byrja að skrifa fyrstu 50 færslurnar í Subfæl;
 
 
-        If eofEof = "1" Then
+        If eofEof = "1" AndAlso DataGrid1RRN = 0 Then
 
             ' Me.Close() does not leave this method. The code below still runs, but the loop is
             ' skipped because eofEof is "1".

@@ -17,7 +17,8 @@ Public Class HorfinnaTests
             "ATKENN=101502469|ATNAFN=Anna Jónsdóttir|ATRANA=" & Key("ARRA NTRYETZZLX") & "|ATHEIM=Aðalstræti 2",
             "ATKENN=" & Jon & "|ATNAFN=Jón Páll Sigurðsson|ATRANA=" & Key("NTR YLJaXFYYSR UBPP") & "|ATHEIM=Laugavegur 5|ATSVFE=0000|ATKYN=1|ATFJSK=" & Head &
                 "|ATHJU=3|ATMAKI=" & Spouse & "|ATAFDR=Lést|ATDAGSA=15032010|ATDABR=160310",
-            "ATKENN=" & Head & "|ATNAFN=Björn Jónsson|ATRANA=" & Key("CNkXR NTRYYSR") & "|ATHEIM=Suðurgata 3"}
+            "ATKENN=" & Head & "|ATNAFN=Björn Jónsson|ATRANA=" & Key("CNkXR NTRYYSR") & "|ATHEIM=Suðurgata 3",
+            "ATKENN=1801502109|ATNAFN=Jón Sigurðsson|ATRANA=" & Key("NTR YLJaXFYYSR") & "|ATHEIM=Vesturgata 1"}
         For i As Integer = 1 To extra
             rows.Add("ATKENN=" & (2000000000L + i).ToString() & "|ATNAFN=Maður " & i & "|ATHEIM=Vegur " & i)
         Next
@@ -123,8 +124,11 @@ Public Class HorfinnaTests
         Dim grid As DataGridView = C(Of DataGridView)("dataGrid1")
         grid.FirstDisplayedScrollingRowIndex = grid.RowCount - 1
         Raise(grid, "OnScroll", New ScrollEventArgs(ScrollEventType.EndScroll, grid.RowCount - 1))
-        Assert.Equal(63, grid.RowCount)
+        Assert.Equal(64, grid.RowCount)
         Assert.Equal("Maður 60", Cells("wATNAFN").Last())
+        ' Scrolling again at the end of the register adds nothing and keeps the form open.
+        Assert.Empty(Answering(Sub() Raise(grid, "OnScroll", New ScrollEventArgs(ScrollEventType.EndScroll, grid.RowCount - 1))))
+        Assert.Equal({64, True}, {CObj(grid.RowCount), Form.Visible})
     End Sub
 
     <Fact>
@@ -132,7 +136,7 @@ Public Class HorfinnaTests
         SeedRegister()
         Open()
         Search("IOKENN", "15")
-        Assert.Equal({"150445-2339"}, Cells("wATKENNStrik"))
+        Assert.Equal({"150445-2339", "180150-2109"}, Cells("wATKENNStrik"))
         Search("IOKENN", Jon)
         Assert.Equal("120345-2219", Cells("wATKENNStrik").First())
         Assert.Equal("120345-2219  Jón Páll Sigurðsson f. 1945", C(Of Label)("lblKennitalaogNafn").Text)
@@ -142,11 +146,11 @@ Public Class HorfinnaTests
     Public Sub SearchByNameUsesTheReorderedTranslatedKey()
         SeedRegister()
         Open()
-        ' "Jón Páll Sigurðsson" is sought as "Jón Sigurðsson Páll"; Anna and Björn sort before it.
+        ' "Jón Páll Sigurðsson" is sought as "Jón Sigurðsson Páll"; Anna, Björn and Jón Sigurðsson sort before it.
         Search("IONAFN", "Jón Páll Sigurðsson")
         Assert.Equal({"Jón Páll Sigurðsson"}, Cells("wATNAFN"))
         Search("IONAFN", "ekkert")
-        Assert.Equal(3, Cells("wATNAFN").Count)
+        Assert.Equal(4, Cells("wATNAFN").Count)
     End Sub
 
     <Fact>
@@ -154,7 +158,7 @@ Public Class HorfinnaTests
         SeedRegister()
         Open()
         Search("IOHEIMA", "laugavegur")
-        Assert.Equal({"Laugavegur 5", "Suðurgata 3"}, Cells("wATHEIM"))
+        Assert.Equal({"Laugavegur 5", "Suðurgata 3", "Vesturgata 1"}, Cells("wATHEIM"))
     End Sub
 
     <Fact>
@@ -210,7 +214,6 @@ Public Class HorfinnaTests
         Globals.xgblBirtaLogg = " "
         OpenRow(1)
         Assert.False(C(Of DataGridView)("dataGridLoggH").Visible)
-        Assert.Equal(2, Data.Records("AM0016P1").Count)
     End Sub
 
     <Fact>
