@@ -17,8 +17,8 @@ Partial Public Class Horfinna
     End Sub
 
     Public Sub New()
-        IndicatorLR = "0"c
-        IndicatorRT = "0"c
+        Indicator1 = "0"c
+        Indicator2 = "0"c
         ' New Char(99) makes 100 slots, indexes 0 to 99, matching the loop bound. All of them
         ' start as "0"c.
         Indicators = New Char(99) {}
@@ -27,8 +27,14 @@ Partial Public Class Horfinna
             Indicators(i) = "0"c
             i += 1
         Loop While i < 100
+        fh = Indicators
         InitializeFiles()
         InitializeComponent()
+        MemFileH1 = New MemFileH1_f(Me) : MemFileH2 = New MemFileH2_f(Me) : MemFileH3 = New MemFileH3_f(Me) : MemFileLoggH = New MemFileLoggH_f(Me)
+        FDAGS = New FDAGS_DS() : UDAGS = New UDAGS_DS() : FRA = New FRA_DS() : TIL = New TIL_DS()
+        BakColorGrar = New DataGridViewCellStyle() : BakcolorHvitur = New DataGridViewCellStyle() : BakcolorBlar = New DataGridViewCellStyle()
+        NAARR = New String(30) {}
+        TESTKTAL = " " : wKennChar = Space(10) : wFj_KennChar = Space(10) : wDags6 = Space(6) : xAMTEXT = Space(50) : xALTEXT = Space(30)
         BakColorGrar.BackColor = Color.LightGray
         BakcolorHvitur.BackColor = Color.White
         BakcolorBlar.BackColor = Color.LightBlue
@@ -148,7 +154,7 @@ Partial Public Class Horfinna
         '  Hér þarf að fara að byrja að skrifa fyrstu 50 færslurnar í Subfæl;
 
 
-        If eofEof = "1" Then
+        If eofEof = "1" AndAlso DataGrid1RRN = 0 Then
 
             ' Me.Close() does not leave this method. The code below still runs, but the loop is
             ' skipped because eofEof is "1".
@@ -286,7 +292,7 @@ Partial Public Class Horfinna
 
     End Sub
 
-    Private Sub IOKENN_KeyDown_1(sender As Object, e As KeyEventArgs)
+    Private Sub IOKENN_KeyDown_1(sender As Object, e As KeyEventArgs) Handles IOKENN.KeyDown
         ' Typing in one search box clears and un-highlights the other two, so only one criterion
         ' is set when Enter is pressed.
         IOKENN.BackColor = Color.LemonChiffon
@@ -387,7 +393,7 @@ Partial Public Class Horfinna
 
     End Sub
 
-    Private Sub IONAFN_KeyDown_1(sender As Object, e As KeyEventArgs)
+    Private Sub IONAFN_KeyDown_1(sender As Object, e As KeyEventArgs) Handles IONAFN.KeyDown
         IOKENN.BackColor = Color.White
         IOKENN.Text = ""
         IONAFN.BackColor = Color.LemonChiffon
@@ -398,7 +404,7 @@ Partial Public Class Horfinna
                 ' The literal "ekkert" searches with an all-blank name, and Rodun runs only for a
                 ' typed name.
                 If HelperFunctions.CompareStrings(IONAFN.Text, "ekkert") = 0 Then
-                    NafnInn = "                               "
+                    NafnUt = "                               "
                 Else
                     ' Fixed at 31 characters, the width of xATNAFN.
                     NafnInn = FixedString.AdjustRightLength(IONAFN.Text.Trim(), 31)
@@ -418,7 +424,7 @@ Partial Public Class Horfinna
 
     End Sub
 
-    Private Sub IOHEIMA_KeyDown_1(sender As Object, e As KeyEventArgs)
+    Private Sub IOHEIMA_KeyDown_1(sender As Object, e As KeyEventArgs) Handles IOHEIMA.KeyDown
         IOKENN.BackColor = Color.White
         IOKENN.Text = ""
         IONAFN.BackColor = Color.White
@@ -445,7 +451,7 @@ Partial Public Class Horfinna
         End If
     End Sub
 
-    Private Sub IOKENN_LostFocus_1(sender As Object, e As EventArgs)
+    Private Sub IOKENN_LostFocus_1(sender As Object, e As EventArgs) Handles IOKENN.LostFocus
         Dim TestKennitala As String = " "
         '-----Skoðum hvort að bara séu tölustafir í kennitölusvæðinu .....
         wBokstafurIKennitolu = False

@@ -5,11 +5,11 @@ Namespace BrinoRen
 Partial Public Class Horfinna
     Inherits System.Windows.Forms.Form
 
-    Private Sub IONafn_LostFocus_1(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub IONafn_LostFocus_1(ByVal sender As Object, ByVal e As System.EventArgs) Handles IONAFN.LostFocus
         If HelperFunctions.CompareStrings(IONAFN.Text, " ") <> 0 Then
             ' An entry of "ekkert" blanks the name instead of searching on it.
             If HelperFunctions.CompareStrings(IONAFN.Text, "ekkert") = 0 Then
-                NafnInn = "                               "
+                NafnUt = "                               "
             Else
                 ' Trimmed, then cut or blank-padded to 31 characters.
                 NafnInn = FixedString.AdjustRightLength(IONAFN.Text.Trim(), 31)
@@ -18,22 +18,22 @@ Partial Public Class Horfinna
             ' Each field makes its own search active by setting its flag to "1" and the other two
             ' to "0"; the flags choose the file in Fletta and the highlighted column in
             ' dataGrid1_CellFormatting.
-            agy = "0"c
-            aha = "1"c
-            ahb = "0"c
+            PhoneEntry = "0"c
+            NameEntry = "1"c
+            AddressEntry = "0"c
         End If
     End Sub
 
-    Private Sub IOHeima_LostFocus_1(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub IOHeima_LostFocus_1(ByVal sender As Object, ByVal e As System.EventArgs) Handles IOHEIMA.LostFocus
         ' Padded to 21 characters so the blank test compares against 21 blanks.
         Heimchk = FixedString.AdjustRightLength(IOHEIMA.Text, 21)
         If HelperFunctions.CompareStrings(Heimchk, "                     ") <> 0 Then
             If HelperFunctions.CompareStrings(Heimchk, "ekkert") = 0 Then
                 Heimchk = "                     "
             End If
-            agy = "0"c
-            aha = "0"c
-            ahb = "1"c
+            PhoneEntry = "0"c
+            NameEntry = "0"c
+            AddressEntry = "1"c
         End If
     End Sub
 
@@ -49,29 +49,29 @@ Partial Public Class Horfinna
 
         ' Only the first flag that is "1" is used. The Seek positions the chosen file before
         ' MemFileH1 is cleared and refilled.
-        If agy = "1"c Then
+        If PhoneEntry = "1"c Then
 
-            AM0020P.KeyAM0020P1.ATKENN = Kennchk
-            AM0020P.KeyAM0020P1.KeyPartCount = 1
-            AM0020P.Seek("*FILE", AM0020P.KeyAM0020P1, 47)
+            CType(AM0020P, AM0020P_f).KeyAM0020P1.ATKENN = Kennchk
+            CType(AM0020P, AM0020P_f).KeyAM0020P1.KeyPartCount = 1
+            AM0020P.Seek("*FILE", CType(AM0020P, AM0020P_f).KeyAM0020P1, 47)
 
-        ElseIf aha = "1"c Then
+        ElseIf NameEntry = "1"c Then
 
             ' "00000" is laid over the right end of NafnUt before it becomes the ATRANA key.
             NafnUt = MemUnit.MergeRight("00000", NafnUt)
-            AM0024L.KeyAM0020P1.ATRANA = NafnUt
-            AM0024L.KeyAM0020P1.KeyPartCount = 1
-            AM0024L.Seek("*FILE", AM0024L.KeyAM0020P1, 47)
+            CType(AM0024L, AM0024L_f).KeyAM0020P1.ATRANA = NafnUt
+            CType(AM0024L, AM0024L_f).KeyAM0020P1.KeyPartCount = 1
+            AM0024L.Seek("*FILE", CType(AM0024L, AM0024L_f).KeyAM0020P1, 47)
 
-        ElseIf ahb = "1"c Then
+        ElseIf AddressEntry = "1"c Then
             ' Only the first character is upper-cased: Teng takes the first letter of the
             ' upper-cased address, which is laid back over position one of Heimchk, so
             ' "laugavegur" becomes "Laugavegur" in the key.
             Teng = MemUnit.MergeLeft(Heimchk.ToUpper(), Teng)
             Heimchk = MemUnit.MergeLeft(Teng, Heimchk)
-            AM0023L.KeyAM0020P1.ATHEIM = Heimchk
-            AM0023L.KeyAM0020P1.KeyPartCount = 1
-            AM0023L.Seek("*FILE", AM0023L.KeyAM0020P1, 47)
+            CType(AM0023L, AM0023L_f).KeyAM0020P1.ATHEIM = Heimchk
+            CType(AM0023L, AM0023L_f).KeyAM0020P1.KeyPartCount = 1
+            AM0023L.Seek("*FILE", CType(AM0023L, AM0023L_f).KeyAM0020P1, 47)
 
 
         End If
@@ -83,7 +83,7 @@ Partial Public Class Horfinna
     End Sub
 
 
-    Private Sub btnLeita_Click_1(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub btnLeita_Click_1(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnLeita.Click
 
         If HelperFunctions.CompareStrings(IOKENN.Text, " ") = 0 AndAlso HelperFunctions.CompareStrings(IONAFN.Text, " ") = 0 AndAlso HelperFunctions.CompareStrings(IOHEIMA.Text, " ") = 0 Then
             MessageBox.Show(Me, "Setja þarf inn kennitölu, nafn eða heimili", "Vantar í leitarsvæðin", MessageBoxButtons.OK)
@@ -179,20 +179,20 @@ Partial Public Class Horfinna
     End Sub
 
     ''' <summary>
-    ''' Highlights the column of the active search: agy column 0, aha column 2, ahb column 3. Column
+    ''' Highlights the column of the active search: PhoneEntry column 0, NameEntry column 2, AddressEntry column 3. Column
     ''' 1 is never changed.
     ''' </summary>
-    Private Sub dataGrid1_CellFormatting(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellFormattingEventArgs)
+    Private Sub dataGrid1_CellFormatting(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellFormattingEventArgs) Handles dataGrid1.CellFormatting
 
-        If agy = "1"c Then
+        If PhoneEntry = "1"c Then
             dataGrid1.Columns(0).DefaultCellStyle.BackColor = Color.LemonChiffon
             dataGrid1.Columns(2).DefaultCellStyle.BackColor = Color.White
             dataGrid1.Columns(3).DefaultCellStyle.BackColor = Color.White
-        ElseIf aha = "1"c Then
+        ElseIf NameEntry = "1"c Then
             dataGrid1.Columns(0).DefaultCellStyle.BackColor = Color.White
             dataGrid1.Columns(2).DefaultCellStyle.BackColor = Color.LemonChiffon
             dataGrid1.Columns(3).DefaultCellStyle.BackColor = Color.White
-        ElseIf ahb = "1"c Then
+        ElseIf AddressEntry = "1"c Then
             dataGrid1.Columns(0).DefaultCellStyle.BackColor = Color.White
             dataGrid1.Columns(2).DefaultCellStyle.BackColor = Color.White
             dataGrid1.Columns(3).DefaultCellStyle.BackColor = Color.LemonChiffon
@@ -201,11 +201,11 @@ Partial Public Class Horfinna
 
     End Sub
 
-    Private Sub btnBuid_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub btnBuid_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnBuid.Click
         Me.Close()
     End Sub
 
-    Private Sub dataGrid1_DoubleClick(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub dataGrid1_DoubleClick(ByVal sender As Object, ByVal e As System.EventArgs) Handles dataGrid1.DoubleClick
 
         ' wRRN1 holds the row's record number in MemFileH1, so the chain re-reads that row's
         ' fields before NaiAdila shows them.
@@ -222,19 +222,19 @@ Partial Public Class Horfinna
     End Sub
 
 
-    Private Sub IOKENN_MouseHover_1(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub IOKENN_MouseHover_1(ByVal sender As Object, ByVal e As System.EventArgs) Handles IOKENN.MouseHover
         MSG.Text = "Aðalleit eftir kennitölu, hægt að bæta póstnúmeri við leit !"
     End Sub
 
-    Private Sub IONAFN_MouseHover_1(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub IONAFN_MouseHover_1(ByVal sender As Object, ByVal e As System.EventArgs) Handles IONAFN.MouseHover
         MSG.Text = "Aðalleit eftir nafni og eftirnafni, hægt að bæta póstnúmeri við leit !"
     End Sub
 
-    Private Sub IOHEIMA_MouseHover_1(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub IOHEIMA_MouseHover_1(ByVal sender As Object, ByVal e As System.EventArgs) Handles IOHEIMA.MouseHover
         MSG.Text = "Aðalleit eftir heimili, hægt að bæta póstnúmeri við leit !"
     End Sub
 
-    Private Sub Form2_MouseHover(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub Form2_MouseHover(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.MouseHover
         MSG.Text = "Sláðu inn kennitölu eða leitaðu eftir nafni og tvísmelltu á þá línu sem þú vilt skoða !"
     End Sub
 
@@ -242,11 +242,11 @@ Partial Public Class Horfinna
         MSG.Text = "Bara er hægt að nota póstnúmer sem viðbótarleitarskilyrði !"
     End Sub
 
-    Private Sub dataGrid1_MouseHover(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub dataGrid1_MouseHover(ByVal sender As Object, ByVal e As System.EventArgs) Handles dataGrid1.MouseHover
         MSG.Text = "Allar færslur birtast hér sem finnast m.v. leitarskilyrðin!"
     End Sub
 
-    Private Sub dataGrid1_Scroll(ByVal sender As Object, ByVal e As System.Windows.Forms.ScrollEventArgs)
+    Private Sub dataGrid1_Scroll(ByVal sender As Object, ByVal e As System.Windows.Forms.ScrollEventArgs) Handles dataGrid1.Scroll
 
         wTeljaskroll = FixedDecimal.Truncate(wTeljaskroll + 1, 5, 0, False)
 
@@ -274,16 +274,16 @@ Partial Public Class Horfinna
         MemFileH3.DataSet.Clear()
 
 
-        AM0008P.KeyAM0008P1.AMKENN = Globals.xgblKennitala
-        AM0008P.KeyAM0008P1.KeyPartCount = 1
-        AM0008P.Seek("*FILE", AM0008P.KeyAM0008P1, 47)
+        CType(AM0008P, AM0008P_f).KeyAM0008P1.AMKENN = Globals.xgblKennitala
+        CType(AM0008P, AM0008P_f).KeyAM0008P1.KeyPartCount = 1
+        AM0008P.Seek("*FILE", CType(AM0008P, AM0008P_f).KeyAM0008P1, 47)
 
         ahe = "0"c
 
-        AM0008P.KeyAM0008P1.AMKENN = Globals.xgblKennitala
-        AM0008P.KeyAM0008P1.KeyPartCount = 1
+        CType(AM0008P, AM0008P_f).KeyAM0008P1.AMKENN = Globals.xgblKennitala
+        CType(AM0008P, AM0008P_f).KeyAM0008P1.KeyPartCount = 1
 
-        AM0008P.ReadEqualKey("*FILE", AM0008P.KeyAM0008P1, False, False)
+        AM0008P.ReadEqualKey("*FILE", CType(AM0008P, AM0008P_f).KeyAM0008P1, False, False)
         ' The flag is reset to "0" just before, so only the %eof of this read decides whether the
         ' loop stops.
         ahe = If(ahe = "0"c AndAlso Not Convert.ToBoolean(Thread.GetData(Thread.GetNamedDataSlot("%eof"))), "0"c, "1"c)
@@ -305,9 +305,9 @@ Partial Public Class Horfinna
 
             ahe = "0"c
 
-            AM0008P.KeyAM0008P1.AMKENN = Globals.xgblKennitala
-            AM0008P.KeyAM0008P1.KeyPartCount = 1
-            AM0008P.ReadEqualKey("*FILE", AM0008P.KeyAM0008P1, False, False)
+            CType(AM0008P, AM0008P_f).KeyAM0008P1.AMKENN = Globals.xgblKennitala
+            CType(AM0008P, AM0008P_f).KeyAM0008P1.KeyPartCount = 1
+            AM0008P.ReadEqualKey("*FILE", CType(AM0008P, AM0008P_f).KeyAM0008P1, False, False)
             ahe = If(ahe = "0"c AndAlso Not Convert.ToBoolean(Thread.GetData(Thread.GetNamedDataSlot("%eof"))), "0"c, "1"c)
 
         End While
@@ -329,26 +329,26 @@ Partial Public Class Horfinna
 
         treeFjolsk.Nodes.Clear()
 
-        AM0001L.KeyAM0001P1.ATFJSK = Globals.xgblFjolsk
-        AM0001L.KeyAM0001P1.KeyPartCount = 1
-        AM0001L.Seek("AM0001P1", AM0001L.KeyAM0001P1, 47)
+        CType(AM0001L, AM0001L_f).KeyAM0001P1.ATFJSK = Globals.xgblFjolsk
+        CType(AM0001L, AM0001L_f).KeyAM0001P1.KeyPartCount = 1
+        AM0001L.Seek("AM0001P1", CType(AM0001L, AM0001L_f).KeyAM0001P1, 47)
 
 
         agz = "0"c
 
-        AM0001L.KeyAM0001P1.ATFJSK = Globals.xgblFjolsk
-        AM0001L.KeyAM0001P1.KeyPartCount = 1
+        CType(AM0001L, AM0001L_f).KeyAM0001P1.ATFJSK = Globals.xgblFjolsk
+        CType(AM0001L, AM0001L_f).KeyAM0001P1.KeyPartCount = 1
 
-        AM0001L.ReadEqualKey("AM0001P1", AM0001L.KeyAM0001P1, False, False)
+        AM0001L.ReadEqualKey("AM0001P1", CType(AM0001L, AM0001L_f).KeyAM0001P1, False, False)
         agz = If(agz = "0"c AndAlso Not Convert.ToBoolean(Thread.GetData(Thread.GetNamedDataSlot("%eof"))), "0"c, "1"c)
 
 
         If agz = "1"c Then
 
             ahf = "0"c
-            AM0020P.KeyAM0020P1.ATKENN = Globals.xgblFjolsk
-            AM0020P.KeyAM0020P1.KeyPartCount = 1
-            AM0020P.ChainKey("*FILE", AM0020P.KeyAM0020P1, False)
+            CType(AM0020P, AM0020P_f).KeyAM0020P1.ATKENN = Globals.xgblFjolsk
+            CType(AM0020P, AM0020P_f).KeyAM0020P1.KeyPartCount = 1
+            AM0020P.ChainKey("*FILE", CType(AM0020P, AM0020P_f).KeyAM0020P1, False)
             ahf = If(ahf = "0"c AndAlso Not Convert.ToBoolean(Thread.GetData(Thread.GetNamedDataSlot("%notfound"))), "0"c, "1"c)
 
             If ahf = "0"c Then
@@ -380,9 +380,9 @@ Partial Public Class Horfinna
                 treeFjolsk.Nodes(CInt(node)).ForeColor = Color.MidnightBlue
 
                 ahg = "0"c
-                AM0005P.KeyAM0005P1.APPONR = ATPONR
-                AM0005P.KeyAM0005P1.KeyPartCount = 1
-                AM0005P.ChainKey("*FILE", AM0005P.KeyAM0005P1, False)
+                CType(AM0005P, AM0005P_f).KeyAM0005P1.APPONR = ATPONR
+                CType(AM0005P, AM0005P_f).KeyAM0005P1.KeyPartCount = 1
+                AM0005P.ChainKey("*FILE", CType(AM0005P, AM0005P_f).KeyAM0005P1, False)
                 ahg = If(ahg = "0"c AndAlso Not Convert.ToBoolean(Thread.GetData(Thread.GetNamedDataSlot("%notfound"))), "0"c, "1"c)
                 If ahg = "0"c Then
                     treeFjolsk.Nodes(CInt(node)).Nodes.Add(ATHEIM.Trim() & " " & FixedDecimal.ConvertToString(ATPONR, 3, 0, False) & " - " & APPOST)
@@ -423,9 +423,9 @@ Partial Public Class Horfinna
 
 
                 agz = "0"c
-                AM0001L.KeyAM0001P1.ATFJSK = Globals.xgblFjolsk
-                AM0001L.KeyAM0001P1.KeyPartCount = 1
-                AM0001L.ReadEqualKey("AM0001P1", AM0001L.KeyAM0001P1, False, False)
+                CType(AM0001L, AM0001L_f).KeyAM0001P1.ATFJSK = Globals.xgblFjolsk
+                CType(AM0001L, AM0001L_f).KeyAM0001P1.KeyPartCount = 1
+                AM0001L.ReadEqualKey("AM0001P1", CType(AM0001L, AM0001L_f).KeyAM0001P1, False, False)
                 agz = If(agz = "0"c AndAlso Not Convert.ToBoolean(Thread.GetData(Thread.GetNamedDataSlot("%eof"))), "0"c, "1"c)
 
             End While
@@ -448,14 +448,14 @@ Partial Public Class Horfinna
 
         wStartNode = 2
 
-        AM0001Fyr.KeyAM0001P1.ATFJSK = Globals.xgblFjolskLeit
-        AM0001Fyr.KeyAM0001P1.KeyPartCount = 1
-        AM0001Fyr.Seek("*FILE", AM0001Fyr.KeyAM0001P1, 47)
+        CType(AM0001Fyr, AM0001Fyr_f).KeyAM0001P1.ATFJSK = Globals.xgblFjolskLeit
+        CType(AM0001Fyr, AM0001Fyr_f).KeyAM0001P1.KeyPartCount = 1
+        AM0001Fyr.Seek("*FILE", CType(AM0001Fyr, AM0001Fyr_f).KeyAM0001P1, 47)
 
         ahh = "0"c
-        AM0001Fyr.KeyAM0001P1.ATFJSK = Globals.xgblFjolskLeit
-        AM0001Fyr.KeyAM0001P1.KeyPartCount = 1
-        AM0001Fyr.ReadEqualKey("*FILE", AM0001Fyr.KeyAM0001P1, False, False)
+        CType(AM0001Fyr, AM0001Fyr_f).KeyAM0001P1.ATFJSK = Globals.xgblFjolskLeit
+        CType(AM0001Fyr, AM0001Fyr_f).KeyAM0001P1.KeyPartCount = 1
+        AM0001Fyr.ReadEqualKey("*FILE", CType(AM0001Fyr, AM0001Fyr_f).KeyAM0001P1, False, False)
         ahh = If(ahh = "0"c AndAlso Not Convert.ToBoolean(Thread.GetData(Thread.GetNamedDataSlot("%eof"))), "0"c, "1"c)
 
         wKomidFyrstaFyrirtaeki = False
@@ -468,9 +468,9 @@ Partial Public Class Horfinna
             If HelperFunctions.CompareStrings(F_ATEINK, "E") = 0 Then
 
                 ahh = "0"c
-                AM0001Fyr.KeyAM0001P1.ATFJSK = Globals.xgblFjolskLeit
-                AM0001Fyr.KeyAM0001P1.KeyPartCount = 1
-                AM0001Fyr.ReadEqualKey("*FILE", AM0001Fyr.KeyAM0001P1, False, False)
+                CType(AM0001Fyr, AM0001Fyr_f).KeyAM0001P1.ATFJSK = Globals.xgblFjolskLeit
+                CType(AM0001Fyr, AM0001Fyr_f).KeyAM0001P1.KeyPartCount = 1
+                AM0001Fyr.ReadEqualKey("*FILE", CType(AM0001Fyr, AM0001Fyr_f).KeyAM0001P1, False, False)
                 ahh = If(ahh = "0"c AndAlso Not Convert.ToBoolean(Thread.GetData(Thread.GetNamedDataSlot("%eof"))), "0"c, "1"c)
 
             Else
@@ -508,9 +508,9 @@ Partial Public Class Horfinna
                 treeFjolsk.Nodes(CInt(node)).Nodes(4).Nodes(CInt(i)).ForeColor = Color.MidnightBlue
 
                 ahg = "0"c
-                AM0005P.KeyAM0005P1.APPONR = F_ATPONR
-                AM0005P.KeyAM0005P1.KeyPartCount = 1
-                AM0005P.ChainKey("*FILE", AM0005P.KeyAM0005P1, False)
+                CType(AM0005P, AM0005P_f).KeyAM0005P1.APPONR = F_ATPONR
+                CType(AM0005P, AM0005P_f).KeyAM0005P1.KeyPartCount = 1
+                AM0005P.ChainKey("*FILE", CType(AM0005P, AM0005P_f).KeyAM0005P1, False)
                 ahg = If(ahg = "0"c AndAlso Not Convert.ToBoolean(Thread.GetData(Thread.GetNamedDataSlot("%notfound"))), "0"c, "1"c)
 
                 If ahg = "0"c Then
@@ -524,9 +524,9 @@ Partial Public Class Horfinna
                 i = FixedDecimal.Truncate(i + 1, 3, 0, False)
 
                 ahh = "0"c
-                AM0001Fyr.KeyAM0001P1.ATFJSK = Globals.xgblFjolskLeit
-                AM0001Fyr.KeyAM0001P1.KeyPartCount = 1
-                AM0001Fyr.ReadEqualKey("*FILE", AM0001Fyr.KeyAM0001P1, False, False)
+                CType(AM0001Fyr, AM0001Fyr_f).KeyAM0001P1.ATFJSK = Globals.xgblFjolskLeit
+                CType(AM0001Fyr, AM0001Fyr_f).KeyAM0001P1.KeyPartCount = 1
+                AM0001Fyr.ReadEqualKey("*FILE", CType(AM0001Fyr, AM0001Fyr_f).KeyAM0001P1, False, False)
                 ahh = If(ahh = "0"c AndAlso Not Convert.ToBoolean(Thread.GetData(Thread.GetNamedDataSlot("%eof"))), "0"c, "1"c)
 
             End If

@@ -33,6 +33,21 @@ Partial Public Class Talnefen
         AM0065P.Close()
     End Sub
 
+    Private Sub btnHorfinna_Click(sender As Object, e As EventArgs) Handles btnHorfinna.Click
+        Dim Horfinna1 As Horfinna = New Horfinna
+        Call Horfinna1.ShowDialog()
+    End Sub
+
+    Private Sub btnPostnumer_Click(sender As Object, e As EventArgs) Handles btnPostnumer.Click
+        Dim Postnumer1 As Postnumer = New Postnumer
+        Call Postnumer1.ShowDialog()
+    End Sub
+
+    Private Sub btnSveitarfelag_Click(sender As Object, e As EventArgs) Handles btnSveitarfelag.Click
+        Dim Sveitarfelag1 As Sveitarfelag = New Sveitarfelag
+        Call Sveitarfelag1.ShowDialog()
+    End Sub
+
     Private Class AM0065P_f
         Inherits DBFile
         Private buffer As a.Talnefen_AM0065P

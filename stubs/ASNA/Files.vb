@@ -94,6 +94,7 @@ Namespace ASNA.VisualRPG.Runtime
 
         Private ReadOnly path As String
         Private folder As String
+        Private db As Database
         Private mode As AccessMode
         Private keyFields As String()
         Private current As DataRow
@@ -112,6 +113,7 @@ Namespace ASNA.VisualRPG.Runtime
 
         Public Sub Open(db As Database, mode As AccessMode, p3 As Boolean, p4 As Boolean, cursors As ServerCursors)
             If Not db.IsOpen Then db.Open()
+            Me.db = db
             folder = db.Folder
             Me.mode = mode
             Dim keySchema As Object = View.Table.ExtendedProperties("key")
@@ -135,8 +137,9 @@ Namespace ASNA.VisualRPG.Runtime
         Private ReadOnly Property Store As RecordStore
             Get
                 If folder Is Nothing Then Throw New InvalidOperationException("File " & path & " is not open")
+                ' The database's folder while it is open: reopened on another folder, its files follow.
                 Dim library As String = path.Split("/"c)(0).ToUpperInvariant()
-                Return RecordStore.Get(IO.Path.Combine(folder, library, View.Table.TableName & ".xml"), View.Table)
+                Return RecordStore.Get(IO.Path.Combine(If(db.Folder, folder), library, View.Table.TableName & ".xml"), View.Table)
             End Get
         End Property
 
@@ -336,7 +339,12 @@ Namespace ASNA.VisualRPG.Runtime
                 Dim row As DataRow = NewRow(table)
                 For Each field As XElement In element.Elements()
                     Dim column As DataColumn = table.Columns(field.Name.LocalName)
-                    If column IsNot Nothing Then row(column) = Convert.ChangeType(field.Value, column.DataType, Globalization.CultureInfo.InvariantCulture)
+                    If column Is Nothing Then Continue For
+                    If column.DataType Is GetType(String) Then
+                        row(column) = If(column.MaxLength > 0, field.Value.PadRight(column.MaxLength), field.Value)
+                    Else
+                        row(column) = Convert.ChangeType(field.Value, column.DataType, Globalization.CultureInfo.InvariantCulture)
+                    End If
                 Next
                 table.Rows.Add(row)
             Next
