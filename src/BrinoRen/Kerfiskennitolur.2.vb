@@ -507,7 +507,7 @@ Partial Public Class Kerfiskennitolur
 
                 ' The word "ekkert" searches with a blank name. In that case Rodun is not called.
                 If CompareStrings(IONAFN.Text, "ekkert") = 0 Then
-                    NafnInn = "                               "
+                    NafnUt = "                               "
                 Else
 
                     NafnInn = FixedString.AdjustRightLength(IONAFN.Text.Trim(), 31)
@@ -599,7 +599,7 @@ Partial Public Class Kerfiskennitolur
         If CompareStrings(IONAFN.Text, " ") <> 0 Then
 
             If CompareStrings(IONAFN.Text, "ekkert") = 0 Then
-                NafnInn = "                               "
+                NafnUt = "                               "
             Else
 
                 NafnInn = FixedString.AdjustRightLength(IONAFN.Text.Trim(), 31)

@@ -8,7 +8,7 @@ Partial Public Class Kerfiskennitolur
         Private buffer As Buffers.Kerfiskennitolur_AM0001P
 
         Protected Overrides Sub populateBufferWithFields(fieldList As String, fieldArray() As String)
-            Dim bufr As Buffers.Kerfiskennitolur_AM0001P.AM0001P1 = Me.buffer.AM0001P1
+            Dim bufr As Buffers.Kerfiskennitolur_AM0001P.AM0001P1 = Me.buffer.AM0001P1Format
 
             Dim i As Integer = 0
             Do
@@ -57,7 +57,7 @@ Partial Public Class Kerfiskennitolur
         End Sub
 
         Protected Overrides Sub populateFields()
-            Dim bufr As Buffers.Kerfiskennitolur_AM0001P.AM0001P1 = Me.buffer.AM0001P1
+            Dim bufr As Buffers.Kerfiskennitolur_AM0001P.AM0001P1 = Me.buffer.AM0001P1Format
             Kerfiskennitolur.ATEINK = bufr.ATEINK
             Kerfiskennitolur.ATKENN = bufr.ATKENN
             Kerfiskennitolur.ATNAFN = bufr.ATNAFN
@@ -99,7 +99,7 @@ Partial Public Class Kerfiskennitolur
             Kerfiskennitolur.ATKDAG = bufr.ATKDAG
         End Sub
 
-        Friend Overrides Sub ClearAM0001P1(preserveKeyFields As Boolean, preserveXFields As Boolean)
+        Friend Sub ClearAM0001P1(preserveKeyFields As Boolean, preserveXFields As Boolean)
             If Not preserveKeyFields Then
                 If preserveXFields Then
                 End If
@@ -173,7 +173,7 @@ Partial Public Class Kerfiskennitolur
         End Function
 
         Protected Overrides Sub populateBuffer(ByVal recordFormatName As String)
-            Dim bufr As Buffers.Kerfiskennitolur_AM0540P.AM0540P1 = Me.buffer.AM0540P1
+            Dim bufr As Buffers.Kerfiskennitolur_AM0540P.AM0540P1 = Me.buffer.ev
             bufr.ATEIN2 = Kerfiskennitolur.ATEIN2
             bufr.ATFDAGS = Kerfiskennitolur.ATFDAGS
             bufr.ATKTALA = Kerfiskennitolur.ATKTALA
@@ -196,7 +196,7 @@ Partial Public Class Kerfiskennitolur
         End Sub
 
         Protected Overrides Sub populateBufferWithFields(fieldList As String, fieldArray() As String)
-            Dim bufr As Buffers.Kerfiskennitolur_AM0540P.AM0540P1 = Me.buffer.AM0540P1
+            Dim bufr As Buffers.Kerfiskennitolur_AM0540P.AM0540P1 = Me.buffer.ev
 
             Dim i As Integer = 0
             Do
@@ -225,7 +225,7 @@ Partial Public Class Kerfiskennitolur
         End Sub
 
         Protected Overrides Sub populateFields()
-            Dim bufr As Buffers.Kerfiskennitolur_AM0540P.AM0540P1 = Me.buffer.AM0540P1
+            Dim bufr As Buffers.Kerfiskennitolur_AM0540P.AM0540P1 = Me.buffer.ev
             Kerfiskennitolur.ATEIN2 = bufr.ATEIN2
             Kerfiskennitolur.ATFDAGS = bufr.ATFDAGS
             Kerfiskennitolur.ATKTALA = bufr.ATKTALA
@@ -247,7 +247,7 @@ Partial Public Class Kerfiskennitolur
             Kerfiskennitolur.ATRANA = bufr.ATRANA
         End Sub
 
-        Friend Overrides Sub ClearAM0540P1(preserveKeyFields As Boolean, preserveXFields As Boolean)
+        Friend Sub ClearAM0540P1(preserveKeyFields As Boolean, preserveXFields As Boolean)
             If Not preserveKeyFields Then
                 If preserveXFields Then
                 End If
@@ -302,7 +302,7 @@ Partial Public Class Kerfiskennitolur
         End Function
 
         Protected Overrides Sub populateBuffer(ByVal recordFormatName As String)
-            Dim bufr As Buffers.Kerfiskennitolur_AM0541L.AM0540P1 = Me.buffer.AM0540P1
+            Dim bufr As Buffers.Kerfiskennitolur_AM0541L.AM0540P1 = Me.buffer.ew
             bufr.ATEIN2 = Kerfiskennitolur.ATEIN2
             bufr.ATFDAGS = Kerfiskennitolur.ATFDAGS
             bufr.ATKTALA = Kerfiskennitolur.ATKTALA
@@ -325,7 +325,7 @@ Partial Public Class Kerfiskennitolur
         End Sub
 
         Protected Overrides Sub populateBufferWithFields(fieldList As String, fieldArray() As String)
-            Dim bufr As Buffers.Kerfiskennitolur_AM0541L.AM0540P1 = Me.buffer.AM0540P1
+            Dim bufr As Buffers.Kerfiskennitolur_AM0541L.AM0540P1 = Me.buffer.ew
 
             Dim i As Integer = 0
             Do
@@ -354,7 +354,7 @@ Partial Public Class Kerfiskennitolur
         End Sub
 
         Protected Overrides Sub populateFields()
-            Dim bufr As Buffers.Kerfiskennitolur_AM0541L.AM0540P1 = Me.buffer.AM0540P1
+            Dim bufr As Buffers.Kerfiskennitolur_AM0541L.AM0540P1 = Me.buffer.ew
             Kerfiskennitolur.ATEIN2 = bufr.ATEIN2
             Kerfiskennitolur.ATFDAGS = bufr.ATFDAGS
             Kerfiskennitolur.ATKTALA = bufr.ATKTALA
@@ -376,7 +376,7 @@ Partial Public Class Kerfiskennitolur
             Kerfiskennitolur.ATRANA = bufr.ATRANA
         End Sub
 
-        Friend Overrides Sub ClearAM0540P1(preserveKeyFields As Boolean, preserveXFields As Boolean)
+        Friend Sub ClearAM0540P1(preserveKeyFields As Boolean, preserveXFields As Boolean)
             If Not preserveKeyFields Then
                 If preserveXFields Then
                 End If

@@ -1,13 +1,13 @@
 Imports System.Threading
 Imports ASNA.VisualRPG.Runtime
 Imports ASNA.DataGate.Client
-Imports BrinoRen.a.Kerfiskennitolur_AM0540P
-Imports BrinoRen.a.Kerfiskennitolur_AM0008P
-Imports BrinoRen.a.Kerfiskennitolur_AM0001P
-Imports BrinoRen.a.Kerfiskennitolur_AM0005P
-Imports BrinoRen.a.Kerfiskennitolur_AM0006P
-Imports BrinoRen.a.Kerfiskennitolur_AM0050P
-Imports BrinoRen.a.Kerfiskennitolur_AM0004P
+Imports a.Kerfiskennitolur_AM0540P
+Imports a.Kerfiskennitolur_AM0008P
+Imports a.Kerfiskennitolur_AM0001P
+Imports a.Kerfiskennitolur_AM0005P
+Imports a.Kerfiskennitolur_AM0006P
+Imports a.Kerfiskennitolur_AM0050P
+Imports a.Kerfiskennitolur_AM0004P
 
 Namespace BrinoRen
 Partial Public Class Kerfiskennitolur
@@ -139,7 +139,7 @@ Private Sub GetAnnall()
         xAMSTUS = AMSTUS
         ' Numbers the history rows from 1, kept to five digits.
         xAMRRN1 = FixedDecimal.Truncate(xAMRRN1 + 1D, 5, 0, False)
-        MemFileU3.Write("MemFile3Fmt", dsAM0008P4)
+        MemFileU3.Write("MemFile3Fmt", c)
         ago = "0"c
         lykill = DirectCast(AM0008P, AM0008P_f).KeyAM0008P1
         lykill.AMKENN = Globals.xgblKennitala

@@ -4,7 +4,7 @@ Namespace BrinoRen
 Partial Public Class Kerfiskennitolur
     Inherits System.Windows.Forms.Form
 
-    Protected c As Char()
+    Protected c As Char() = New Char(99) {}
 
     Private Sub btnAddAnnall_Click(sender As Object, e As EventArgs)
 

@@ -700,7 +700,7 @@ Partial Public Class Kerfiskennitolur
         ''' previous record.
         ''' </summary>
         Protected Overrides Sub populateBuffer(formatName As String)
-            With buffer.eu
+            With buffer.AM0001P1Format
                 .ATEINK = BrinoRen.Kerfiskennitolur.ATEINK
                 .ATKENN = BrinoRen.Kerfiskennitolur.ATKENN
                 .ATNAFN = BrinoRen.Kerfiskennitolur.ATNAFN

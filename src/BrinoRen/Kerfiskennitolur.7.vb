@@ -13,7 +13,7 @@ Partial Public Class Kerfiskennitolur
         ''' </summary>
         Protected Overrides Sub populateBuffer(ByVal myFormat As String)
 
-            With buffer.RecordAM0540P1
+            With buffer.ex
                 .ATEIN2 = ATEIN2
                 .ATFDAgs = ATFDAgs
                 .ATKTALA = ATKTALA
@@ -51,7 +51,7 @@ Partial Public Class Kerfiskennitolur
                 x += 1
             Loop While x < myFields.Length
             ' Fields not named in myFields keep whatever the buffer record held before this call.
-            With buffer.RecordAM0540P1
+            With buffer.ex
                 ' After the loop, each name is matched exactly against an uppercase literal, so
                 ' "atein2" and "AtEin2" both select ATEIN2. A name not listed here is ignored, and
                 ' a repeated name has no extra effect.
@@ -87,7 +87,7 @@ Partial Public Class Kerfiskennitolur
         ''' </summary>
         Protected Overrides Sub populateFields()
 
-            With buffer.RecordAM0540P1
+            With buffer.ex
                 ATEIN2 = .ATEIN2
                 ATFDAGs = .ATFDAgs
                 ATKTALA = .ATKTALA
@@ -115,7 +115,7 @@ Partial Public Class Kerfiskennitolur
         ''' Resets the record to defaults. Only ATKTALA depends on clearKeys: it is blanked when
         ''' clearKeys is False and kept when it is True. clearAll changes nothing in this method.
         ''' </summary>
-        Friend Overrides Sub ClearAM0540P1(clearKeys As Boolean, clearAll As Boolean)
+        Friend Sub ClearAM0540P1(clearKeys As Boolean, clearAll As Boolean)
 
             If Not clearKeys Then
                 If clearAll Then
@@ -192,7 +192,7 @@ Partial Public Class Kerfiskennitolur
         ''' </summary>
         Protected Overrides Sub populateBuffer(ByVal myFormat As String)
 
-            With buffer.RecordAM0004P1
+            With buffer.ey
                 .ASSVNR = ASSVNR
                 .ASSVFE = ASSVFE
                 .ASSVTG = ASSVTG
@@ -209,7 +209,7 @@ Partial Public Class Kerfiskennitolur
                 myFields(i) = myFields(i).ToUpper
                 i += 1
             Loop While i < myFields.Length
-            With buffer.RecordAM0004P1
+            With buffer.ey
                 If Array.IndexOf(myFields, "ASSVNR") >= 0 Then .ASSVNR = ASSVNR
                 If Array.IndexOf(myFields, "ASSVFE") >= 0 Then .ASSVFE = ASSVFE
                 If Array.IndexOf(myFields, "ASSVTG") >= 0 Then .ASSVTG = ASSVTG
@@ -219,7 +219,7 @@ Partial Public Class Kerfiskennitolur
 
         Protected Overrides Sub populateFields()
 
-            With buffer.RecordAM0004P1
+            With buffer.ey
                 ASSVNR = .ASSVNR
                 ASSVFE = .ASSVFE
                 ASSVTG = .ASSVTG
@@ -231,7 +231,7 @@ Partial Public Class Kerfiskennitolur
         ''' ASSVNR is blanked only when clearKeys is False. clearAll has no effect; ASSVFE and
         ''' ASSVTG are blanked on every call.
         ''' </summary>
-        Friend Overrides Sub ClearAM0004P1(clearKeys As Boolean, clearAll As Boolean)
+        Friend Sub ClearAM0004P1(clearKeys As Boolean, clearAll As Boolean)
 
             If Not clearKeys Then
                 If clearAll Then
@@ -280,7 +280,7 @@ Partial Public Class Kerfiskennitolur
 
         Protected Overrides Sub populateBuffer(ByVal myFormat As String)
 
-            With buffer.RecordAM0005P1
+            With buffer.ez
                 .APPONR = APPONR
                 .APPOST = APPOST
                 .APUMBO = APUMBO
@@ -296,7 +296,7 @@ Partial Public Class Kerfiskennitolur
                 myFields(i) = myFields(i).ToUpper
                 i += 1
             Loop While i < myFields.Length
-            With buffer.RecordAM0005P1
+            With buffer.ez
                 If Array.IndexOf(myFields, "APPONR") >= 0 Then .APPONR = APPONR
                 If Array.IndexOf(myFields, "APPOST") >= 0 Then .APPOST = APPOST
                 If Array.IndexOf(myFields, "APUMBO") >= 0 Then .APUMBO = APUMBO
@@ -306,7 +306,7 @@ Partial Public Class Kerfiskennitolur
 
         Protected Overrides Sub populateFields()
 
-            With buffer.RecordAM0005P1
+            With buffer.ez
                 APPONR = .APPONR
                 APPOST = .APPOST
                 APUMBO = .APUMBO
@@ -318,7 +318,7 @@ Partial Public Class Kerfiskennitolur
         ''' APPONR is zeroed only when clearKeys is False. APUMBO is also numeric but is not keyed
         ''' here, so it is zeroed on every call.
         ''' </summary>
-        Friend Overrides Sub ClearAM0005P1(clearKeys As Boolean, clearAll As Boolean)
+        Friend Sub ClearAM0005P1(clearKeys As Boolean, clearAll As Boolean)
 
             If Not clearKeys Then
                 If clearAll Then
@@ -365,7 +365,7 @@ Partial Public Class Kerfiskennitolur
 
         Protected Overrides Sub populateBuffer(ByVal myFormat As String)
 
-            With buffer.RecordAM0006P1
+            With buffer.fa
                 .ARIFKO = ARIFKO
                 .ARFANG = ARFANG
             End With
@@ -380,7 +380,7 @@ Partial Public Class Kerfiskennitolur
                 myFields(i) = myFields(i).ToUpper
                 i += 1
             Loop While i < myFields.Length
-            With buffer.RecordAM0006P1
+            With buffer.fa
                 If Array.IndexOf(myFields, "ARIFKO") >= 0 Then .ARIFKO = ARIFKO
                 If Array.IndexOf(myFields, "ARFANG") >= 0 Then .ARFANG = ARFANG
             End With
@@ -389,7 +389,7 @@ Partial Public Class Kerfiskennitolur
 
         Protected Overrides Sub populateFields()
 
-            With buffer.RecordAM0006P1
+            With buffer.fa
                 ARIFKO = .ARIFKO
                 ARFANG = .ARFANG
             End With
@@ -399,7 +399,7 @@ Partial Public Class Kerfiskennitolur
         ''' <summary>
         ''' ARIFKO is blanked only when clearKeys is False, while ARFANG is blanked on every call.
         ''' </summary>
-        Friend Overrides Sub ClearAM0006P1(clearKeys As Boolean, clearAll As Boolean)
+        Friend Sub ClearAM0006P1(clearKeys As Boolean, clearAll As Boolean)
 
             If Not clearKeys Then
                 If clearAll Then
@@ -446,7 +446,7 @@ Partial Public Class Kerfiskennitolur
 
         Protected Overrides Sub populateBuffer(ByVal myFormat As String)
 
-            With buffer.RecordAM0008P1
+            With buffer.fb
                 .AMKENN = AMKENN
                 .AMAUTH = AMAUTH
                 .AMTEXT = AMTEXT
@@ -467,7 +467,7 @@ Partial Public Class Kerfiskennitolur
                 myFields(i) = myFields(i).ToUpper
                 i += 1
             Loop While i < myFields.Length
-            With buffer.RecordAM0008P1
+            With buffer.fb
                 If Array.IndexOf(myFields, "AMKENN") >= 0 Then .AMKENN = AMKENN
                 If Array.IndexOf(myFields, "AMAUTH") >= 0 Then .AMAUTH = AMAUTH
                 If Array.IndexOf(myFields, "AMTEXT") >= 0 Then .AMTEXT = AMTEXT
@@ -482,7 +482,7 @@ Partial Public Class Kerfiskennitolur
 
         Protected Overrides Sub populateFields()
 
-            With buffer.RecordAM0008P1
+            With buffer.fb
                 AMKENN = .AMKENN
                 AMAUTH = .AMAUTH
                 AMTEXT = .AMTEXT
@@ -500,7 +500,7 @@ Partial Public Class Kerfiskennitolur
         ''' False. AMAUTH, AMTEXT and AMSTUS are blanked on every call, so a clear with clearKeys
         ''' True leaves those five numbers as they were.
         ''' </summary>
-        Friend Overrides Sub ClearAM0008P1(clearKeys As Boolean, clearAll As Boolean)
+        Friend Sub ClearAM0008P1(clearKeys As Boolean, clearAll As Boolean)
 
             If Not clearKeys Then
                 If clearAll Then
@@ -552,7 +552,7 @@ Partial Public Class Kerfiskennitolur
 
         Protected Overrides Sub populateBuffer(ByVal myFormat As String)
 
-            With buffer.RecordAM0016P1
+            With buffer.fc
                 .ALKENN = ALKENN
                 .ALTEXT = ALTEXT
                 .ALSTDD = ALSTDD
@@ -572,7 +572,7 @@ Partial Public Class Kerfiskennitolur
                 myFields(i) = myFields(i).ToUpper
                 i += 1
             Loop While i < myFields.Length
-            With buffer.RecordAM0016P1
+            With buffer.fc
                 If Array.IndexOf(myFields, "ALKENN") >= 0 Then .ALKENN = ALKENN
                 If Array.IndexOf(myFields, "ALTEXT") >= 0 Then .ALTEXT = ALTEXT
                 If Array.IndexOf(myFields, "ALSTDD") >= 0 Then .ALSTDD = ALSTDD
@@ -586,7 +586,7 @@ Partial Public Class Kerfiskennitolur
 
         Protected Overrides Sub populateFields()
 
-            With buffer.RecordAM0016P1
+            With buffer.fc
                 ALKENN = .ALKENN
                 ALTEXT = .ALTEXT
                 ALSTDD = .ALSTDD
@@ -602,7 +602,7 @@ Partial Public Class Kerfiskennitolur
         ''' ALKENN and the four ALST numeric fields are zeroed only when clearKeys is False. ALTEXT
         ''' and ALSTUS are blanked on every call.
         ''' </summary>
-        Friend Overrides Sub ClearAM0016P1(clearKeys As Boolean, clearAll As Boolean)
+        Friend Sub ClearAM0016P1(clearKeys As Boolean, clearAll As Boolean)
 
             If Not clearKeys Then
                 If clearAll Then
@@ -654,7 +654,7 @@ Partial Public Class Kerfiskennitolur
 
         Protected Overrides Sub populateBuffer(ByVal myFormat As String)
 
-            With buffer.RecordAM0011P1
+            With buffer.fd
                 .ATSKEN = ATSKEN
                 .ATSIMI = ATSIMI
                 .ATSIST = ATSIST
@@ -674,7 +674,7 @@ Partial Public Class Kerfiskennitolur
                 myFields(i) = myFields(i).ToUpper
                 i += 1
             Loop While i < myFields.Length
-            With buffer.RecordAM0011P1
+            With buffer.fd
                 If Array.IndexOf(myFields, "ATSKEN") >= 0 Then .ATSKEN = ATSKEN
                 If Array.IndexOf(myFields, "ATSIMI") >= 0 Then .ATSIMI = ATSIMI
                 If Array.IndexOf(myFields, "ATSIST") >= 0 Then .ATSIST = ATSIST
@@ -688,7 +688,7 @@ Partial Public Class Kerfiskennitolur
 
         Protected Overrides Sub populateFields()
 
-            With buffer.RecordAM0011P1
+            With buffer.fd
                 ATSKEN = .ATSKEN
                 ATSIMI = .ATSIMI
                 ATSIST = .ATSIST
@@ -704,7 +704,7 @@ Partial Public Class Kerfiskennitolur
         ''' ATSKEN and ATSIMI are zeroed only when clearKeys is False. ATSIBR is numeric but outside
         ''' that pair, so it is zeroed on every call along with the text fields.
         ''' </summary>
-        Friend Overrides Sub ClearAM0011P1(clearKeys As Boolean, clearAll As Boolean)
+        Friend Sub ClearAM0011P1(clearKeys As Boolean, clearAll As Boolean)
 
             If Not clearKeys Then
                 If clearAll Then
@@ -758,7 +758,7 @@ Partial Public Class Kerfiskennitolur
         ''' </summary>
         Protected Overrides Sub populateBuffer(ByVal myFormat As String)
 
-            With buffer.RecordAM0015P1
+            With buffer.fe
                 .ATSIST = ATSIST
                 .ATSITE = ATSITE
             End With
@@ -773,7 +773,7 @@ Partial Public Class Kerfiskennitolur
                 myFields(i) = myFields(i).ToUpper
                 i += 1
             Loop While i < myFields.Length
-            With buffer.RecordAM0015P1
+            With buffer.fe
                 If Array.IndexOf(myFields, "ATSIST") >= 0 Then .ATSIST = ATSIST
                 If Array.IndexOf(myFields, "ATSITE") >= 0 Then .ATSITE = ATSITE
             End With

@@ -6,13 +6,13 @@ Partial Public Class Kerfiskennitolur
 
     Partial Public Class AM0015P_f : Inherits ASNA.VisualRPG.Runtime.DBFile
         Protected Overrides Sub populateFields()
-            Dim adgView As DbBuffers.Kerfiskennitolur_AM0015P.AM0015P1 = buffer.AM0015P1View
+            Dim adgView As DbBuffers.Kerfiskennitolur_AM0015P.AM0015P1 = buffer.fe
             ' Database files reach the form fields through the Kerfiskennitolur name. The memory
             ' files instead go through the parent reference they are constructed with.
             Kerfiskennitolur.ATSIST = adgView.ATSIST
             Kerfiskennitolur.ATSITE = adgView.ATSITE
         End Sub
-        Friend Overrides Sub ClearAM0015P1(ByVal IncludeKeys As Boolean, ByVal IncludeNonKeys As Boolean)
+        Friend Sub ClearAM0015P1(ByVal IncludeKeys As Boolean, ByVal IncludeNonKeys As Boolean)
             If Not IncludeKeys Then
                 Kerfiskennitolur.ATSIST = " "
             End If
@@ -41,7 +41,7 @@ Partial Public Class Kerfiskennitolur
         ''' FormatName is not consulted; every call fills the AM0018P1 view.
         ''' </summary>
         Protected Overrides Sub populateBuffer(ByVal FormatName As String)
-            Dim adgView As DbBuffers.Kerfiskennitolur_AM0018P.AM0018P1 = buffer.AM0018P1View
+            Dim adgView As DbBuffers.Kerfiskennitolur_AM0018P.AM0018P1 = buffer.ff
             adgView.AMARTAL = Kerfiskennitolur.AMARTAL
             adgView.AMDAGS = Kerfiskennitolur.AMDAGS
             adgView.AMTIMI = Kerfiskennitolur.AMTIMI
@@ -54,7 +54,7 @@ Partial Public Class Kerfiskennitolur
         ''' are ignored, and a name listed twice copies the same value twice.
         ''' </summary>
         Protected Overrides Sub populateBufferWithFields(ByVal FormatName As String, ByVal FieldNames() As String)
-            Dim adgView As DbBuffers.Kerfiskennitolur_AM0018P.AM0018P1 = buffer.AM0018P1View
+            Dim adgView As DbBuffers.Kerfiskennitolur_AM0018P.AM0018P1 = buffer.ff
             Dim c As Integer = 0
             ' FieldNames must hold at least one entry. The body runs before the test, so an empty
             ' array raises IndexOutOfRangeException on FieldNames(0), and Nothing raises
@@ -76,7 +76,7 @@ Partial Public Class Kerfiskennitolur
         ''' Copies all six AM0018P1 columns into the form, overwriting whatever the form held.
         ''' </summary>
         Protected Overrides Sub populateFields()
-            Dim adgView As DbBuffers.Kerfiskennitolur_AM0018P.AM0018P1 = buffer.AM0018P1View
+            Dim adgView As DbBuffers.Kerfiskennitolur_AM0018P.AM0018P1 = buffer.ff
             Kerfiskennitolur.AMARTAL = adgView.AMARTAL
             Kerfiskennitolur.AMDAGS = adgView.AMDAGS
             Kerfiskennitolur.AMTIMI = adgView.AMTIMI
@@ -84,7 +84,7 @@ Partial Public Class Kerfiskennitolur
             Kerfiskennitolur.AMFJOLDI = adgView.AMFJOLDI
             Kerfiskennitolur.AMSKRA = adgView.AMSKRA
         End Sub
-        Friend Overrides Sub ClearAM0018P1(ByVal IncludeKeys As Boolean, ByVal IncludeNonKeys As Boolean)
+        Friend Sub ClearAM0018P1(ByVal IncludeKeys As Boolean, ByVal IncludeNonKeys As Boolean)
             If Not IncludeKeys Then
                 Kerfiskennitolur.AMARTAL = 0
                 Kerfiskennitolur.AMDAGS = 0
@@ -117,7 +117,7 @@ Partial Public Class Kerfiskennitolur
         ''' ALBNAF.
         ''' </summary>
         Protected Overrides Sub populateBuffer(ByVal FormatName As String)
-            Dim adgView As DbBuffers.Kerfiskennitolur_AM0050P.AM0050P1 = buffer.AM0050P1View
+            Dim adgView As DbBuffers.Kerfiskennitolur_AM0050P.AM0050P1 = buffer.fg
             adgView.ALKENN = Kerfiskennitolur.ALKENN
             adgView.ALSNAF = Kerfiskennitolur.ALSNAF
             adgView.ALBNAF = Kerfiskennitolur.ALBNAF
@@ -127,7 +127,7 @@ Partial Public Class Kerfiskennitolur
         ''' ALSNAF and ALBNAF can be selected.
         ''' </summary>
         Protected Overrides Sub populateBufferWithFields(ByVal FormatName As String, ByVal FieldNames() As String)
-            Dim adgView As DbBuffers.Kerfiskennitolur_AM0050P.AM0050P1 = buffer.AM0050P1View
+            Dim adgView As DbBuffers.Kerfiskennitolur_AM0050P.AM0050P1 = buffer.fg
             Dim c As Integer = 0
             Do
                 FieldNames(c) = FieldNames(c).ToUpper()
@@ -141,12 +141,12 @@ Partial Public Class Kerfiskennitolur
         ''' Copies the three AM0050P1 columns into the form, overwriting whatever the form held.
         ''' </summary>
         Protected Overrides Sub populateFields()
-            Dim adgView As DbBuffers.Kerfiskennitolur_AM0050P.AM0050P1 = buffer.AM0050P1View
+            Dim adgView As DbBuffers.Kerfiskennitolur_AM0050P.AM0050P1 = buffer.fg
             Kerfiskennitolur.ALKENN = adgView.ALKENN
             Kerfiskennitolur.ALSNAF = adgView.ALSNAF
             Kerfiskennitolur.ALBNAF = adgView.ALBNAF
         End Sub
-        Friend Overrides Sub ClearAM0050P1(ByVal IncludeKeys As Boolean, ByVal IncludeNonKeys As Boolean)
+        Friend Sub ClearAM0050P1(ByVal IncludeKeys As Boolean, ByVal IncludeNonKeys As Boolean)
             If Not IncludeKeys Then
                 Kerfiskennitolur.ALKENN = 0
             End If
@@ -164,7 +164,7 @@ Partial Public Class Kerfiskennitolur
     ''' x-prefixed fields and the MemFile1Fmt view.
     ''' </summary>
     Private Class MemFileU1_f : Inherits ASNA.VisualRPG.Runtime.MemoryFile
-        Private buffer As MemBuffers.Kerfiskennitolur_MemFileU1
+        Private buffer As Kerfiskennitolur_MemFileU1
         Private parent As Kerfiskennitolur
         ''' <summary>
         ''' All reads and writes go through this form instance; a table built for one form never
@@ -175,11 +175,11 @@ Partial Public Class Kerfiskennitolur
             Me.parent = parent
         End Sub
         Protected Overrides Function allocateBuffer() As ASNA.DataGate.Client.AdgDataSet
-            buffer = New MemBuffers.Kerfiskennitolur_MemFileU1
+            buffer = New Kerfiskennitolur_MemFileU1
             Return buffer
         End Function
         Protected Overrides Sub populateBuffer(ByVal FormatName As String)
-            Dim adgView As MemBuffers.Kerfiskennitolur_MemFileU1.MemFile1Fmt = buffer.MemFile1FmtView
+            Dim adgView As Kerfiskennitolur_MemFileU1.MemFile1Fmt = buffer.MemFile1FmtTable
             ' Trailing blanks are stripped before a value goes into the memory table.
             ' populateFields pads it back to the field width, so a fixed-width value survives the
             ' round trip.
@@ -206,7 +206,7 @@ Partial Public Class Kerfiskennitolur
         ''' is matched as "XATKERFISTRIK".
         ''' </summary>
         Protected Overrides Sub populateBufferWithFields(ByVal FormatName As String, ByVal FieldNames() As String)
-            Dim adgView As MemBuffers.Kerfiskennitolur_MemFileU1.MemFile1Fmt = buffer.MemFile1FmtView
+            Dim adgView As Kerfiskennitolur_MemFileU1.MemFile1Fmt = buffer.MemFile1FmtTable
             Dim c As Integer = 0
             Do
                 FieldNames(c) = FieldNames(c).ToUpper()
@@ -229,7 +229,7 @@ Partial Public Class Kerfiskennitolur
             If Array.IndexOf(FieldNames, "XRRN1") >= 0 Then adgView.xRRN1 = parent.xRRN1
         End Sub
         Protected Overrides Sub populateFields()
-            Dim adgView As MemBuffers.Kerfiskennitolur_MemFileU1.MemFile1Fmt = buffer.MemFile1FmtView
+            Dim adgView As Kerfiskennitolur_MemFileU1.MemFile1Fmt = buffer.MemFile1FmtTable
             parent.xATKERFIStrik = ASNA.VisualRPG.Runtime.FixedString.AdjustRightLength(adgView.xATKERFIStrik, 11)
             ' Each value is brought back to the field's fixed width. For example, "123" read into
             ' xATKERFI (width 10) comes back as "123" plus 7 blanks.
@@ -253,7 +253,7 @@ Partial Public Class Kerfiskennitolur
         ''' have the same widths populateFields uses (10 blanks for xATKERFI, 31 for xATNAFN), so
         ''' cleared fields keep their fixed length.
         ''' </summary>
-        Friend Overrides Sub ClearMemFile1Fmt(ByVal IncludeKeys As Boolean, ByVal IncludeNonKeys As Boolean)
+        Friend Sub ClearMemFile1Fmt(ByVal IncludeKeys As Boolean, ByVal IncludeNonKeys As Boolean)
             If IncludeNonKeys Then
                 parent.xATKERFIStrik = "           "
                 parent.xATKERFI = "          "
@@ -278,18 +278,18 @@ Partial Public Class Kerfiskennitolur
     ''' In-memory working table for the y-prefixed fields of one form, using the MemFile2Fmt view.
     ''' </summary>
     Private Class MemFileU2_f : Inherits ASNA.VisualRPG.Runtime.MemoryFile
-        Private buffer As MemBuffers.Kerfiskennitolur_MemFileU2
+        Private buffer As Kerfiskennitolur_MemFileU2
         Private parent As Kerfiskennitolur
         Public Sub New(ByVal parent As Kerfiskennitolur)
             MyBase.New("MemFileU2")
             Me.parent = parent
         End Sub
         Protected Overrides Function allocateBuffer() As ASNA.DataGate.Client.AdgDataSet
-            buffer = New MemBuffers.Kerfiskennitolur_MemFileU2
+            buffer = New Kerfiskennitolur_MemFileU2
             Return buffer
         End Function
         Protected Overrides Sub populateBuffer(ByVal FormatName As String)
-            Dim adgView As MemBuffers.Kerfiskennitolur_MemFileU2.MemFile2Fmt = buffer.MemFile2FmtView
+            Dim adgView As Kerfiskennitolur_MemFileU2.MemFile2Fmt = buffer.MemFile2FmtTable
             ' Trailing blanks are removed here and restored by populateFields, so a fixed-width
             ' value survives the round trip.
             adgView.yATSIMI = parent.yATSIMI.TrimEnd()
@@ -303,7 +303,7 @@ Partial Public Class Kerfiskennitolur
         ''' Non-empty FieldNames is required, and the caller's array is upper-cased in place.
         ''' </summary>
         Protected Overrides Sub populateBufferWithFields(ByVal FormatName As String, ByVal FieldNames() As String)
-            Dim adgView As MemBuffers.Kerfiskennitolur_MemFileU2.MemFile2Fmt = buffer.MemFile2FmtView
+            Dim adgView As Kerfiskennitolur_MemFileU2.MemFile2Fmt = buffer.MemFile2FmtTable
             Dim c As Integer = 0
             Do
                 FieldNames(c) = FieldNames(c).ToUpper()
@@ -317,7 +317,7 @@ Partial Public Class Kerfiskennitolur
             If Array.IndexOf(FieldNames, "YRRN1") >= 0 Then adgView.yRRN1 = parent.yRRN1
         End Sub
         Protected Overrides Sub populateFields()
-            Dim adgView As MemBuffers.Kerfiskennitolur_MemFileU2.MemFile2Fmt = buffer.MemFile2FmtView
+            Dim adgView As Kerfiskennitolur_MemFileU2.MemFile2Fmt = buffer.MemFile2FmtTable
             ' The widths here (15, 8, 40, 8 and 1) must stay in step with the blank literals in
             ' ClearMemFile2Fmt, or cleared and loaded values will differ in length.
             parent.yATSIMI = ASNA.VisualRPG.Runtime.FixedString.AdjustRightLength(adgView.yATSIMI, 15)
@@ -331,7 +331,7 @@ Partial Public Class Kerfiskennitolur
         ''' Only IncludeNonKeys is checked. The blank literals match the 15, 8, 40, 8 and 1 widths
         ''' used in populateFields.
         ''' </summary>
-        Friend Overrides Sub ClearMemFile2Fmt(ByVal IncludeKeys As Boolean, ByVal IncludeNonKeys As Boolean)
+        Friend Sub ClearMemFile2Fmt(ByVal IncludeKeys As Boolean, ByVal IncludeNonKeys As Boolean)
             If IncludeNonKeys Then
                 parent.yATSIMI = "               "
                 parent.yTEGUND = "        "
@@ -347,18 +347,18 @@ Partial Public Class Kerfiskennitolur
     ''' In-memory working table for the xAM-prefixed fields of one form, using the MemFile3Fmt view.
     ''' </summary>
     Private Class MemFileU3_f : Inherits ASNA.VisualRPG.Runtime.MemoryFile
-        Private buffer As MemBuffers.Kerfiskennitolur_MemFileU3
+        Private buffer As Kerfiskennitolur_MemFileU3
         Private parent As Kerfiskennitolur
         Public Sub New(ByVal parent As Kerfiskennitolur)
             MyBase.New("MemFileU3")
             Me.parent = parent
         End Sub
         Protected Overrides Function allocateBuffer() As ASNA.DataGate.Client.AdgDataSet
-            buffer = New MemBuffers.Kerfiskennitolur_MemFileU3
+            buffer = New Kerfiskennitolur_MemFileU3
             Return buffer
         End Function
         Protected Overrides Sub populateBuffer(ByVal FormatName As String)
-            Dim adgView As MemBuffers.Kerfiskennitolur_MemFileU3.MemFile3Fmt = buffer.MemFile3FmtView
+            Dim adgView As Kerfiskennitolur_MemFileU3.MemFile3Fmt = buffer.MemFile3FmtTable
             ' Trailing blanks are removed here and restored by populateFields, so a fixed-width
             ' value survives the round trip.
             adgView.xAMTEXT = parent.xAMTEXT.TrimEnd()
@@ -370,7 +370,7 @@ Partial Public Class Kerfiskennitolur
         ''' Non-empty FieldNames is required, and the caller's array is upper-cased in place.
         ''' </summary>
         Protected Overrides Sub populateBufferWithFields(ByVal FormatName As String, ByVal FieldNames() As String)
-            Dim adgView As MemBuffers.Kerfiskennitolur_MemFileU3.MemFile3Fmt = buffer.MemFile3FmtView
+            Dim adgView As Kerfiskennitolur_MemFileU3.MemFile3Fmt = buffer.MemFile3FmtTable
             Dim c As Integer = 0
             Do
                 FieldNames(c) = FieldNames(c).ToUpper()
@@ -382,7 +382,7 @@ Partial Public Class Kerfiskennitolur
             If Array.IndexOf(FieldNames, "XAMRRN1") >= 0 Then adgView.xAMRRN1 = parent.xAMRRN1
         End Sub
         Protected Overrides Sub populateFields()
-            Dim adgView As MemBuffers.Kerfiskennitolur_MemFileU3.MemFile3Fmt = buffer.MemFile3FmtView
+            Dim adgView As Kerfiskennitolur_MemFileU3.MemFile3Fmt = buffer.MemFile3FmtTable
             ' xAMTEXT is held at 50 characters. Longer or shorter table values are brought to that
             ' width before they reach the form.
             parent.xAMTEXT = ASNA.VisualRPG.Runtime.FixedString.AdjustRightLength(adgView.xAMTEXT, 50)
@@ -394,7 +394,7 @@ Partial Public Class Kerfiskennitolur
         ''' Only IncludeNonKeys is checked. The blank literals match the 50, 8 and 10 widths used in
         ''' populateFields.
         ''' </summary>
-        Friend Overrides Sub ClearMemFile3Fmt(ByVal IncludeKeys As Boolean, ByVal IncludeNonKeys As Boolean)
+        Friend Sub ClearMemFile3Fmt(ByVal IncludeKeys As Boolean, ByVal IncludeNonKeys As Boolean)
             If IncludeNonKeys Then
                 parent.xAMTEXT = "                                                  "
                 parent.xAMDAGS = "        "
@@ -409,18 +409,18 @@ Partial Public Class Kerfiskennitolur
     ''' view.
     ''' </summary>
     Private Class MemFileLoggU_f : Inherits ASNA.VisualRPG.Runtime.MemoryFile
-        Private buffer As MemBuffers.Kerfiskennitolur_MemFileLoggU
+        Private buffer As b.Kerfiskennitolur_MemFileLoggU
         Private parent As Kerfiskennitolur
         Public Sub New(ByVal parent As Kerfiskennitolur)
             MyBase.New("MemFileLoggU")
             Me.parent = parent
         End Sub
         Protected Overrides Function allocateBuffer() As ASNA.DataGate.Client.AdgDataSet
-            buffer = New MemBuffers.Kerfiskennitolur_MemFileLoggU
+            buffer = New b.Kerfiskennitolur_MemFileLoggU
             Return buffer
         End Function
         Protected Overrides Sub populateBuffer(ByVal FormatName As String)
-            Dim adgView As MemBuffers.Kerfiskennitolur_MemFileLoggU.MemFileLoggFmtU = buffer.MemFileLoggFmtUView
+            Dim adgView As b.Kerfiskennitolur_MemFileLoggU.MemFileLoggFmtU = buffer.LoggFormat
             ' Trailing blanks are removed here and restored by populateFields, so a fixed-width
             ' value survives the round trip.
             adgView.xALTEXT = parent.xALTEXT.TrimEnd()
@@ -433,7 +433,7 @@ Partial Public Class Kerfiskennitolur
         ''' Non-empty FieldNames is required, and the caller's array is upper-cased in place.
         ''' </summary>
         Protected Overrides Sub populateBufferWithFields(ByVal FormatName As String, ByVal FieldNames() As String)
-            Dim adgView As MemBuffers.Kerfiskennitolur_MemFileLoggU.MemFileLoggFmtU = buffer.MemFileLoggFmtUView
+            Dim adgView As b.Kerfiskennitolur_MemFileLoggU.MemFileLoggFmtU = buffer.LoggFormat
             Dim c As Integer = 0
             Do
                 FieldNames(c) = FieldNames(c).ToUpper()
@@ -446,7 +446,7 @@ Partial Public Class Kerfiskennitolur
             If Array.IndexOf(FieldNames, "XALRRN1") >= 0 Then adgView.xALRRN1 = parent.xALRRN1
         End Sub
         Protected Overrides Sub populateFields()
-            Dim adgView As MemBuffers.Kerfiskennitolur_MemFileLoggU.MemFileLoggFmtU = buffer.MemFileLoggFmtUView
+            Dim adgView As b.Kerfiskennitolur_MemFileLoggU.MemFileLoggFmtU = buffer.LoggFormat
             ' xALSTUS is held at 20 characters and the two date/time-like fields at 8. These match
             ' ClearMemFileLoggFmtU.
             parent.xALTEXT = ASNA.VisualRPG.Runtime.FixedString.AdjustRightLength(adgView.xALTEXT, 30)
@@ -459,7 +459,7 @@ Partial Public Class Kerfiskennitolur
         ''' Only IncludeNonKeys is checked. The blank literals match the 30, 8, 8 and 20 widths used
         ''' in populateFields.
         ''' </summary>
-        Friend Overrides Sub ClearMemFileLoggFmtU(ByVal IncludeKeys As Boolean, ByVal IncludeNonKeys As Boolean)
+        Friend Sub ClearMemFileLoggFmtU(ByVal IncludeKeys As Boolean, ByVal IncludeNonKeys As Boolean)
             If IncludeNonKeys Then
                 parent.xALTEXT = "                              "
                 parent.xALDAGS = "        "

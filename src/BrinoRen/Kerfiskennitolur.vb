@@ -11,6 +11,7 @@ Partial Public Class Kerfiskennitolur
     Protected FirstIndicator As Char
     <IndicatorType>
     Protected SecondIndicator As Char
+    Private agg, agi, agj, agk, agl, agm, agn, ago, agp, agq, agr, ags, agt As Char
 
     ''' <summary>
     ''' Every field from here to the end of the file declarations is Shared, so a single copy serves
@@ -286,5 +287,27 @@ Partial Public Class Kerfiskennitolur
     Private TIL As Kerfiskennitolur.TIL_DS
     Private FDAGS As Kerfiskennitolur.FDAGS_DS
     Private UDAGS As Kerfiskennitolur.UDAGS_DS
+
+    ''' <summary>
+    ''' Called by the constructor before InitializeComponent: creates the memory files, data
+    ''' structures, cell styles and arrays, and sets every fixed-width field to blanks of its width.
+    ''' </summary>
+    Private Sub et()
+        Indicators = New Char(99) {}
+        MemFileU1 = New MemFileU1_f(Me) : MemFileU2 = New MemFileU2_f(Me)
+        MemFileU3 = New MemFileU3_f(Me) : MemFileLoggU = New MemFileLoggU_f(Me)
+        FRA = New FRA_DS : TIL = New TIL_DS : FDAGS = New FDAGS_DS : UDAGS = New UDAGS_DS
+        BakColorGrar = New DataGridViewCellStyle : BakcolorHvitur = New DataGridViewCellStyle : BakcolorBlar = New DataGridViewCellStyle
+        NAARR = New String(31) {}
+        xATKERFIStrik = Space(11) : xATKERFI = Space(10) : xATKTALAstrik = Space(11) : xATKTALA = Space(10)
+        xATNAFN = Space(31) : xATFYRRK = Space(10) : xATFDAGS = Space(8) : xATSKSV = Space(4)
+        xATHEIM = Space(21) : xATPONR = Space(3) : xATPOFA = Space(21)
+        yATSIMI = Space(15) : yTEGUND = Space(8) : yATSILY = Space(40) : yATSIBR = Space(8) : yATSIST = " "
+        xAMTEXT = Space(50) : xAMDAGS = Space(8) : xAMSTUS = Space(10)
+        xALTEXT = Space(30) : xALDAGS = Space(8) : xALSTTT = Space(8) : xALSTUS = Space(20)
+        KennchkC = Space(10) : Paktal = Space(10) : wCharKenn = Space(10) : wCharFart = Space(4) : wKtala = Space(10)
+        NafnInn = Space(31) : NafnUt = Space(31) : Fornafn = Space(31) : Eftirnafn = Space(31) : Millinafn = Space(31)
+        TESTKTAL = " " : wDags6 = Space(6)
+    End Sub
 End Class
 End Namespace
