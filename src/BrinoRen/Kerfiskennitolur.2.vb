@@ -425,7 +425,7 @@ Partial Public Class Kerfiskennitolur
     End Sub
 
 
-    Private Sub IOKERFI_KeyDown_1(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs)
+    Private Sub IOKERFI_KeyDown_1(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles IOKERFI.KeyDown
 
         '                Leitar strengir eru hér
 
@@ -459,7 +459,7 @@ Partial Public Class Kerfiskennitolur
         End If
     End Sub
 
-    Private Sub IOKENN_KeyDown_1(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs)
+    Private Sub IOKENN_KeyDown_1(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles IOKENN.KeyDown
 
         '                Leitar strengir eru hér
 
@@ -491,7 +491,7 @@ Partial Public Class Kerfiskennitolur
     End Sub
 
 
-    Private Sub IONAFN_KeyDown_1(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs)
+    Private Sub IONAFN_KeyDown_1(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles IONAFN.KeyDown
 
         '                Leitar strengir eru hér
 
@@ -530,7 +530,7 @@ Partial Public Class Kerfiskennitolur
     End Sub
 
 
-    Private Sub IOKERFI_LostFocus_1(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub IOKERFI_LostFocus_1(ByVal sender As Object, ByVal e As System.EventArgs) Handles IOKERFI.LostFocus
 
         '                Leitar strengir eru hér
 
@@ -561,7 +561,7 @@ Partial Public Class Kerfiskennitolur
 
     End Sub
 
-    Private Sub IOKENN_LostFocus_1(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub IOKENN_LostFocus_1(ByVal sender As Object, ByVal e As System.EventArgs) Handles IOKENN.LostFocus
 
         '                Leitar strengir eru hér
 
@@ -592,7 +592,7 @@ Partial Public Class Kerfiskennitolur
     End Sub
 
 
-    Private Sub IONafn_LostFocus_1(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub IONafn_LostFocus_1(ByVal sender As Object, ByVal e As System.EventArgs) Handles IONAFN.LostFocus
 
         '                Leitar strengir eru hér
 
@@ -660,7 +660,7 @@ Partial Public Class Kerfiskennitolur
 
     End Sub
 
-    Private Sub btnLeita_Click_1(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub btnLeita_Click_1(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnLeita.Click
 
         '       Tjekka hvort einhverju sé klakkað inn í leitarreitnum
 

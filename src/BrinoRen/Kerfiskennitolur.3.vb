@@ -57,7 +57,7 @@ Private Sub MILLIN()
     End If
 End Sub
 
-Private Sub dataGrid1_CellFormatting(sender As Object, e As System.Windows.Forms.DataGridViewCellFormattingEventArgs)
+Private Sub dataGrid1_CellFormatting(sender As Object, e As System.Windows.Forms.DataGridViewCellFormattingEventArgs) Handles dataGrid1.CellFormatting
     ' At most one of columns 0, 2 and 4 gets the highlight, with agi taking precedence over agk
     ' and agl. When none is set, the previous colors stay. The styles apply to whole columns, so
     ' the same setting is repeated for every formatted cell.
@@ -78,10 +78,10 @@ Private Sub dataGrid1_CellFormatting(sender As Object, e As System.Windows.Forms
     End If
 End Sub
 
-Private Sub btnBuid_Click(sender As System.Object, e As System.EventArgs)
+Private Sub btnBuid_Click(sender As System.Object, e As System.EventArgs) Handles btnBuid.Click
     Me.Close()
 End Sub
-Private Sub dataGrid1_DoubleClick(sender As Object, e As System.EventArgs)
+Private Sub dataGrid1_DoubleClick(sender As Object, e As System.EventArgs) Handles dataGrid1.DoubleClick
     ' The hidden column wRRN1 holds the row's record number in MemFileU1, truncated to five
     ' digits. A selected row is required.
     cRRN1 = FixedDecimal.Truncate(AVRConvert.ToDecimal(dataGrid1.SelectedRows(0).Cells("wRRN1").Value.ToString()), 5, 0, False)
@@ -91,20 +91,20 @@ Private Sub dataGrid1_DoubleClick(sender As Object, e As System.EventArgs)
     Me.Cursor = Cursors.Default
 End Sub
 
-Private Sub IOKENN_MouseHover_1(sender As System.Object, e As System.EventArgs)
+Private Sub IOKENN_MouseHover_1(sender As System.Object, e As System.EventArgs) Handles IOKENN.MouseHover
     MSG.Text = "Aðalleit eftir kennitölu, hægt að bæta póstnúmeri við leit !"
 End Sub
 
-Private Sub IONAFN_MouseHover_1(sender As System.Object, e As System.EventArgs)
+Private Sub IONAFN_MouseHover_1(sender As System.Object, e As System.EventArgs) Handles IONAFN.MouseHover
     MSG.Text = "Aðalleit eftir nafni og eftirnafni, hægt að bæta póstnúmeri við leit !"
 End Sub
 Private Sub Form2_MouseHover(sender As System.Object, e As System.EventArgs)
     MSG.Text = "Sláðu inn kennitölu eða leitaðu eftir nafni og tvísmelltu á þá línu sem þú vilt skoða !"
 End Sub
-Private Sub dataGrid1_MouseHover(sender As System.Object, e As System.EventArgs)
+Private Sub dataGrid1_MouseHover(sender As System.Object, e As System.EventArgs) Handles dataGrid1.MouseHover
     MSG.Text = "Allar færslur birtast hér sem finnast m.v. leitarskilyrðin!"
 End Sub
-Private Sub dataGrid1_Scroll(sender As System.Object, e As System.Windows.Forms.ScrollEventArgs)
+Private Sub dataGrid1_Scroll(sender As System.Object, e As System.Windows.Forms.ScrollEventArgs) Handles dataGrid1.Scroll
     wTeljaskroll = FixedDecimal.Truncate(wTeljaskroll + 1D, 5, 0, False)
         ' MemFile1Load runs only once the last grid row is in view; any other scroll just adds to
         ' the counter.
@@ -156,7 +156,7 @@ End Sub
 ''' A single click only positions MemFileU1 on the row and clears the detail view; the person's data
 ''' loads on double click.
 ''' </summary>
-Private Sub dataGrid1_MouseClick(sender As System.Object, e As System.Windows.Forms.MouseEventArgs)
+Private Sub dataGrid1_MouseClick(sender As System.Object, e As System.Windows.Forms.MouseEventArgs) Handles dataGrid1.MouseClick
     cRRN1 = FixedDecimal.Truncate(AVRConvert.ToDecimal(dataGrid1.SelectedRows(0).Cells("wRRN1").Value.ToString()), 5, 0, False)
     MemFileU1.ChainRRN("*FILE", AVRConvert.ToInt32(cRRN1), False)
     Call HreinsaEinst()

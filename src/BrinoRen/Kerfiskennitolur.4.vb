@@ -80,7 +80,7 @@ Namespace BrinoRen
 
         End Sub
 
-        Private Sub dataGrid2_MouseClick(sender As Object, e As MouseEventArgs)
+        Private Sub dataGrid2_MouseClick(sender As Object, e As MouseEventArgs) Handles dataGrid2.MouseClick
             groupBoxSimi.Visible = False
         End Sub
 
@@ -103,7 +103,7 @@ Namespace BrinoRen
             End If
 
         End Sub
-        Private Sub dataGrid2_CellFormatting(sender As Object, e As DataGridViewCellFormattingEventArgs)
+        Private Sub dataGrid2_CellFormatting(sender As Object, e As DataGridViewCellFormattingEventArgs) Handles dataGrid2.CellFormatting
             ' Columns are matched by header text, so renaming a header drops its alignment.
             If HelperFunctions.CompareStrings(dataGrid2.Columns(e.ColumnIndex).HeaderText.ToString(), "Númer") = 0 Then
                 dataGrid2.Columns(e.ColumnIndex).DefaultCellStyle.Alignment = DataGridViewContentAlignment.MiddleRight
@@ -114,12 +114,12 @@ Namespace BrinoRen
             End If
         End Sub
 
-        Private Sub dataGrid2_CellMouseClick(sender As Object, e As DataGridViewCellMouseEventArgs)
+        Private Sub dataGrid2_CellMouseClick(sender As Object, e As DataGridViewCellMouseEventArgs) Handles dataGrid2.CellMouseClick
             wlina = FixedDecimal.Truncate(AVRConvert.ToDecimal(dataGrid2.CurrentRow.Index), 5, 0, False)
             LoadSimaData()
         End Sub
 
-        Private Sub dataGrid2_DoubleClick(sender As Object, e As EventArgs)
+        Private Sub dataGrid2_DoubleClick(sender As Object, e As EventArgs) Handles dataGrid2.DoubleClick
         End Sub
 
         Private Sub LoadSimaFields()
@@ -144,7 +144,7 @@ Namespace BrinoRen
             ATSIBR = MemUnit.MemUnitsToDecimal(MemUnit.MergeRight(MemUnit.CharToMemUnitsSigned(wSima14), MemUnit.DecimalToMemUnitsSigned(ATSIBR, 6, 0)), 6, 0)
         End Sub
 
-        Private Sub toolStripMnuBreyta_Click(sender As Object, e As EventArgs)
+        Private Sub toolStripMnuBreyta_Click(sender As Object, e As EventArgs) Handles toolStripMnuBreyta.Click
             If yRRN1 = 0D Then
                 MessageBox.Show(Me, "Engar færslur til að breyta", "Ekki hægt.... ", MessageBoxButtons.OK, MessageBoxIcon.None, MessageBoxDefaultButton.Button1)
             Else
@@ -164,7 +164,7 @@ Namespace BrinoRen
             End If
         End Sub
 
-        Private Sub toolStripMnyEyda_Click(sender As Object, e As EventArgs)
+        Private Sub toolStripMnyEyda_Click(sender As Object, e As EventArgs) Handles toolStripMnyEyda.Click
             If yRRN1 = 0D Then
                 MessageBox.Show(Me, "Engar færslur til að eyða", "Ekki hægt.... ", MessageBoxButtons.OK, MessageBoxIcon.None, MessageBoxDefaultButton.Button1)
             Else
@@ -184,7 +184,7 @@ Namespace BrinoRen
             End If
         End Sub
 
-        Private Sub toolStripMnuNy_Click(sender As Object, e As EventArgs)
+        Private Sub toolStripMnuNy_Click(sender As Object, e As EventArgs) Handles toolStripMnuNy.Click
             groupBoxSimi.Text = "Stofna færslu í símaskrá"
             txtwNumer.Enabled = True
             txtwLysing.Enabled = True
@@ -203,7 +203,7 @@ Namespace BrinoRen
             txtwNumer.SelectAll()
         End Sub
 
-        Private Sub dataGrid2_MouseDown(sender As Object, e As MouseEventArgs)
+        Private Sub dataGrid2_MouseDown(sender As Object, e As MouseEventArgs) Handles dataGrid2.MouseDown
             mouseposX = CShort(e.X)
             mouseposY = CShort(e.Y)
             groupBoxSimi.Visible = False
@@ -231,7 +231,7 @@ Namespace BrinoRen
             Loop
         End Sub
 
-        Private Sub btnChange_Click(sender As Object, e As EventArgs)
+        Private Sub btnChange_Click(sender As Object, e As EventArgs) Handles btnChange.Click
             wSimanumer = 0D
             ' Only text equal to "" is rejected here. Text equal to a single space matches neither
             ' branch, and nothing happens.
@@ -282,7 +282,7 @@ Namespace BrinoRen
             End If
         End Sub
 
-        Private Sub btnSimiEyda_Click(sender As Object, e As EventArgs)
+        Private Sub btnSimiEyda_Click(sender As Object, e As EventArgs) Handles btnSimiEyda.Click
             wSimanumer = 0D
             ' Delete keys on the number of the selected row, since the text box is disabled in
             ' this mode.
@@ -315,7 +315,7 @@ Namespace BrinoRen
             End If
         End Sub
 
-        Private Sub btnSimiAdd_Click(sender As Object, e As EventArgs)
+        Private Sub btnSimiAdd_Click(sender As Object, e As EventArgs) Handles btnSimiAdd.Click
             wSimanumer = 0D
             If HelperFunctions.CompareStrings(txtwNumer.Text, " ") = 0 OrElse HelperFunctions.CompareStrings(txtwNumer.Text, "") = 0 Then
                 MessageBox.Show(Me, "ATH: Slá þarf inn símanúmer !", "Setja þarf símanúmer", MessageBoxButtons.OK, MessageBoxIcon.Error, MessageBoxDefaultButton.Button1)

@@ -6,7 +6,7 @@ Partial Public Class Kerfiskennitolur
 
     Protected c As Char() = New Char(99) {}
 
-    Private Sub btnAddAnnall_Click(sender As Object, e As EventArgs)
+    Private Sub btnAddAnnall_Click(sender As Object, e As EventArgs) Handles btnAddAnnall.Click
 
         ' An empty note is refused with a message, and nothing is written.
         If HelperFunctions.CompareStrings(txtAnnall.Text, "") = 0 Then
@@ -38,7 +38,7 @@ Partial Public Class Kerfiskennitolur
     End Sub
 
     Private Sub dataGrid1_CellClick(ByVal sender As System.Object, _
-    ByVal e As System.Windows.Forms.DataGridViewCellEventArgs)
+    ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles dataGrid1.CellClick
         ' The clicked column index is kept in xgblDalkur for later use.
         xgblDalkur = e.ColumnIndex
         groupBoxSimi.Visible = False
@@ -48,7 +48,7 @@ Partial Public Class Kerfiskennitolur
         Clipboard.SetText(xATNAFN)
     End Sub
 
-    Private Sub MnuAfritaLinu_Click(sender As Object, e As EventArgs)
+    Private Sub MnuAfritaLinu_Click(sender As Object, e As EventArgs) Handles MnuAfritaLinu.Click
         ' The nationality is added only when it is not blank, so no trailing separator is copied.
         If txtERikisfang.Text.Trim = "" Then
             Clipboard.SetDataObject(xATKERFI & "  " & xATNAFN.Trim & "   " & xATHEIM.Trim & "  " & txtEPostfang.Text.Trim)
@@ -57,19 +57,19 @@ Partial Public Class Kerfiskennitolur
         End If
     End Sub
 
-    Private Sub MnuAfritaKerfis_Click(sender As Object, e As EventArgs)
+    Private Sub MnuAfritaKerfis_Click(sender As Object, e As EventArgs) Handles MnuAfritaKerfis.Click
         Clipboard.SetText(xATKERFI)
     End Sub
 
-    Private Sub MnuAfritaKtolu_Click(sender As Object, e As EventArgs)
+    Private Sub MnuAfritaKtolu_Click(sender As Object, e As EventArgs) Handles MnuAfritaKtolu.Click
         Clipboard.SetText(xATKTALA)
     End Sub
 
-    Private Sub mnuAfritaFyrri_Click(sender As Object, e As EventArgs)
+    Private Sub mnuAfritaFyrri_Click(sender As Object, e As EventArgs) Handles mnuAfritaFyrri.Click
         Clipboard.SetText(xATFYRRK)
     End Sub
 
-    Private Sub mnuAfritaKtoluNafn_Click(sender As Object, e As EventArgs)
+    Private Sub mnuAfritaKtoluNafn_Click(sender As Object, e As EventArgs) Handles mnuAfritaKtoluNafn.Click
         Clipboard.SetText(xATNAFN.Trim)
     End Sub
     ''' <summary>
@@ -81,7 +81,7 @@ Partial Public Class Kerfiskennitolur
         timer1.Interval = AVRConvert.ToInt32(xgblTimerTimi2)
         timer1.Enabled = True
     End Sub
-    Private Sub timer1_Tick(sender As Object, e As EventArgs)
+    Private Sub timer1_Tick(sender As Object, e As EventArgs) Handles timer1.Tick
         ' The form closes on the first tick, so the timer never fires twice for one form.
         Me.Close()
     End Sub
@@ -124,7 +124,7 @@ Partial Public Class Kerfiskennitolur
     ''' depends on the header texts "Stofnað" and "Klukkan", so renaming a header loses its
     ''' alignment.
     ''' </summary>
-    Private Sub dataGridLoggU_CellFormatting(sender As Object, e As DataGridViewCellFormattingEventArgs)
+    Private Sub dataGridLoggU_CellFormatting(sender As Object, e As DataGridViewCellFormattingEventArgs) Handles dataGridLoggU.CellFormatting
         dataGridLoggU.Columns(e.ColumnIndex).DefaultCellStyle.ForeColor = Color.Gray
         dataGridLoggU.Columns(e.ColumnIndex).HeaderCell.Style.ForeColor = Color.Gray
         If dataGridLoggU.Columns(e.ColumnIndex).HeaderText.ToString = "Stofnað" Then
@@ -205,7 +205,7 @@ Partial Public Class Kerfiskennitolur
         End If
     End Sub
 
-    Private Sub MnuSimi_Opening(sender As Object, e As System.ComponentModel.CancelEventArgs)
+    Private Sub MnuSimi_Opening(sender As Object, e As System.ComponentModel.CancelEventArgs) Handles MnuSimi.Opening
 
     End Sub
 
