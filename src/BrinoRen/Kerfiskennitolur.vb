@@ -298,7 +298,7 @@ Partial Public Class Kerfiskennitolur
         MemFileU3 = New MemFileU3_f(Me) : MemFileLoggU = New MemFileLoggU_f(Me)
         FRA = New FRA_DS : TIL = New TIL_DS : FDAGS = New FDAGS_DS : UDAGS = New UDAGS_DS
         BakColorGrar = New DataGridViewCellStyle : BakcolorHvitur = New DataGridViewCellStyle : BakcolorBlar = New DataGridViewCellStyle
-        NAARR = New String(31) {}
+        NAARR = Enumerable.Repeat(" ", 32).ToArray()
         xATKERFIStrik = Space(11) : xATKERFI = Space(10) : xATKTALAstrik = Space(11) : xATKTALA = Space(10)
         xATNAFN = Space(31) : xATFYRRK = Space(10) : xATFDAGS = Space(8) : xATSKSV = Space(4)
         xATHEIM = Space(21) : xATPONR = Space(3) : xATPOFA = Space(21)
