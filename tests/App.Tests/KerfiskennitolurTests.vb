@@ -26,7 +26,7 @@ Public Class KerfiskennitolurTests
     End Sub
 
     Public Sub Dispose() Implements IDisposable.Dispose
-        If Form IsNot Nothing Then Form.Dispose()
+        If Form IsNot Nothing AndAlso Not Form.IsDisposed Then Form.Close()
     End Sub
 
     Private Shared Function Person(i As Integer, name As String, Optional keyName As String = Nothing) As String
