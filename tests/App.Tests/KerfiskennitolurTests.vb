@@ -5,12 +5,15 @@ Imports BrinoRen
 Public Class KerfiskennitolurTests
     Implements IDisposable
 
-    Private ReadOnly Data As New TestData()
+    ''' <summary>One data folder for the class: the form's files are Shared, opened on it once per process.</summary>
+    Private Shared ReadOnly Data As New TestData()
     Private Form As Kerfiskennitolur
 
     ''' <summary>System IDs 1000000001 .. 1000000045; every fifth has a national ID, in reverse order.</summary>
     Public Sub New()
         Globals.xgblBirtaLogg = " "
+        Globals.xgblTimerTimi2 = 30 * (60 * 1000)
+        Data.Seed("AM0016P1")
         Data.Seed("AM0018P1", "AMARTAL=2023|AMDAGS=20230101|AMDAGSC=01.01.2023|AMSKRA=KERF",
                   "AMARTAL=2024|AMDAGS=20240305|AMDAGSC=05.03.2024|AMSKRA=KERF",
                   "AMARTAL=2025|AMDAGS=20250101|AMDAGSC=01.01.2025|AMSKRA=ANNAD")
@@ -31,7 +34,7 @@ Public Class KerfiskennitolurTests
 
     Private Shared Function Person(i As Integer, name As String, Optional keyName As String = Nothing) As String
         Return "ATKERFI=" & (1000000000L + i) & "|ATNAFN=" & name & "|ATRANA=" & NameKey(If(keyName, name)) &
-               "|ATKTALA=" & If(i Mod 5 = 0, CStr(2000000000L + (50 - i) * 10), "") &
+               If(i Mod 5 = 0, "|ATKTALA=" & (2000000000L + (50 - i) * 10), "") &
                "|ATFDAGS=15031980|ATPONR=101|ATHEIM=Laugavegur " & i & "|ATSVPO=0000|ATSVSK=1000|ATRFAN=DK|ATKYN=2|ATKBEID=5000000009"
     End Function
 
@@ -57,7 +60,7 @@ Public Class KerfiskennitolurTests
 
     ''' <summary>Raises a control's event the way Windows Forms does (OnKeyDown, OnLostFocus, …).</summary>
     Private Shared Sub Raise(control As Control, method As String, e As EventArgs)
-        GetType(Control).GetMethod(method, BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(control, {e})
+        control.GetType().GetMethod(method, BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(control, {e})
     End Sub
 
     ''' <summary>Types into a search box and presses Enter.</summary>
@@ -147,12 +150,14 @@ Public Class KerfiskennitolurTests
     Public Sub WrongSearchInputIsRefused()
         Show()
         Dim tb As TextBox = Ctl(Of TextBox)("IOKERFI")
-        tb.Text = "12a"
-        Assert.Equal({"Bara mega vera tölustafir í kerfiskennitölusvæðinu"}, Answering(Sub() Raise(tb, "OnLostFocus", EventArgs.Empty)))
         Dim kt As TextBox = Ctl(Of TextBox)("IOKENN")
+        tb.Text = "12a"
+        Assert.Equal({"Bara mega vera tölustafir í kerfiskennitölusvæðinu"}, Answering(Sub() kt.Focus()))
+        tb.Text = ""
+        kt.Focus()
         kt.Text = "x"
-        Assert.Equal({"Bara mega vera tölustafir í kennitölusvæðinu"}, Answering(Sub() Raise(kt, "OnLostFocus", EventArgs.Empty)))
-        tb.Text = "" : kt.Text = ""
+        Assert.Equal({"Bara mega vera tölustafir í kennitölusvæðinu"}, Answering(Sub() tb.Focus()))
+        kt.Text = ""
         Assert.Equal({"Setja þarf inn kerfiskennitölu, kennitölu eða nafn"}, Answering(Sub() Ctl(Of Button)("btnLeita").PerformClick()))
     End Sub
 
@@ -192,6 +197,7 @@ Public Class KerfiskennitolurTests
         Dim log As Dictionary(Of String, String) = Data.Records("AM0016P1").Single(Function(r) r("ALTEXT").StartsWith("Þjóðarsýn"))
         Assert.Equal("1000000007", log("ALKENN"))
         Assert.Equal("Þjóðarsýn/K - Færsla skoðuð", log("ALTEXT").Trim())
+        Ctl(Of TabControl)("tabControl1").SelectedIndex = 2
         Assert.True(Ctl(Of DataGridView)("dataGridLoggU").Visible)
         Assert.Equal({"Þjóðarsýn/K - Færsla skoðuð", "Eldri"}, Grid("dataGridLoggU", "yALTEXT"))
     End Sub
@@ -293,9 +299,9 @@ Public Class KerfiskennitolurTests
         Ctl(Of ToolStripMenuItem)("MnuAfritaKtolu").PerformClick()
         Assert.Equal("2000000400", Clipboard.GetText())
         Ctl(Of ToolStripMenuItem)("mnuAfritaKtoluNafn").PerformClick()
-        Assert.Equal("NafnL Jonsson", Clipboard.GetText())
+        Assert.Equal("NafnK Jonsson", Clipboard.GetText())
         Ctl(Of ToolStripMenuItem)("MnuAfritaLinu").PerformClick()
-        Assert.Equal("1000000010  NafnL Jonsson   Laugavegur 10  101 Reykjavík  DK Danmörk", Clipboard.GetText())
+        Assert.Equal("1000000010  NafnK Jonsson   Laugavegur 10  101 Reykjavík  DK Danmörk", Clipboard.GetText())
     End Sub
 
     <Fact>
