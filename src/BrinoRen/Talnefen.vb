@@ -38,6 +38,11 @@ Partial Public Class Talnefen
         Call Horfinna1.ShowDialog()
     End Sub
 
+    Private Sub btnKerfiskennitolur_Click(sender As Object, e As EventArgs) Handles btnKerfiskennitolur.Click
+        Dim Kerfiskennitolur1 As Kerfiskennitolur = New Kerfiskennitolur
+        Call Kerfiskennitolur1.ShowDialog()
+    End Sub
+
     Private Sub btnPostnumer_Click(sender As Object, e As EventArgs) Handles btnPostnumer.Click
         Dim Postnumer1 As Postnumer = New Postnumer
         Call Postnumer1.ShowDialog()
