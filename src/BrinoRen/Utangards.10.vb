@@ -8,7 +8,7 @@ Partial Public Class Utangards
         Inherits MemoryFile
 
         Protected Overrides Sub populateFields()
-            With buffer.age
+            With buffer.MemFile3Rec
                 ' Widths 50, 8 and 10 must match the blank literals in ClearMemFile3Fmt.
                 parent.xAMTEXT = FixedString.AdjustRightLength(.xAMTEXT, 50)
                 parent.xAMDAGS = FixedString.AdjustRightLength(.xAMDAGS, 8)
@@ -17,7 +17,7 @@ Partial Public Class Utangards
             End With
         End Sub
 
-        Friend Overrides Sub ClearMemFile3Fmt(
+        Friend Sub ClearMemFile3Fmt(
           expand As Boolean,
           clearNonChildKeys As Boolean
         )
@@ -35,7 +35,7 @@ Partial Public Class Utangards
     Private Class MemFileLoggU_f
         Inherits MemoryFile
 
-        Private buffer As Talnefen_dataSet.Utangards_MemFileLoggU
+        Private buffer As b.Utangards_MemFileLoggU
         Private parent As Utangards
 
         Public Sub New(parent As Utangards)
@@ -45,13 +45,13 @@ Partial Public Class Utangards
         End Sub
 
         Protected Overrides Function allocateBuffer() As ASNA.DataGate.Client.AdgDataSet
-            buffer = New Talnefen_dataSet.Utangards_MemFileLoggU()
+            buffer = New b.Utangards_MemFileLoggU()
 
             Return buffer
         End Function
 
         Protected Overrides Sub populateBuffer(structureName As String)
-            With buffer.agf
+            With buffer.MemFileLoggRec
                 ' TrimEnd(Nothing) drops trailing white space, undoing the padding that
                 ' populateFields adds.
                 .xALTEXT = parent.xALTEXT.TrimEnd(Nothing)
@@ -66,7 +66,7 @@ Partial Public Class Utangards
           structureName As String,
           fields() As String
         )
-            With buffer.agf
+            With buffer.MemFileLoggRec
                 Dim i As Integer = 0
                 Dim more As Boolean
                 ' Expects at least one field name, because the body runs before the test and reads
@@ -99,7 +99,7 @@ Partial Public Class Utangards
         End Sub
 
         Protected Overrides Sub populateFields()
-            With buffer.agf
+            With buffer.MemFileLoggRec
                 ' Widths 30, 8, 8 and 20 must match the blank literals in ClearMemFileLoggFmtU;
                 ' "ABC" comes back as "ABC" plus 27 spaces.
                 parent.xALTEXT = FixedString.AdjustRightLength(.xALTEXT, 30)
@@ -110,7 +110,7 @@ Partial Public Class Utangards
             End With
         End Sub
 
-        Friend Overrides Sub ClearMemFileLoggFmtU(
+        Friend Sub ClearMemFileLoggFmtU(
           expand As Boolean,
           clearNonChildKeys As Boolean
         )

@@ -284,7 +284,7 @@ Partial Public Class Utangards
     ''' <summary>
     ''' Landleitingarsvæðið =  Kennitala 
     ''' </summary>
-    Private Sub IOKENN_KeyDown_1(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs)
+    Private Sub IOKENN_KeyDown_1(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles IOKENN.KeyDown
         IOKENN.BackColor = Color.LemonChiffon
         IONAFN.BackColor = Color.White
         IONAFN.Text = ""
@@ -357,7 +357,7 @@ Partial Public Class Utangards
     ''' Setur inn upplýsingar í þegar leitað er eftir nafni
     ''' Getur ekki verið fyrr en nafnsvæði hefur verið yfirfarið
     ''' </summary>
-    Private Sub IONAFN_KeyDown_1(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs)
+    Private Sub IONAFN_KeyDown_1(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles IONAFN.KeyDown
         IOKENN.BackColor = Color.White
         IOKENN.Text = ""
         IONAFN.BackColor = Color.LemonChiffon
@@ -367,7 +367,7 @@ Partial Public Class Utangards
                 ' "ekkert" searches with a blank name. Any other text is padded to the
                 ' 31-character key first.
                 If HelperFunctions.CompareStrings(Me.IONAFN.Text, "ekkert") = 0 Then
-                    NafnInn = "                               "
+                    NafnUt = "                               "
                 Else
                     NafnInn = FixedString.AdjustRightLength(Me.IONAFN.Text.Trim(), 31)
                     Call Rodun()
@@ -389,7 +389,7 @@ Partial Public Class Utangards
         IONAFN.BackColor = Color.White
         IONAFN.Text = ""
     End Sub
-    Private Sub IOKENN_LostFocus_1(sender As Object, e As EventArgs)
+    Private Sub IOKENN_LostFocus_1(sender As Object, e As EventArgs) Handles IOKENN.LostFocus
         Dim wKennTMP As String = " "
         wBokstafurIKennitolu = False
 

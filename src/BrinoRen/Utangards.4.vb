@@ -8,21 +8,21 @@ Namespace BrinoRen
 Partial Public Class Utangards
     Inherits System.Windows.Forms.Form
 
-    Private Sub IONafn_LostFocus_1(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub IONafn_LostFocus_1(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles IONAFN.LostFocus
         ' Compared with a single blank, so empty or all-blank text counts as not entered.
         If HelperFunctions.CompareStrings(IONAFN.Text, " ") <> 0 Then
-            ' "ekkert" sets a blank name and skips Rodun, so NafnUt is not rebuilt here.
+            ' "ekkert" sets a blank name key and skips Rodun.
             If HelperFunctions.CompareStrings(IONAFN.Text, "ekkert") = 0 Then
-                NafnInn = "                               "
+                NafnUt = "                               "
             Else
                 ' The name is trimmed and fitted to 31 characters, the length MILLIN and the key
                 ' use.
                 NafnInn = FixedString.AdjustRightLength(IONAFN.Text.Trim, 31)
                 Rodun()
             End If
-            ' Switches to name search; Fletta tests KennLeitInd first, so it must be reset here.
-            KennLeitInd = "0"c
-            NafnLeitInd = "1"c
+            ' Switches to name search; Fletta tests aio first, so it must be reset here.
+            aio = "0"c
+            aiq = "1"c
         End If
     End Sub
 
@@ -31,14 +31,14 @@ Partial Public Class Utangards
         Call UpDateTimer()
 
 
-        If KennLeitInd = "1"c Then
+        If aio = "1"c Then
             DirectCast(AM0040P, AM0040P_f).KeyAM0040P1.ATKENN = Kennchk
             DirectCast(AM0040P, AM0040P_f).KeyAM0040P1.KeyPartCount = 1
             ' The GE seek stops at the first record at or after the key, so records following a
             ' partial id or name are listed too; MemFile1Load reads from there. If neither
             ' indicator is "1", no seek is made.
             AM0040P.Seek("*FILE", DirectCast(AM0040P, AM0040P_f).KeyAM0040P1, RelOps.GE)
-        ElseIf NafnLeitInd = "1"c Then
+        ElseIf aiq = "1"c Then
             ' MergeRight overlays the rightmost five positions of the 31-character name key with
             ' zeros before the seek.
             NafnUt = MemUnit.MergeRight("00000", NafnUt)
@@ -53,7 +53,7 @@ Partial Public Class Utangards
         Cursor = Cursors.Default
     End Sub
 
-    Private Sub btnLeita_Click_1(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub btnLeita_Click_1(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnLeita.Click
 
         If HelperFunctions.CompareStrings(IOKENN.Text, " ") = 0 AndAlso HelperFunctions.CompareStrings(IONAFN.Text, " ") = 0 Then
             MessageBox.Show(Me, "Setja þarf inn kennitölu eða nafn", "Vantar í leitarsvæðin", MessageBoxButtons.OK, MessageBoxIcon.None, MessageBoxDefaultButton.Button1)
@@ -152,26 +152,26 @@ Partial Public Class Utangards
 
     End Sub
 
-    Private Sub dataGrid1_CellFormatting(ByVal sender As System.Object, ByVal e As System.Windows.Forms.DataGridViewCellFormattingEventArgs)
+    Private Sub dataGrid1_CellFormatting(ByVal sender As System.Object, ByVal e As System.Windows.Forms.DataGridViewCellFormattingEventArgs) Handles dataGrid1.CellFormatting
         'Berið saman leitareit sem notandinn gaf upp miðað við númerið á leitarsvæðinu....
-        If KennLeitInd = "1"c Then
+        If aio = "1"c Then
             ' Highlights the column that matches the search type: column 0 for id, column 2 for
             ' name.
             dataGrid1.Columns(0).DefaultCellStyle.BackColor = Color.LemonChiffon
             dataGrid1.Columns(2).DefaultCellStyle.BackColor = Color.White
             dataGrid1.Columns(3).DefaultCellStyle.BackColor = Color.White
-        ElseIf NafnLeitInd = "1"c Then
+        ElseIf aiq = "1"c Then
             dataGrid1.Columns(0).DefaultCellStyle.BackColor = Color.White
             dataGrid1.Columns(2).DefaultCellStyle.BackColor = Color.LemonChiffon
             dataGrid1.Columns(3).DefaultCellStyle.BackColor = Color.White
         End If
     End Sub
 
-    Private Sub btnBuid_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub btnBuid_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnBuid.Click
         Me.Close()
     End Sub
 
-    Private Sub dataGrid1_DoubleClick(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub dataGrid1_DoubleClick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles dataGrid1.DoubleClick
         ' The wRRN1 column holds the row's record number in MemFileU1; chaining to it loads that
         ' row's fields, including xATKENN, before NaiAdila reads them.
         cRRN1 = CDec(dataGrid1.SelectedRows(0).Cells("wRRN1").Value.ToString)
@@ -185,23 +185,23 @@ Partial Public Class Utangards
 
     End Sub
 
-    Private Sub IOKENN_MouseHover_1(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub IOKENN_MouseHover_1(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles IOKENN.MouseHover
         MSG.Text = "Aðalleit eftir kennitölu, hægt að bæta póstnúmeri við leit !"
     End Sub
 
-    Private Sub IONAFN_MouseHover_1(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub IONAFN_MouseHover_1(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles IONAFN.MouseHover
         MSG.Text = "Aðalleit eftir nafni og eftirnafni, hægt að bæta póstnúmeri við leit !"
     End Sub
 
-    Private Sub Form2_MouseHover(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Form2_MouseHover(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.MouseHover
         MSG.Text = "Sláðu inn kennitölu eða leitaðu eftir nafni og tvísmelltu á þá línu sem þú vilt skoða !"
     End Sub
 
-    Private Sub dataGrid1_MouseHover(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub dataGrid1_MouseHover(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles dataGrid1.MouseHover
         MSG.Text = "Allar færslur birtast hér sem finnast m.v. leitarskilyrðin!"
     End Sub
 
-    Private Sub dataGrid1_Scroll(ByVal sender As System.Object, ByVal e As System.Windows.Forms.ScrollEventArgs)
+    Private Sub dataGrid1_Scroll(ByVal sender As System.Object, ByVal e As System.Windows.Forms.ScrollEventArgs) Handles dataGrid1.Scroll
         wTeljaskroll += 1
         Dim Hvad As Decimal = dataGrid1.DisplayedRowCount(False)
         Hvad += dataGrid1.FirstDisplayedScrollingRowIndex
@@ -245,7 +245,7 @@ Partial Public Class Utangards
 
             ' Numbers the log rows from 1 in read order.
             xAMRRN1 += 1
-            MemFileU3.Write("MemFile3Fmt", IndicatorArray)
+            MemFileU3.Write("MemFile3Fmt", zo)
 
             EofInd = "0"c
             DirectCast(AM0008P, AM0008P_f).KeyAM0008P1.AMKENN = Globals.xgblKennitala
@@ -258,7 +258,7 @@ Partial Public Class Utangards
 
     End Sub
 
-    Private Sub dataGrid1_MouseClick(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs)
+    Private Sub dataGrid1_MouseClick(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles dataGrid1.MouseClick
 
         ' A single click only moves to the row and clears the details; the person is shown on
         ' double-click.
@@ -492,7 +492,6 @@ Partial Public Class Utangards
         ' Only a positive agent number is looked up; a missing agent record hides the field
         ' instead of showing an error.
         If ATUMBM > 0 Then
-            wCharKenn = MemUnit.MergeRight(MemUnit.DecimalToMemUnits(ATKENN, 10, 0), wCharKenn)
             NotFound01Ind = "0"c
             DirectCast(AM0001P, AM0001P_f).KeyAM0001P1.ATKENN = ATUMBM
             DirectCast(AM0001P, AM0001P_f).KeyAM0001P1.KeyPartCount = 1
@@ -500,6 +499,7 @@ Partial Public Class Utangards
             NotFound01Ind = If(NotFound01Ind = "0"c AndAlso Not CBool(Thread.GetData(Thread.GetNamedDataSlot("%notfound"))), "0"c, "1"c)
             If NotFound01Ind = "0"c Then
                 txtEUmbodsm.Visible = True
+                wCharKenn = MemUnit.MergeRight(MemUnit.DecimalToMemUnits(ATKENN, 10, 0), wCharKenn)
                 txtEUmbodsm.Text = wCharKenn + " " + ATNAFN
             Else
                 txtEUmbodsm.Visible = False

@@ -100,7 +100,7 @@ Partial Public Class Utangards
         dataGrid2.DataSource = CType(MemFileU2.DataSet, System.Data.DataSet).Tables(0)
     End Sub
 
-    Private Sub dataGrid2_MouseClick(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs)
+    Private Sub dataGrid2_MouseClick(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles dataGrid2.MouseClick
         groupBoxSimi.Visible = False
     End Sub
     Private Sub LoadSimaData()
@@ -117,7 +117,7 @@ Partial Public Class Utangards
             cbogSimaTeg.SelectedIndex = AVRConvert.ToInt32(x)
         End If
     End Sub
-    Private Sub dataGrid2_CellFormatting(ByVal sender As System.Object, ByVal e As System.Windows.Forms.DataGridViewCellFormattingEventArgs)
+    Private Sub dataGrid2_CellFormatting(ByVal sender As System.Object, ByVal e As System.Windows.Forms.DataGridViewCellFormattingEventArgs) Handles dataGrid2.CellFormatting
         ' Alignment is chosen by header text, so these strings must match the column headers
         ' exactly.
         If HelperFunctions.CompareStrings(dataGrid2.Columns(e.ColumnIndex).HeaderText.ToString(), "Númer") = 0 Then
@@ -129,12 +129,12 @@ Partial Public Class Utangards
         End If
     End Sub
 
-    Private Sub dataGrid2_CellMouseClick(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellMouseEventArgs)
+    Private Sub dataGrid2_CellMouseClick(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellMouseEventArgs) Handles dataGrid2.CellMouseClick
         wlina = FixedDecimal.Truncate(AVRConvert.ToDecimal(dataGrid2.CurrentRow.Index), 5, 0, False)
         LoadSimaData()
     End Sub
 
-    Private Sub dataGrid2_DoubleClick(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub dataGrid2_DoubleClick(ByVal sender As Object, ByVal e As System.EventArgs) Handles dataGrid2.DoubleClick
 
     End Sub
 
@@ -161,7 +161,7 @@ Partial Public Class Utangards
         ATSIBR = MemUnit.MemUnitsToDecimal(MemUnit.MergeRight(MemUnit.CharToMemUnitsSigned(wMM), MemUnit.DecimalToMemUnitsSigned(ATSIBR, 6, 0)), 6, 0)
     End Sub
 
-    Private Sub toolStripMnuBreyta_Click(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub toolStripMnuBreyta_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles toolStripMnuBreyta.Click
         If yRRN1 = 0 Then
             MessageBox.Show(Me, "Engar færslur til að breyta", "Ekki hægt.... ", MessageBoxButtons.OK, MessageBoxIcon.None)
             Exit Sub
@@ -180,7 +180,7 @@ Partial Public Class Utangards
         Me.btnSimiEyda.Visible = False
     End Sub
 
-    Private Sub toolStripMnyEyda_Click(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub toolStripMnyEyda_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles toolStripMnyEyda.Click
         If yRRN1 = 0 Then
             MessageBox.Show(Me, "Engar færslur til að eyða", "Ekki hægt.... ", MessageBoxButtons.OK, MessageBoxIcon.None)
             Exit Sub
@@ -197,7 +197,7 @@ Partial Public Class Utangards
         Me.btnSimiEyda.Visible = True
     End Sub
 
-    Private Sub toolStripMnuNy_Click(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub toolStripMnuNy_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles toolStripMnuNy.Click
         groupBoxSimi.Text = "Stofna færslu í símaskrá"
         Me.txtwNumer.Enabled = True
         Me.txtwLysing.Enabled = True
@@ -221,7 +221,7 @@ Partial Public Class Utangards
         txtwNumer.SelectAll()
     End Sub
 
-    Private Sub dataGrid2_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs)
+    Private Sub dataGrid2_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles dataGrid2.MouseDown
         mouseposX = CShort(e.X)
         mouseposY = CShort(e.Y)
         groupBoxSimi.Visible = False
@@ -247,7 +247,7 @@ Partial Public Class Utangards
         Loop
 
     End Sub
-    Private Sub btnChange_Click(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub btnChange_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnChange.Click
         wSimanumer = 0
         If HelperFunctions.CompareStrings(txtwNumer.Text, "") = 0 Then
             MessageBox.Show(Me, "ATH: Slá þarf inn símanúmer !", "Setja þarf símanúmer", MessageBoxButtons.OK, MessageBoxIcon.Hand)
@@ -299,7 +299,7 @@ Partial Public Class Utangards
         End If
 
     End Sub
-    Private Sub btnSimiEyda_Click(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub btnSimiEyda_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnSimiEyda.Click
         'setja inn í símaskrá...............
         wSimanumer = 0
 
@@ -334,7 +334,7 @@ Partial Public Class Utangards
         End If
 
     End Sub
-    Private Sub btnSimiAdd_Click(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub btnSimiAdd_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnSimiAdd.Click
         wSimanumer = 0
         If HelperFunctions.CompareStrings(txtwNumer.Text, " ") = 0 Or HelperFunctions.CompareStrings(txtwNumer.Text, "") = 0 Then
             MessageBox.Show(Me, "ATH: Slá þarf inn símanúmer !", "Setja þarf símanúmer", MessageBoxButtons.OK, MessageBoxIcon.Hand)

@@ -31,7 +31,7 @@ Partial Public Class Utangards
 
     End Sub
 
-    Private Sub btnAddAnnall_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub btnAddAnnall_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnAddAnnall.Click
 
         ' Only a completely empty box is rejected; text made only of spaces passes this check.
         If HelperFunctions.CompareStrings(txtAnnall.Text, "") = 0 Then
@@ -62,20 +62,20 @@ Partial Public Class Utangards
     End Sub
 
 
-    Private Sub dataGrid1_CellClick(ByVal sender As System.Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs)
+    Private Sub dataGrid1_CellClick(ByVal sender As System.Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles dataGrid1.CellClick
         ' The clicked column index is kept as a five-digit number in a shared global.
         Globals.xgblDalkur = FixedDecimal.Truncate(AVRConvert.ToDecimal(e.ColumnIndex), 5, 0, False)
         groupBoxSimi.Visible = False
     End Sub
 
 
-    Private Sub mnuAfritaNafn_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub mnuAfritaNafn_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuAfritaNafn.Click
         ' Clipboard.SetText throws on a null or empty string, so xATNAFN must hold text.
         Clipboard.SetText(xATNAFN)
     End Sub
 
 
-    Private Sub MnuAfritaLinu_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub MnuAfritaLinu_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MnuAfritaLinu.Click
 
         If txtERikisfang.Text.Trim = "" Then
             ' Fields are separated by two spaces, with three after the name; nationality is added
@@ -87,12 +87,12 @@ Partial Public Class Utangards
 
     End Sub
 
-    Private Sub MnuAfritaKtolu_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub MnuAfritaKtolu_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MnuAfritaKtolu.Click
         Clipboard.SetText(xATKENN)
     End Sub
 
 
-    Private Sub mnuAfritaKtoluNafn_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub mnuAfritaKtoluNafn_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuAfritaKtoluNafn.Click
         Clipboard.SetText(xATKENN & " " & xATNAFN.Trim)
     End Sub
 
@@ -107,7 +107,7 @@ Partial Public Class Utangards
         timer1.Enabled = True
     End Sub
 
-    Private Sub timer1_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub timer1_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles timer1.Tick
         ' The first tick closes the form, so the form stays open for one interval after the last
         ' UpDateTimer call.
         Me.Close()
@@ -142,7 +142,7 @@ Partial Public Class Utangards
         AM0016P.Write("AM0016P1", zo)
     End Sub
 
-    Private Sub dataGridLoggU_CellFormatting(sender As Object, e As DataGridViewCellFormattingEventArgs)
+    Private Sub dataGridLoggU_CellFormatting(sender As Object, e As DataGridViewCellFormattingEventArgs) Handles dataGridLoggU.CellFormatting
         ' This runs for every cell as it is painted, and each time it applies grey text to the
         ' whole column.
         dataGridLoggU.Columns(e.ColumnIndex).DefaultCellStyle.ForeColor = Color.Gray
@@ -231,7 +231,7 @@ Partial Public Class Utangards
 
     End Sub
 
-    Private Sub MnuSimi_Opening(ByVal sender As System.Object, ByVal e As System.ComponentModel.CancelEventArgs)
+    Private Sub MnuSimi_Opening(ByVal sender As System.Object, ByVal e As System.ComponentModel.CancelEventArgs) Handles MnuSimi.Opening
     End Sub
 
     ''' <summary>

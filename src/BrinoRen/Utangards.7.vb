@@ -52,7 +52,7 @@ Partial Public Class Utangards
         ''' Builds the 300-character image in field order. The offsets must be consecutive multiples
         ''' of 50, or fields would overlap. Array positions that no call writes stay Chr(0).
         ''' </summary>
-        Public Function Dump() As String
+        Public Function Dump() As String Implements ASNA.VisualRPG.Runtime.IDS2.Dump
             Dim dsString As String
             Dim dsChars(299) As Char
             ASNA.VisualRPG.Runtime.FixedString.GetChars(LIN01, dsChars, 0, 50)
@@ -71,7 +71,7 @@ Partial Public Class Utangards
         ''' Produces the same layout as Dump. Both must change together so the two images never
         ''' disagree.
         ''' </summary>
-        Public Function DumpToBuffer() As String
+        Public Function DumpToBuffer() As String Implements ASNA.VisualRPG.Runtime.IDS2.DumpToBuffer
             Dim dsString As String
             Dim dsChars(299) As Char
             ASNA.VisualRPG.Runtime.FixedString.GetChars(LIN01, dsChars, 0, 50)
@@ -88,7 +88,7 @@ Partial Public Class Utangards
         ''' string throws before any field is touched, so a failed Load leaves the previous values
         ''' in place. Passing Nothing fails on .Length.
         ''' </summary>
-        Public Sub Load(ByVal dsString As String)
+        Public Sub Load(ByVal dsString As String) Implements ASNA.VisualRPG.Runtime.IDS2.Load
             If dsString.Length < 300 Then Throw New ASNA.VisualRPG.Runtime.InvalidSourceLengthException()
             Dim dsChars(299) As Char
             ' Copying into a fixed 300-character array first means every SetChars call reads from
@@ -104,7 +104,7 @@ Partial Public Class Utangards
         ''' <summary>
         ''' Same parsing as Load. Keep the two identical.
         ''' </summary>
-        Public Sub LoadFromBuffer(ByVal dsString As String)
+        Public Sub LoadFromBuffer(ByVal dsString As String) Implements ASNA.VisualRPG.Runtime.IDS2.LoadFromBuffer
             If dsString.Length < 300 Then Throw New ASNA.VisualRPG.Runtime.InvalidSourceLengthException()
             Dim dsChars(299) As Char
             dsString.CopyTo(0, dsChars, 0, 300)
@@ -118,7 +118,7 @@ Partial Public Class Utangards
         ''' <summary>
         ''' Same blank values as initFields, so a cleared instance matches a new one.
         ''' </summary>
-        Public Sub Clear()
+        Public Sub Clear() Implements ASNA.VisualRPG.Runtime.IDS2.Clear
             LIN01 = "                                                  "
             LIN02 = "                                                  "
             LIN03 = "                                                  "
@@ -199,7 +199,7 @@ Partial Public Class Utangards
         ''' <summary>
         ''' Offsets and widths must match the LUTnn attributes and the 300 in Length.
         ''' </summary>
-        Public Function Dump() As String
+        Public Function Dump() As String Implements ASNA.VisualRPG.Runtime.IDS2.Dump
             Dim dsString As String
             Dim dsChars(299) As Char
             ASNA.VisualRPG.Runtime.FixedString.GetChars(LUT01, dsChars, 0, 50)
@@ -214,7 +214,7 @@ Partial Public Class Utangards
         Public Overrides Function ToString() As String
             Return Dump()
         End Function
-        Public Function DumpToBuffer() As String
+        Public Function DumpToBuffer() As String Implements ASNA.VisualRPG.Runtime.IDS2.DumpToBuffer
             Dim dsString As String
             Dim dsChars(299) As Char
             ASNA.VisualRPG.Runtime.FixedString.GetChars(LUT01, dsChars, 0, 50)
@@ -230,7 +230,7 @@ Partial Public Class Utangards
         ''' A string under 300 characters throws before any field changes. Characters beyond 300 are
         ''' ignored.
         ''' </summary>
-        Public Sub Load(ByVal dsString As String)
+        Public Sub Load(ByVal dsString As String) Implements ASNA.VisualRPG.Runtime.IDS2.Load
             If dsString.Length < 300 Then Throw New ASNA.VisualRPG.Runtime.InvalidSourceLengthException()
             Dim dsChars(299) As Char
             dsString.CopyTo(0, dsChars, 0, 300)
@@ -241,7 +241,7 @@ Partial Public Class Utangards
             LUT05 = ASNA.VisualRPG.Runtime.FixedString.SetChars(LUT05, dsChars, 200, 50)
             LUT06 = ASNA.VisualRPG.Runtime.FixedString.SetChars(LUT06, dsChars, 250, 50)
         End Sub
-        Public Sub LoadFromBuffer(ByVal dsString As String)
+        Public Sub LoadFromBuffer(ByVal dsString As String) Implements ASNA.VisualRPG.Runtime.IDS2.LoadFromBuffer
             If dsString.Length < 300 Then Throw New ASNA.VisualRPG.Runtime.InvalidSourceLengthException()
             Dim dsChars(299) As Char
             dsString.CopyTo(0, dsChars, 0, 300)
@@ -252,7 +252,7 @@ Partial Public Class Utangards
             LUT05 = ASNA.VisualRPG.Runtime.FixedString.SetChars(LUT05, dsChars, 200, 50)
             LUT06 = ASNA.VisualRPG.Runtime.FixedString.SetChars(LUT06, dsChars, 250, 50)
         End Sub
-        Public Sub Clear()
+        Public Sub Clear() Implements ASNA.VisualRPG.Runtime.IDS2.Clear
             LUT01 = "                                                  "
             LUT02 = "                                                  "
             LUT03 = "                                                  "
@@ -313,7 +313,7 @@ Partial Public Class Utangards
         ''' <summary>
         ''' No constructor is needed. Decimal fields start at 0, the same state Clear sets.
         ''' </summary>
-        Public Function Dump() As String
+        Public Function Dump() As String Implements ASNA.VisualRPG.Runtime.IDS2.Dump
             Dim dsString As String
             Dim dsChars(3) As Char
             ' FDAG begins at offset 2 because FMAN takes two characters, and there is no
@@ -327,7 +327,7 @@ Partial Public Class Utangards
         Public Overrides Function ToString() As String
             Return Dump()
         End Function
-        Public Function DumpToBuffer() As String
+        Public Function DumpToBuffer() As String Implements ASNA.VisualRPG.Runtime.IDS2.DumpToBuffer
             Dim dsString As String
             Dim dsChars(3) As Char
             ASNA.VisualRPG.Runtime.HelperFunctions.GetZoned(FMAN, dsChars, 0, 2, 0)
@@ -339,7 +339,7 @@ Partial Public Class Utangards
         ''' A string under 4 characters throws before either field changes. Characters after the
         ''' fourth are ignored.
         ''' </summary>
-        Public Sub Load(ByVal dsString As String)
+        Public Sub Load(ByVal dsString As String) Implements ASNA.VisualRPG.Runtime.IDS2.Load
             If dsString.Length < 4 Then Throw New ASNA.VisualRPG.Runtime.InvalidSourceLengthException()
             Dim dsChars(3) As Char
             dsString.CopyTo(0, dsChars, 0, 4)
@@ -348,14 +348,14 @@ Partial Public Class Utangards
             FMAN = ASNA.VisualRPG.Runtime.HelperFunctions.GetDecimalFromZoned(dsChars, 0, 2, 0)
             FDAG = ASNA.VisualRPG.Runtime.HelperFunctions.GetDecimalFromZoned(dsChars, 2, 2, 0)
         End Sub
-        Public Sub LoadFromBuffer(ByVal dsString As String)
+        Public Sub LoadFromBuffer(ByVal dsString As String) Implements ASNA.VisualRPG.Runtime.IDS2.LoadFromBuffer
             If dsString.Length < 4 Then Throw New ASNA.VisualRPG.Runtime.InvalidSourceLengthException()
             Dim dsChars(3) As Char
             dsString.CopyTo(0, dsChars, 0, 4)
             FMAN = ASNA.VisualRPG.Runtime.HelperFunctions.GetDecimalFromZoned(dsChars, 0, 2, 0)
             FDAG = ASNA.VisualRPG.Runtime.HelperFunctions.GetDecimalFromZoned(dsChars, 2, 2, 0)
         End Sub
-        Public Sub Clear()
+        Public Sub Clear() Implements ASNA.VisualRPG.Runtime.IDS2.Clear
             FMAN = 0
             FDAG = 0
         End Sub
@@ -397,7 +397,7 @@ Partial Public Class Utangards
         ''' <summary>
         ''' UMANU fills positions 0–1 and UDAGU positions 2–3, two digits each.
         ''' </summary>
-        Public Function Dump() As String
+        Public Function Dump() As String Implements ASNA.VisualRPG.Runtime.IDS2.Dump
             Dim dsString As String
             Dim dsChars(3) As Char
             ASNA.VisualRPG.Runtime.HelperFunctions.GetZoned(UMANU, dsChars, 0, 2, 0)
@@ -408,7 +408,7 @@ Partial Public Class Utangards
         Public Overrides Function ToString() As String
             Return Dump()
         End Function
-        Public Function DumpToBuffer() As String
+        Public Function DumpToBuffer() As String Implements ASNA.VisualRPG.Runtime.IDS2.DumpToBuffer
             Dim dsString As String
             Dim dsChars(3) As Char
             ASNA.VisualRPG.Runtime.HelperFunctions.GetZoned(UMANU, dsChars, 0, 2, 0)
@@ -416,21 +416,21 @@ Partial Public Class Utangards
             dsString = New String(dsChars)
             Return dsString
         End Function
-        Public Sub Load(ByVal dsString As String)
+        Public Sub Load(ByVal dsString As String) Implements ASNA.VisualRPG.Runtime.IDS2.Load
             If dsString.Length < 4 Then Throw New ASNA.VisualRPG.Runtime.InvalidSourceLengthException()
             Dim dsChars(3) As Char
             dsString.CopyTo(0, dsChars, 0, 4)
             UMANU = ASNA.VisualRPG.Runtime.HelperFunctions.GetDecimalFromZoned(dsChars, 0, 2, 0)
             UDAGU = ASNA.VisualRPG.Runtime.HelperFunctions.GetDecimalFromZoned(dsChars, 2, 2, 0)
         End Sub
-        Public Sub LoadFromBuffer(ByVal dsString As String)
+        Public Sub LoadFromBuffer(ByVal dsString As String) Implements ASNA.VisualRPG.Runtime.IDS2.LoadFromBuffer
             If dsString.Length < 4 Then Throw New ASNA.VisualRPG.Runtime.InvalidSourceLengthException()
             Dim dsChars(3) As Char
             dsString.CopyTo(0, dsChars, 0, 4)
             UMANU = ASNA.VisualRPG.Runtime.HelperFunctions.GetDecimalFromZoned(dsChars, 0, 2, 0)
             UDAGU = ASNA.VisualRPG.Runtime.HelperFunctions.GetDecimalFromZoned(dsChars, 2, 2, 0)
         End Sub
-        Public Sub Clear()
+        Public Sub Clear() Implements ASNA.VisualRPG.Runtime.IDS2.Clear
             UMANU = 0
             UDAGU = 0
         End Sub
@@ -463,14 +463,14 @@ Partial Public Class Utangards
             ''' Set in allocateBuffer. populateBuffer reads it, so populateBuffer must not run
             ''' before allocateBuffer has set it.
             ''' </summary>
-            Private buffer As RecordBuffers.Utangards_AM0001P
-            Public KeyAM0001P1 As RecordBuffers.Utangards_AM0001P.AM0001P1.Key
+            Private buffer As a.Utangards_AM0001P
+            Public KeyAM0001P1 As a.Utangards_AM0001P.AM0001P1.Key
             ''' <summary>
             ''' A second key object of the same type as KeyAM0001P1. Both are replaced whenever
             ''' allocateBuffer runs, so references to the old keys held elsewhere stop tracking the
             ''' file.
             ''' </summary>
-            Public KezAM0001P1 As RecordBuffers.Utangards_AM0001P.AM0001P1.Key
+            Public KezAM0001P1 As a.Utangards_AM0001P.AM0001P1.Key
             Public Sub New(ByVal filename As String, ByVal library As String, ByVal recordLength As Integer, ByVal devices As String, ByVal usePassThrough As Boolean, ByVal recordFormatLockWait As Integer, ByVal commitLockLevel As String, ByVal accessIntention As String, ByVal namingConvention As String, ByVal allocateNow As Boolean, ByVal recordFormatLock As Boolean, ByVal errorHandler As [Action])
                 MyBase.New("AM0001P", filename, library, recordLength, devices, usePassThrough, recordFormatLockWait, commitLockLevel, accessIntention, namingConvention, allocateNow, recordFormatLock, errorHandler)
             End Sub
@@ -480,9 +480,9 @@ Partial Public Class Utangards
             ''' in the previous ones are not carried over.
             ''' </summary>
             Protected Overrides Function allocateBuffer() As ASNA.DataGate.Client.AdgDataSet
-                buffer = New RecordBuffers.Utangards_AM0001P
-                KeyAM0001P1 = New RecordBuffers.Utangards_AM0001P.AM0001P1.Key()
-                KezAM0001P1 = New RecordBuffers.Utangards_AM0001P.AM0001P1.Key()
+                buffer = New a.Utangards_AM0001P
+                KeyAM0001P1 = New a.Utangards_AM0001P.AM0001P1.Key()
+                KezAM0001P1 = New a.Utangards_AM0001P.AM0001P1.Key()
                 Return buffer
             End Function
             ''' <summary>
@@ -491,7 +491,7 @@ Partial Public Class Utangards
             ''' fields are Shared, every instance of this class reads the same values.
             ''' </summary>
             Protected Overrides Sub populateBuffer(ByVal format As String)
-                Dim record As RecordBuffers.Utangards_AM0001P.AM0001P1 = buffer.AM0001P1
+                Dim record As a.Utangards_AM0001P.AM0001P1 = buffer.aet
                 record.ATEINK = Utangards.ATEINK
                 record.ATKENN = Utangards.ATKENN
                 record.ATNAFN = Utangards.ATNAFN
@@ -666,6 +666,54 @@ Partial Public Class Utangards
         AM0050P = New Utangards.AM0050P_f("AMFIL/AM0050P", "*FIRST", -1, "*FILE", True, -2, "*NONE", "*NONE", "*NAME", False, True, Nothing)
         Globals.FerliDB.Open()
         AM0050P.Open(Globals.FerliDB, CType(128, ASNA.DataGate.Common.AccessMode), False, False, CType(0, ASNA.DataGate.Common.ServerCursors))
+    End Sub
+    ''' <summary>
+    ''' Instance initializer run by the constructor: memory files, data structures, cell styles and
+    ''' the name array are created, fixed-width fields blanked and indicators set to "0".
+    ''' </summary>
+    Private Sub aes()
+        MemFileU1 = New MemFileU1_f(Me)
+        MemFileU2 = New MemFileU2_f(Me)
+        MemFileU3 = New MemFileU3_f(Me)
+        MemFileLoggU = New MemFileLoggU_f(Me)
+        FRA = New FRA_DS()
+        TIL = New TIL_DS()
+        FDAGS = New FDAGS_DS()
+        UDAGS = New UDAGS_DS()
+        BakColorGrar = New DataGridViewCellStyle()
+        BakcolorHvitur = New DataGridViewCellStyle()
+        BakcolorBlar = New DataGridViewCellStyle()
+        NAARR = New String(30) {}
+        xATKENNstrik = "           "
+        xATKENN = "          "
+        xATNAFN = "                               "
+        xATSKSV = "    "
+        xATHEIM = "                     "
+        xATPONR = "   "
+        xATPOFA = "                     "
+        yATSIMI = "               "
+        yTEGUND = "        "
+        yATSILY = "                                        "
+        yATSIBR = "        "
+        yATSIST = " "
+        xAMTEXT = "                                                  "
+        xAMDAGS = "        "
+        xAMSTUS = "          "
+        xALTEXT = "                              "
+        xALDAGS = "        "
+        xALSTTT = "        "
+        xALSTUS = "                    "
+        wCharKenn = "          "
+        wCharFart = "    "
+        NafnInn = "                               "
+        NafnUt = "                               "
+        Fornafn = "                               "
+        Eftirnafn = "                               "
+        Millinafn = "                               "
+        TESTKTAL = " "
+        wDags6 = "      "
+        aim = "0"c : aio = "0"c : aip = "0"c : aiq = "0"c : air = "0"c : ais = "0"c : ait = "0"c : aiy = "0"c : aiz = "0"c
+        EofInd = "0"c : NotFoundInd = "0"c : NotFound50Ind = "0"c : NotFound01Ind = "0"c
     End Sub
 
 End Class

@@ -11,7 +11,7 @@ Namespace BrinoRen
             ''' in fieldList keep whatever the buffer already held. Names match regardless of case.
             ''' </summary>
             Protected Overrides Sub populateBufferWithFields(recordFormatName As String, fieldList As String())
-                Dim record = buffer.AM0001P1
+                Dim record = buffer.aet
                 Dim i As Integer
                 Dim fieldCount = fieldList.Length
                 ' The condition is tested after the body, so fieldList must hold at least one
@@ -150,7 +150,7 @@ Namespace BrinoRen
             ''' those screen fields show.
             ''' </summary>
             Protected Overrides Sub populateFields()
-                Dim record = buffer.AM0001P1
+                Dim record = buffer.aet
                 Utangards.ATEINK = record.ATEINK
                 Utangards.ATKENN = record.ATKENN
                 Utangards.ATNAFN = record.ATNAFN
@@ -197,7 +197,7 @@ Namespace BrinoRen
             ''' and zero for numbers. ATKENN is reset only when clearUnUsedKeys is False. When it is
             ''' True, ATKENN keeps its current value and every other field is still reset.
             ''' </summary>
-            Friend Overrides Sub ClearAM0001P1(clearUnUsedKeys As Boolean, clearRelationKeys As Boolean)
+            Friend Sub ClearAM0001P1(clearUnUsedKeys As Boolean, clearRelationKeys As Boolean)
                 If (Not clearUnUsedKeys) Then
                     If clearRelationKeys Then
                     End If
@@ -259,13 +259,13 @@ Namespace BrinoRen
         Public Class AM0040P_f
             Inherits ASNA.VisualRPG.Runtime.DBFile
 
-            Private buffer As Talnefen.Utangards_AM0040P
+            Private buffer As HostIntegration.DataBaseAccess.Utangards_AM0040P
             ''' <summary>
             ''' Two key objects of the same type. allocateBuffer replaces both with new instances
             ''' each time it runs, so a reference taken earlier still points at the old object.
             ''' </summary>
-            Public KeyAM0040P1 As Talnefen.Utangards_AM0040P.AM0040P1.Key
-            Public KezAM0040P1 As Talnefen.Utangards_AM0040P.AM0040P1.Key
+            Public KeyAM0040P1 As HostIntegration.DataBaseAccess.Utangards_AM0040P.AM0040P1.Key
+            Public KezAM0040P1 As HostIntegration.DataBaseAccess.Utangards_AM0040P.AM0040P1.Key
             Public Sub New(filename As String, name As String, maxWidth As Integer, picFormat As String, isFile As Boolean, maxRecords As Integer, genOptions As String, extName As String, fileSuffix As String, openForRelativeOnly As Boolean, isExternallyDescribed As Boolean, changeBufferAction As System.Action)
                 ' The first argument is the fixed file name "AM0040P". The filename parameter is
                 ' passed on separately after it.
@@ -278,9 +278,9 @@ Namespace BrinoRen
             ''' dataset.
             ''' </summary>
             Protected Overrides Function allocateBuffer() As ASNA.DataGate.Client.AdgDataSet
-                buffer = New Talnefen.Utangards_AM0040P()
-                KeyAM0040P1 = New Talnefen.Utangards_AM0040P.AM0040P1.Key()
-                KezAM0040P1 = New Talnefen.Utangards_AM0040P.AM0040P1.Key()
+                buffer = New HostIntegration.DataBaseAccess.Utangards_AM0040P()
+                KeyAM0040P1 = New HostIntegration.DataBaseAccess.Utangards_AM0040P.AM0040P1.Key()
+                KezAM0040P1 = New HostIntegration.DataBaseAccess.Utangards_AM0040P.AM0040P1.Key()
                 Return buffer
             End Function
 
@@ -289,7 +289,7 @@ Namespace BrinoRen
             ''' screen. Use populateBufferWithFields when only some fields should change.
             ''' </summary>
             Protected Overrides Sub populateBuffer(recordFormatName As String)
-                Dim record = buffer.AM0040P1
+                Dim record = buffer.AM0040P1Format
                 record.ATEIN2 = Utangards.ATEIN2
                 record.ATNANR = Utangards.ATNANR
                 record.ATKENN = Utangards.ATKENN
@@ -314,7 +314,7 @@ Namespace BrinoRen
             ''' in place, and unlisted record fields keep their buffer values.
             ''' </summary>
             Protected Overrides Sub populateBufferWithFields(recordFormatName As String, fieldList As String())
-                Dim record = buffer.AM0040P1
+                Dim record = buffer.AM0040P1Format
                 Dim i As Integer
                 Dim fieldCount = fieldList.Length
                 Do
@@ -382,7 +382,7 @@ Namespace BrinoRen
             ''' also fills. Reading this file after AM0001P replaces those values on screen.
             ''' </summary>
             Protected Overrides Sub populateFields()
-                Dim record = buffer.AM0040P1
+                Dim record = buffer.AM0040P1Format
                 Utangards.ATEIN2 = record.ATEIN2
                 Utangards.ATNANR = record.ATNANR
                 Utangards.ATKENN = record.ATKENN
@@ -406,7 +406,7 @@ Namespace BrinoRen
             ''' ATKENN is the field kept when clearUnUsedKeys is True. All other fields of the
             ''' format, including those shared with AM0001P_f, are blanked on every call.
             ''' </summary>
-            Friend Overrides Sub ClearAM0040P1(clearUnUsedKeys As Boolean, clearRelationKeys As Boolean)
+            Friend Sub ClearAM0040P1(clearUnUsedKeys As Boolean, clearRelationKeys As Boolean)
                 If (Not clearUnUsedKeys) Then
                     If clearRelationKeys Then
                     End If
@@ -445,9 +445,9 @@ Namespace BrinoRen
             ''' The buffer type is Utangards_AM0041L, but the record it exposes is AM0040P1, so the
             ''' field copies below match AM0040P_f line for line.
             ''' </summary>
-            Private buffer As Talnefen.Utangards_AM0041L
-            Public KeyAM0040P1 As Talnefen.Utangards_AM0041L.AM0040P1.Key
-            Public KezAM0040P1 As Talnefen.Utangards_AM0041L.AM0040P1.Key
+            Private buffer As a.Utangards_AM0041L
+            Public KeyAM0040P1 As a.Utangards_AM0041L.AM0040P1.Key
+            Public KezAM0040P1 As a.Utangards_AM0041L.AM0040P1.Key
             Public Sub New(filename As String, name As String, maxWidth As Integer, picFormat As String, isFile As Boolean, maxRecords As Integer, genOptions As String, extName As String, fileSuffix As String, openForRelativeOnly As Boolean, isExternallyDescribed As Boolean, changeBufferAction As System.Action)
                 ' Passes "AM0041L" as the fixed file name, even though the record format is named
                 ' AM0040P1.
@@ -455,11 +455,11 @@ Namespace BrinoRen
             End Sub
 
             Protected Overrides Function allocateBuffer() As ASNA.DataGate.Client.AdgDataSet
-                buffer = New Talnefen.Utangards_AM0041L()
+                buffer = New a.Utangards_AM0041L()
                 ' Both key objects are typed on AM0041L's own AM0040P1.Key, so they are distinct
                 ' from the keys held by AM0040P_f.
-                KeyAM0040P1 = New Talnefen.Utangards_AM0041L.AM0040P1.Key()
-                KezAM0040P1 = New Talnefen.Utangards_AM0041L.AM0040P1.Key()
+                KeyAM0040P1 = New a.Utangards_AM0041L.AM0040P1.Key()
+                KezAM0040P1 = New a.Utangards_AM0041L.AM0040P1.Key()
                 Return buffer
             End Function
 
@@ -467,7 +467,7 @@ Namespace BrinoRen
             ''' Copies all seventeen fields unconditionally, the same as AM0040P_f.populateBuffer.
             ''' </summary>
             Protected Overrides Sub populateBuffer(recordFormatName As String)
-                Dim record = buffer.AM0040P1
+                Dim record = buffer.formatAM0040P1
                 record.ATEIN2 = Utangards.ATEIN2
                 record.ATNANR = Utangards.ATNANR
                 record.ATKENN = Utangards.ATKENN
@@ -491,7 +491,7 @@ Namespace BrinoRen
             ''' fieldList must hold at least one name, and it is upper-cased in the caller's array.
             ''' </summary>
             Protected Overrides Sub populateBufferWithFields(recordFormatName As String, fieldList As String())
-                Dim record = buffer.AM0040P1
+                Dim record = buffer.formatAM0040P1
                 Dim i As Integer
                 Dim fieldCount = fieldList.Length
                 Do
@@ -556,7 +556,7 @@ Namespace BrinoRen
             ''' was read last decides what the screen shows.
             ''' </summary>
             Protected Overrides Sub populateFields()
-                Dim record = buffer.AM0040P1
+                Dim record = buffer.formatAM0040P1
                 Utangards.ATEIN2 = record.ATEIN2
                 Utangards.ATNANR = record.ATNANR
                 Utangards.ATKENN = record.ATKENN
@@ -581,7 +581,7 @@ Namespace BrinoRen
             ''' is zeroed on every call. With clearUnUsedKeys True, ATRANA keeps its current value
             ''' while ATKENN becomes 0. With False, both are blanked.
             ''' </summary>
-            Friend Overrides Sub ClearAM0040P1(clearUnUsedKeys As Boolean, clearRelationKeys As Boolean)
+            Friend Sub ClearAM0040P1(clearUnUsedKeys As Boolean, clearRelationKeys As Boolean)
                 If (Not clearUnUsedKeys) Then
                     If clearRelationKeys Then
                     End If
@@ -616,17 +616,17 @@ Namespace BrinoRen
         Public Class AM0004P_f
             Inherits ASNA.VisualRPG.Runtime.DBFile
 
-            Private buffer As Talnefen.Utangards_AM0004P
-            Public KeyAM0004P1 As Talnefen.Utangards_AM0004P.AM0004P1.Key
-            Public KezAM0004P1 As Talnefen.Utangards_AM0004P.AM0004P1.Key
+            Private buffer As a.Utangards_AM0004P
+            Public KeyAM0004P1 As a.Utangards_AM0004P.AM0004P1.Key
+            Public KezAM0004P1 As a.Utangards_AM0004P.AM0004P1.Key
             Public Sub New(filename As String, name As String, maxWidth As Integer, picFormat As String, isFile As Boolean, maxRecords As Integer, genOptions As String, extName As String, fileSuffix As String, openForRelativeOnly As Boolean, isExternallyDescribed As Boolean, changeBufferAction As System.Action)
                 MyBase.New("AM0004P", filename, name, maxWidth, picFormat, isFile, maxRecords, genOptions, extName, fileSuffix, openForRelativeOnly, isExternallyDescribed, changeBufferAction)
             End Sub
 
             Protected Overrides Function allocateBuffer() As ASNA.DataGate.Client.AdgDataSet
-                buffer = New Talnefen.Utangards_AM0004P()
-                KeyAM0004P1 = New Talnefen.Utangards_AM0004P.AM0004P1.Key()
-                KezAM0004P1 = New Talnefen.Utangards_AM0004P.AM0004P1.Key()
+                buffer = New a.Utangards_AM0004P()
+                KeyAM0004P1 = New a.Utangards_AM0004P.AM0004P1.Key()
+                KezAM0004P1 = New a.Utangards_AM0004P.AM0004P1.Key()
                 Return buffer
             End Function
 
@@ -634,7 +634,7 @@ Namespace BrinoRen
             ''' Copies all three fields unconditionally.
             ''' </summary>
             Protected Overrides Sub populateBuffer(recordFormatName As String)
-                Dim record = buffer.AM0004P1
+                Dim record = buffer.formatAM0004P1
                 record.ASSVNR = Utangards.ASSVNR
                 record.ASSVFE = Utangards.ASSVFE
                 record.ASSVTG = Utangards.ASSVTG
@@ -644,7 +644,7 @@ Namespace BrinoRen
             ''' fieldList must hold at least one name, and it is upper-cased in the caller's array.
             ''' </summary>
             Protected Overrides Sub populateBufferWithFields(recordFormatName As String, fieldList As String())
-                Dim record = buffer.AM0004P1
+                Dim record = buffer.formatAM0004P1
                 Dim i As Integer
                 Dim fieldCount = fieldList.Length
                 Do
@@ -663,7 +663,7 @@ Namespace BrinoRen
             End Sub
 
             Protected Overrides Sub populateFields()
-                Dim record = buffer.AM0004P1
+                Dim record = buffer.formatAM0004P1
                 Utangards.ASSVNR = record.ASSVNR
                 Utangards.ASSVFE = record.ASSVFE
                 Utangards.ASSVTG = record.ASSVTG
@@ -673,7 +673,7 @@ Namespace BrinoRen
             ''' ASSVNR is reset only when clearUnUsedKeys is False. ASSVFE and ASSVTG are reset on
             ''' every call.
             ''' </summary>
-            Friend Overrides Sub ClearAM0004P1(clearUnUsedKeys As Boolean, clearRelationKeys As Boolean)
+            Friend Sub ClearAM0004P1(clearUnUsedKeys As Boolean, clearRelationKeys As Boolean)
                 If (Not clearUnUsedKeys) Then
                     If clearRelationKeys Then
                     End If
@@ -696,17 +696,17 @@ Namespace BrinoRen
         Public Class AM0005P_f
             Inherits ASNA.VisualRPG.Runtime.DBFile
 
-            Private buffer As Talnefen.Utangards_AM0005P
-            Public KeyAM0005P1 As Talnefen.Utangards_AM0005P.AM0005P1.Key
-            Public KezAM0005P1 As Talnefen.Utangards_AM0005P.AM0005P1.Key
+            Private buffer As a.Utangards_AM0005P
+            Public KeyAM0005P1 As a.Utangards_AM0005P.AM0005P1.Key
+            Public KezAM0005P1 As a.Utangards_AM0005P.AM0005P1.Key
             Public Sub New(filename As String, name As String, maxWidth As Integer, picFormat As String, isFile As Boolean, maxRecords As Integer, genOptions As String, extName As String, fileSuffix As String, openForRelativeOnly As Boolean, isExternallyDescribed As Boolean, changeBufferAction As System.Action)
                 MyBase.New("AM0005P", filename, name, maxWidth, picFormat, isFile, maxRecords, genOptions, extName, fileSuffix, openForRelativeOnly, isExternallyDescribed, changeBufferAction)
             End Sub
 
             Protected Overrides Function allocateBuffer() As ASNA.DataGate.Client.AdgDataSet
-                buffer = New Talnefen.Utangards_AM0005P()
-                KeyAM0005P1 = New Talnefen.Utangards_AM0005P.AM0005P1.Key()
-                KezAM0005P1 = New Talnefen.Utangards_AM0005P.AM0005P1.Key()
+                buffer = New a.Utangards_AM0005P()
+                KeyAM0005P1 = New a.Utangards_AM0005P.AM0005P1.Key()
+                KezAM0005P1 = New a.Utangards_AM0005P.AM0005P1.Key()
                 Return buffer
             End Function
 
@@ -714,7 +714,7 @@ Namespace BrinoRen
             ''' Copies all three fields unconditionally.
             ''' </summary>
             Protected Overrides Sub populateBuffer(recordFormatName As String)
-                Dim record = buffer.AM0005P1
+                Dim record = buffer.AM0005P1Table
                 record.APPONR = Utangards.APPONR
                 record.APPOST = Utangards.APPOST
                 record.APUMBO = Utangards.APUMBO
@@ -724,7 +724,7 @@ Namespace BrinoRen
             ''' fieldList must hold at least one name, and it is upper-cased in the caller's array.
             ''' </summary>
             Protected Overrides Sub populateBufferWithFields(recordFormatName As String, fieldList As String())
-                Dim record = buffer.AM0005P1
+                Dim record = buffer.AM0005P1Table
                 Dim i As Integer
                 Dim fieldCount = fieldList.Length
                 Do
@@ -743,7 +743,7 @@ Namespace BrinoRen
             End Sub
 
             Protected Overrides Sub populateFields()
-                Dim record = buffer.AM0005P1
+                Dim record = buffer.AM0005P1Table
                 Utangards.APPONR = record.APPONR
                 Utangards.APPOST = record.APPOST
                 Utangards.APUMBO = record.APUMBO
@@ -753,7 +753,7 @@ Namespace BrinoRen
             ''' APPONR is reset only when clearUnUsedKeys is False. APPOST and APUMBO are reset on
             ''' every call.
             ''' </summary>
-            Friend Overrides Sub ClearAM0005P1(clearUnUsedKeys As Boolean, clearRelationKeys As Boolean)
+            Friend Sub ClearAM0005P1(clearUnUsedKeys As Boolean, clearRelationKeys As Boolean)
                 If (Not clearUnUsedKeys) Then
                     If clearRelationKeys Then
                     End If
@@ -776,9 +776,9 @@ Namespace BrinoRen
             ''' Moves data between record format AM0006P1 of file AM0006P and the screen fields
             ''' ARIFKO and ARFANG.
             ''' </summary>
-            Private buffer As Talnefen.Utangards_AM0006P
-            Public KeyAM0006P1 As Talnefen.Utangards_AM0006P.AM0006P1.Key
-            Public KezAM0006P1 As Talnefen.Utangards_AM0006P.AM0006P1.Key
+            Private buffer As a.Utangards_AM0006P
+            Public KeyAM0006P1 As a.Utangards_AM0006P.AM0006P1.Key
+            Public KezAM0006P1 As a.Utangards_AM0006P.AM0006P1.Key
             Public Sub New(filename As String, name As String, maxWidth As Integer, picFormat As String, isFile As Boolean, maxRecords As Integer, genOptions As String, extName As String, fileSuffix As String, openForRelativeOnly As Boolean, isExternallyDescribed As Boolean, changeBufferAction As System.Action)
                 MyBase.New("AM0006P", filename, name, maxWidth, picFormat, isFile, maxRecords, genOptions, extName, fileSuffix, openForRelativeOnly, isExternallyDescribed, changeBufferAction)
             End Sub
@@ -788,9 +788,9 @@ Namespace BrinoRen
             ''' key objects with new instances.
             ''' </summary>
             Protected Overrides Function allocateBuffer() As ASNA.DataGate.Client.AdgDataSet
-                buffer = New Talnefen.Utangards_AM0006P()
-                KeyAM0006P1 = New Talnefen.Utangards_AM0006P.AM0006P1.Key()
-                KezAM0006P1 = New Talnefen.Utangards_AM0006P.AM0006P1.Key()
+                buffer = New a.Utangards_AM0006P()
+                KeyAM0006P1 = New a.Utangards_AM0006P.AM0006P1.Key()
+                KezAM0006P1 = New a.Utangards_AM0006P.AM0006P1.Key()
                 Return buffer
             End Function
 
@@ -798,7 +798,7 @@ Namespace BrinoRen
             ''' Copies both fields unconditionally.
             ''' </summary>
             Protected Overrides Sub populateBuffer(recordFormatName As String)
-                Dim record = buffer.AM0006P1
+                Dim record = buffer.AM0006P1Table
                 record.ARIFKO = Utangards.ARIFKO
                 record.ARFANG = Utangards.ARFANG
             End Sub
@@ -807,7 +807,7 @@ Namespace BrinoRen
             ''' fieldList must hold at least one name, and it is upper-cased in the caller's array.
             ''' </summary>
             Protected Overrides Sub populateBufferWithFields(recordFormatName As String, fieldList As String())
-                Dim record = buffer.AM0006P1
+                Dim record = buffer.AM0006P1Table
                 Dim i As Integer
                 Dim fieldCount = fieldList.Length
                 Do
@@ -823,7 +823,7 @@ Namespace BrinoRen
             End Sub
 
             Protected Overrides Sub populateFields()
-                Dim record = buffer.AM0006P1
+                Dim record = buffer.AM0006P1Table
                 Utangards.ARIFKO = record.ARIFKO
                 Utangards.ARFANG = record.ARFANG
             End Sub

@@ -9,7 +9,7 @@ Partial Public Class Utangards
         ''' ARIFKO, two blanks, is reset only when keepKeys is False. ARFANG is blanked on every
         ''' call, whatever clearAll holds.
         ''' </summary>
-        Friend Overrides Sub ClearAM0006P1(keepKeys As Boolean, clearAll As Boolean)
+        Friend Sub ClearAM0006P1(keepKeys As Boolean, clearAll As Boolean)
             If Not keepKeys Then
                 If clearAll Then
                 End If
@@ -67,7 +67,7 @@ Partial Public Class Utangards
         ''' only some fields should reach the buffer.
         ''' </summary>
         Protected Overrides Sub populateBuffer(recordFormat As String)
-            Dim b = buffer.AM0008P1
+            Dim b = buffer.AM0008P1Format
             b.AMKENN = AMKENN
             b.AMAUTH = AMAUTH
             b.AMTEXT = AMTEXT
@@ -79,7 +79,7 @@ Partial Public Class Utangards
         End Sub
 
         Protected Overrides Sub populateBufferWithFields(recordFormat As String, fields As String())
-            Dim b = buffer.AM0008P1
+            Dim b = buffer.AM0008P1Format
             Dim i As Integer = 0
             ' The body runs before the test, so fields must hold at least one name. An empty array
             ' fails on fields(0) before any field is copied. Each name is upper-cased in the
@@ -122,7 +122,7 @@ Partial Public Class Utangards
         ''' before a read do not survive it.
         ''' </summary>
         Protected Overrides Sub populateFields()
-            Dim b = buffer.AM0008P1
+            Dim b = buffer.AM0008P1Format
             AMKENN = b.AMKENN
             AMAUTH = b.AMAUTH
             AMTEXT = b.AMTEXT
@@ -139,7 +139,7 @@ Partial Public Class Utangards
         ''' are reset. clearAll does not change which fields are reset. Strings go back to blanks of
         ''' their full width and numbers go back to 0.
         ''' </summary>
-        Friend Overrides Sub ClearAM0008P1(keepKeys As Boolean, clearAll As Boolean)
+        Friend Sub ClearAM0008P1(keepKeys As Boolean, clearAll As Boolean)
             If Not keepKeys Then
                 If clearAll Then
                 End If
@@ -194,7 +194,7 @@ Partial Public Class Utangards
         End Function
 
         Protected Overrides Sub populateBuffer(recordFormat As String)
-            Dim b = buffer.AM0016P1
+            Dim b = buffer.afa
             b.ALKENN = ALKENN
             b.ALTEXT = ALTEXT
             b.ALSTDD = ALSTDD
@@ -205,7 +205,7 @@ Partial Public Class Utangards
         End Sub
 
         Protected Overrides Sub populateBufferWithFields(recordFormat As String, fields As String())
-            Dim b = buffer.AM0016P1
+            Dim b = buffer.afa
             Dim i As Integer = 0
             Do
                 fields(i) = fields(i).ToUpper()
@@ -235,7 +235,7 @@ Partial Public Class Utangards
         End Sub
 
         Protected Overrides Sub populateFields()
-            Dim b = buffer.AM0016P1
+            Dim b = buffer.afa
             ALKENN = b.ALKENN
             ALTEXT = b.ALTEXT
             ALSTDD = b.ALSTDD
@@ -250,7 +250,7 @@ Partial Public Class Utangards
         ''' With keepKeys True, ALKENN and the four ALST numbers survive. ALTEXT and ALSTUS are
         ''' blanked on every call, whatever clearAll holds.
         ''' </summary>
-        Friend Overrides Sub ClearAM0016P1(keepKeys As Boolean, clearAll As Boolean)
+        Friend Sub ClearAM0016P1(keepKeys As Boolean, clearAll As Boolean)
             If Not keepKeys Then
                 If clearAll Then
                 End If
@@ -304,7 +304,7 @@ Partial Public Class Utangards
         End Function
 
         Protected Overrides Sub populateBuffer(recordFormat As String)
-            Dim b = buffer.AM0011P1
+            Dim b = buffer.afb
             b.ATSKEN = ATSKEN
             b.ATSIMI = ATSIMI
             b.ATSIST = ATSIST
@@ -315,7 +315,7 @@ Partial Public Class Utangards
         End Sub
 
         Protected Overrides Sub populateBufferWithFields(recordFormat As String, fields As String())
-            Dim b = buffer.AM0011P1
+            Dim b = buffer.afb
             Dim i As Integer = 0
             Do
                 fields(i) = fields(i).ToUpper()
@@ -345,7 +345,7 @@ Partial Public Class Utangards
         End Sub
 
         Protected Overrides Sub populateFields()
-            Dim b = buffer.AM0011P1
+            Dim b = buffer.afb
             ATSKEN = b.ATSKEN
             ATSIMI = b.ATSIMI
             ATSIST = b.ATSIST
@@ -356,7 +356,7 @@ Partial Public Class Utangards
         End Sub
 
 
-        Friend Overrides Sub ClearAM0011P1(keepKeys As Boolean, clearAll As Boolean)
+        Friend Sub ClearAM0011P1(keepKeys As Boolean, clearAll As Boolean)
             If Not keepKeys Then
                 If clearAll Then
                 End If
@@ -413,13 +413,13 @@ Partial Public Class Utangards
         End Function
 
         Protected Overrides Sub populateBuffer(recordFormat As String)
-            Dim b = buffer.AM0015P1
+            Dim b = buffer.RecordFormat
             b.ATSIST = ATSIST
             b.ATSITE = ATSITE
         End Sub
 
         Protected Overrides Sub populateBufferWithFields(recordFormat As String, fields As String())
-            Dim b = buffer.AM0015P1
+            Dim b = buffer.RecordFormat
             Dim i As Integer = 0
             Do
                 fields(i) = fields(i).ToUpper()
@@ -434,13 +434,13 @@ Partial Public Class Utangards
         End Sub
 
         Protected Overrides Sub populateFields()
-            Dim b = buffer.AM0015P1
+            Dim b = buffer.RecordFormat
             ATSIST = b.ATSIST
             ATSITE = b.ATSITE
         End Sub
 
 
-        Friend Overrides Sub ClearAM0015P1(keepKeys As Boolean, clearAll As Boolean)
+        Friend Sub ClearAM0015P1(keepKeys As Boolean, clearAll As Boolean)
             If Not keepKeys Then
                 If clearAll Then
                 End If
@@ -491,7 +491,7 @@ Partial Public Class Utangards
         End Function
 
         Protected Overrides Sub populateBuffer(recordFormat As String)
-            Dim b = buffer.AM0018P1
+            Dim b = buffer.RecordFormat
             b.AMARTAL = AMARTAL
             b.AMDAGS = AMDAGS
             b.AMTIMI = AMTIMI
@@ -501,7 +501,7 @@ Partial Public Class Utangards
         End Sub
 
         Protected Overrides Sub populateBufferWithFields(recordFormat As String, fields As String())
-            Dim b = buffer.AM0018P1
+            Dim b = buffer.RecordFormat
             Dim i As Integer = 0
             Do
                 fields(i) = fields(i).ToUpper()
@@ -528,7 +528,7 @@ Partial Public Class Utangards
         End Sub
 
         Protected Overrides Sub populateFields()
-            Dim b = buffer.AM0018P1
+            Dim b = buffer.RecordFormat
             AMARTAL = b.AMARTAL
             AMDAGS = b.AMDAGS
             AMTIMI = b.AMTIMI
@@ -542,7 +542,7 @@ Partial Public Class Utangards
         ''' AMARTAL, AMDAGS and AMTIMI are reset only when keepKeys is False. AMFJOLDI is numeric
         ''' but is zeroed on every call, together with the two text fields.
         ''' </summary>
-        Friend Overrides Sub ClearAM0018P1(keepKeys As Boolean, clearAll As Boolean)
+        Friend Sub ClearAM0018P1(keepKeys As Boolean, clearAll As Boolean)
             If Not keepKeys Then
                 If clearAll Then
                 End If
@@ -595,14 +595,14 @@ Partial Public Class Utangards
         End Function
 
         Protected Overrides Sub populateBuffer(recordFormat As String)
-            Dim b = buffer.AM0050P1
+            Dim b = buffer.RecordFormat
             b.ALKENN = ALKENN
             b.ALSNAF = ALSNAF
             b.ALBNAF = ALBNAF
         End Sub
 
         Protected Overrides Sub populateBufferWithFields(recordFormat As String, fields As String())
-            Dim b = buffer.AM0050P1
+            Dim b = buffer.RecordFormat
             Dim i As Integer = 0
             Do
                 fields(i) = fields(i).ToUpper()
@@ -620,7 +620,7 @@ Partial Public Class Utangards
         End Sub
 
         Protected Overrides Sub populateFields()
-            Dim b = buffer.AM0050P1
+            Dim b = buffer.RecordFormat
             ALKENN = b.ALKENN
             ALSNAF = b.ALSNAF
             ALBNAF = b.ALBNAF
@@ -630,7 +630,7 @@ Partial Public Class Utangards
         ''' <summary>
         ''' ALKENN survives a keepKeys clear, while both name fields are blanked on every call.
         ''' </summary>
-        Friend Overrides Sub ClearAM0050P1(keepKeys As Boolean, clearAll As Boolean)
+        Friend Sub ClearAM0050P1(keepKeys As Boolean, clearAll As Boolean)
             If Not keepKeys Then
                 If clearAll Then
                 End If
@@ -669,7 +669,7 @@ Partial Public Class Utangards
         End Function
 
         Protected Overrides Sub populateBuffer(recordFormat As String)
-            Dim rec = buffer.MemFile1Fmt
+            Dim rec = buffer.MemFile1Rec
             Dim f = parent
             ' Trailing blanks are stripped on the way into the memory record, so "ABC" followed by
             ' blanks is stored as "ABC". populateFields restores the fixed width when the record
@@ -690,7 +690,7 @@ Partial Public Class Utangards
         End Sub
 
         Protected Overrides Sub populateBufferWithFields(recordFormat As String, fields As String())
-            Dim rec = buffer.MemFile1Fmt
+            Dim rec = buffer.MemFile1Rec
             Dim f = parent
             Dim i As Integer = 0
             Do
@@ -735,7 +735,7 @@ Partial Public Class Utangards
         End Sub
 
         Protected Overrides Sub populateFields()
-            Dim rec = buffer.MemFile1Fmt
+            Dim rec = buffer.MemFile1Rec
             Dim f = parent
             ' This restores the width the form field has everywhere else. It is 11 here, matching
             ' the eleven blanks written by ClearMemFile1Fmt, so a three-character value comes back
@@ -755,7 +755,7 @@ Partial Public Class Utangards
         End Sub
 
 
-        Friend Overrides Sub ClearMemFile1Fmt(keepKeys As Boolean, clearAll As Boolean)
+        Friend Sub ClearMemFile1Fmt(keepKeys As Boolean, clearAll As Boolean)
             Dim p = parent
             ' keepKeys is ignored here. With clearAll False nothing is reset at all. Only a full
             ' clear blanks the form fields, each to the width populateFields restores.
@@ -801,7 +801,7 @@ Partial Public Class Utangards
         End Function
 
         Protected Overrides Sub populateBuffer(recordFormat As String)
-            Dim rec = buffer.MemFile2Fmt
+            Dim rec = buffer.MemFile2Rec
             Dim f = parent
             rec.yATSIMI = f.yATSIMI.TrimEnd()
             rec.yTEGUND = f.yTEGUND.TrimEnd()
@@ -812,7 +812,7 @@ Partial Public Class Utangards
         End Sub
 
         Protected Overrides Sub populateBufferWithFields(recordFormat As String, fields As String())
-            Dim rec = buffer.MemFile2Fmt
+            Dim rec = buffer.MemFile2Rec
             Dim f = parent
             Dim i As Integer = 0
             Do
@@ -840,7 +840,7 @@ Partial Public Class Utangards
         End Sub
 
         Protected Overrides Sub populateFields()
-            Dim rec = buffer.MemFile2Fmt
+            Dim rec = buffer.MemFile2Rec
             Dim f = parent
             ' These widths (15, 8, 40, 8 and 1) match the blank literals in ClearMemFile2Fmt.
             ' yATSIST comes back as a single character.
@@ -856,7 +856,7 @@ Partial Public Class Utangards
         ''' <summary>
         ''' keepKeys is ignored, and nothing is reset unless clearAll is True.
         ''' </summary>
-        Friend Overrides Sub ClearMemFile2Fmt(keepKeys As Boolean, clearAll As Boolean)
+        Friend Sub ClearMemFile2Fmt(keepKeys As Boolean, clearAll As Boolean)
             Dim p = parent
             If clearAll Then
                 p.yATSIMI = "               "
@@ -891,7 +891,7 @@ Partial Public Class Utangards
         End Function
 
         Protected Overrides Sub populateBuffer(recordFormat As String)
-            Dim rec = buffer.MemFile3Fmt
+            Dim rec = buffer.MemFile3Rec
             Dim f = parent
             ' xAMTEXT, xAMDAGS and xAMSTUS lose their trailing blanks here. xAMRRN1 is copied as
             ' it is.
@@ -902,7 +902,7 @@ Partial Public Class Utangards
         End Sub
 
         Protected Overrides Sub populateBufferWithFields(recordFormat As String, fields As String())
-            Dim rec = buffer.MemFile3Fmt
+            Dim rec = buffer.MemFile3Rec
             Dim f = parent
             Dim i As Integer = 0
             Do

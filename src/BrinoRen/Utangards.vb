@@ -13,6 +13,8 @@ Partial Public Class Utangards
     <IndicatorType> <DimArrayType(New Integer() {100})> Protected Indicators() As Char
     <IndicatorType> Protected IndicatorLR As Char
     <IndicatorType> Protected IndicatorRT As Char
+    Dim zo() As Char, zp, zq As Char
+    Dim aim, aio, aip, aiq, air, ais, ait, aiy, aiz, EofInd, NotFoundInd, NotFound50Ind, NotFound01Ind As Char
 
     ''' <summary>
     ''' These record fields are Shared, so every open instance of this form reads and writes the
