@@ -132,9 +132,9 @@ Partial Public Class Utangards
             AM0041L.ReadSeq("*FILE", False, False)
             aip = If(If(aip = "0"c, System.Convert.ToBoolean(System.Threading.Thread.GetData(System.Threading.Thread.GetNamedDataSlot("%eof"))), True), "1"c, "0"c)
         End If
-        ' End of file on the first read means the file is empty, so a message is shown and the
-        ' form is closed.
-        If aip = "1"c Then
+        ' End of file on the first read into an empty list means the file is empty, so a message
+        ' is shown and the form is closed.
+        If aip = "1"c AndAlso DataGrid1RRN = 0 Then
             MessageBox.Show(Me, "Hafið samband við Hugvirki ef þið viljið fá gögn í Utangarðsskrá !", "ATH - Engin gögn eru í Utangarðsskránni hjá ykkur", MessageBoxButtons.OK, MessageBoxIcon.Information, MessageBoxDefaultButton.Button1)
             Me.Close()
         End If
