@@ -3,8 +3,16 @@ Imports BrinoRen
 ''' <summary>The register of persons outside the national register, driven through its controls.</summary>
 Public Class UtangardsTests
     Implements IDisposable
-    Private ReadOnly Data As New TestData()
+    ' The form's files are Shared, opened once per process on the database of that moment, so all
+    ' tests here share one data folder, emptied before each test.
+    Private Shared ReadOnly Data As New TestData()
     Private Form As Utangards
+
+    Public Sub New()
+        Dim dir As String = IO.Path.Combine(Data.Folder, "AMFIL")
+        If IO.Directory.Exists(dir) Then IO.Directory.Delete(dir, True)
+        Globals.xgblTimerTimi2 = 30 * (60 * 1000)
+    End Sub
 
     ''' <summary>The ID of person i (1-based): 1001000009, 1002000009, ...</summary>
     Private Shared Function Kt(i As Integer) As String
@@ -116,8 +124,9 @@ Public Class UtangardsTests
     <Fact>
     Public Sub SearchInputErrorsAreReported()
         Open(1)
+        C(Of TextBox)("IOKENN").Focus()
         C(Of TextBox)("IOKENN").Text = "12a"
-        Assert.Equal({"Bara mega vera tölustafir í kennitölusvæðinu"}, Answering(Sub() Raise("IOKENN", "OnLostFocus", EventArgs.Empty)))
+        Assert.Equal({"Bara mega vera tölustafir í kennitölusvæðinu"}, Answering(Sub() C(Of TextBox)("IONAFN").Focus()))
         C(Of TextBox)("IOKENN").Text = ""
         Assert.Equal({"Setja þarf inn kennitölu eða nafn"}, Answering(Sub() C(Of Button)("btnLeita").PerformClick()))
     End Sub
@@ -200,7 +209,7 @@ Public Class UtangardsTests
         C(Of TextBox)("txtAnnall").Text = "Hringdi"
         C(Of Button)("btnAddAnnall").PerformClick()
         Assert.Equal({"Fyrsta", "Hringdi"}, Rows("dataGrid3", "yAMTEXT"))
-        Dim note As Dictionary(Of String, String) = Data.Records("AM0008P1").Last()
+        Dim note As Dictionary(Of String, String) = Data.Records("AM0008P1").Single(Function(r) r("AMTEXT").Trim() = "Hringdi")
         Assert.Equal(Kt(1), note("AMKENN"))
         Assert.Equal(Date.Today.Year.ToString(), note("AMSTAA"))
         C(Of TextBox)("txtAnnall").Text = ""
@@ -231,7 +240,7 @@ Public Class UtangardsTests
         Assert.Equal("Búið að uppfæra færsluna", C(Of Label)("MSG").Text)
         Assert.Equal({"5550000", "5551234"}, Data.Records("AM0011P1").Select(Function(r) r("ATSIMI")).OrderBy(Function(s) s))
 
-        C(Of DataGridView)("dataGrid2").CurrentCell = C(Of DataGridView)("dataGrid2").Rows(1).Cells("zATSIMI")
+        C(Of DataGridView)("dataGrid2").CurrentCell = C(Of DataGridView)("dataGrid2").Rows(0).Cells("zATSIMI")
         C(Of ToolStripMenuItem)("toolStripMnyEyda").PerformClick()
         C(Of Button)("btnSimiEyda").PerformClick()
         Assert.Equal("Búið að eyða færslunnni", C(Of Label)("MSG").Text)
