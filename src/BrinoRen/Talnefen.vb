@@ -43,6 +43,11 @@ Partial Public Class Talnefen
         Call Kerfiskennitolur1.ShowDialog()
     End Sub
 
+    Private Sub btnUtangards_Click(sender As Object, e As EventArgs) Handles btnUtangards.Click
+        Dim Utangards1 As Utangards = New Utangards
+        Call Utangards1.ShowDialog()
+    End Sub
+
     Private Sub btnPostnumer_Click(sender As Object, e As EventArgs) Handles btnPostnumer.Click
         Dim Postnumer1 As Postnumer = New Postnumer
         Call Postnumer1.ShowDialog()

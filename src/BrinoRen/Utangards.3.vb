@@ -132,9 +132,9 @@ Partial Public Class Utangards
             AM0041L.ReadSeq("*FILE", False, False)
             aip = If(If(aip = "0"c, System.Convert.ToBoolean(System.Threading.Thread.GetData(System.Threading.Thread.GetNamedDataSlot("%eof"))), True), "1"c, "0"c)
         End If
-        ' End of file on the first read means the file is empty, so a message is shown and the
-        ' form is closed.
-        If aip = "1"c Then
+        ' End of file on the first read into an empty list means the file is empty, so a message
+        ' is shown and the form is closed.
+        If aip = "1"c AndAlso DataGrid1RRN = 0 Then
             MessageBox.Show(Me, "Hafið samband við Hugvirki ef þið viljið fá gögn í Utangarðsskrá !", "ATH - Engin gögn eru í Utangarðsskránni hjá ykkur", MessageBoxButtons.OK, MessageBoxIcon.Information, MessageBoxDefaultButton.Button1)
             Me.Close()
         End If
@@ -284,7 +284,7 @@ Partial Public Class Utangards
     ''' <summary>
     ''' Landleitingarsvæðið =  Kennitala 
     ''' </summary>
-    Private Sub IOKENN_KeyDown_1(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs)
+    Private Sub IOKENN_KeyDown_1(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles IOKENN.KeyDown
         IOKENN.BackColor = Color.LemonChiffon
         IONAFN.BackColor = Color.White
         IONAFN.Text = ""
@@ -357,7 +357,7 @@ Partial Public Class Utangards
     ''' Setur inn upplýsingar í þegar leitað er eftir nafni
     ''' Getur ekki verið fyrr en nafnsvæði hefur verið yfirfarið
     ''' </summary>
-    Private Sub IONAFN_KeyDown_1(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs)
+    Private Sub IONAFN_KeyDown_1(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles IONAFN.KeyDown
         IOKENN.BackColor = Color.White
         IOKENN.Text = ""
         IONAFN.BackColor = Color.LemonChiffon
@@ -367,7 +367,7 @@ Partial Public Class Utangards
                 ' "ekkert" searches with a blank name. Any other text is padded to the
                 ' 31-character key first.
                 If HelperFunctions.CompareStrings(Me.IONAFN.Text, "ekkert") = 0 Then
-                    NafnInn = "                               "
+                    NafnUt = "                               "
                 Else
                     NafnInn = FixedString.AdjustRightLength(Me.IONAFN.Text.Trim(), 31)
                     Call Rodun()
@@ -389,7 +389,7 @@ Partial Public Class Utangards
         IONAFN.BackColor = Color.White
         IONAFN.Text = ""
     End Sub
-    Private Sub IOKENN_LostFocus_1(sender As Object, e As EventArgs)
+    Private Sub IOKENN_LostFocus_1(sender As Object, e As EventArgs) Handles IOKENN.LostFocus
         Dim wKennTMP As String = " "
         wBokstafurIKennitolu = False
 
