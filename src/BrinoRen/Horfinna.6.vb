@@ -165,8 +165,7 @@ Partial Public Class Horfinna
     End Sub
     Private Sub btnChange_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnChange.Click
         wSimanumer = CDec(0)
-        ' An empty box is refused with a message. A single space is handled below by leaving
-        ' silently.
+        ' An empty or all-blank box is refused with a message (the comparison pads with blanks).
         If HelperFunctions.CompareStrings(txtwNumer.Text, "") = 0 Then
             Dim WindowTarget As IWin32Window = Me
             MessageBox.Show(WindowTarget, "ATH: Slá þarf inn símanúmer !", _

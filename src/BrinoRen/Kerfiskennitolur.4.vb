@@ -233,8 +233,7 @@ Namespace BrinoRen
 
         Private Sub btnChange_Click(sender As Object, e As EventArgs) Handles btnChange.Click
             wSimanumer = 0D
-            ' Only text equal to "" is rejected here. Text equal to a single space matches neither
-            ' branch, and nothing happens.
+            ' Empty or all-blank text is rejected here (the comparison pads with blanks).
             If HelperFunctions.CompareStrings(txtwNumer.Text, "") = 0 Then
                 MessageBox.Show(Me, "ATH: Slá þarf inn símanúmer !", "Setja þarf símanúmer", MessageBoxButtons.OK, MessageBoxIcon.Error, MessageBoxDefaultButton.Button1)
             ElseIf HelperFunctions.CompareStrings(txtwNumer.Text, " ") <> 0 Then

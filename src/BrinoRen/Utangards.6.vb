@@ -33,7 +33,7 @@ Partial Public Class Utangards
 
     Private Sub btnAddAnnall_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnAddAnnall.Click
 
-        ' Only a completely empty box is rejected; text made only of spaces passes this check.
+        ' An empty or all-blank box is rejected (the comparison pads with blanks).
         If HelperFunctions.CompareStrings(txtAnnall.Text, "") = 0 Then
             MessageBox.Show(Me, "Þú þarft að setja einhvern texta í færsluna", "Texta vantar... ", MessageBoxButtons.OK, MessageBoxIcon.Information, MessageBoxDefaultButton.Button1)
         Else
