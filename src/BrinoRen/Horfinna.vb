@@ -1,4 +1,4 @@
-﻿Imports ASNA.VisualRPG.Runtime
+Imports ASNA.VisualRPG.Runtime
 
 Namespace BrinoRen
 Partial Public Class Horfinna
