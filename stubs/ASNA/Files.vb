@@ -103,7 +103,6 @@ Namespace ASNA.VisualRPG.Runtime
         Private afterRecord As DataRow
         Private afterKey As Object()
         Private seekKey As AdgKeyTable
-        Private seekParts As Integer
         Private seekAfterEqual As Boolean
         Private positioned As Boolean
 
@@ -153,8 +152,7 @@ Namespace ASNA.VisualRPG.Runtime
 
         Private Function Ordered() As List(Of DataRow)
             Dim rows As List(Of DataRow) = Store.Rows()
-            Dim keyed As List(Of DataRow) = rows.OrderBy(Function(r) r, Comparer(Of DataRow).Create(Function(x, y) Compare(x, Function(f) y(f), keyFields))).ToList()
-            Return keyed
+            Return rows.OrderBy(Function(r) r, Comparer(Of DataRow).Create(Function(x, y) Compare(x, Function(f) y(f), keyFields))).ToList()
         End Function
 
         Private Shared Function Parts(key As AdgKeyTable) As IEnumerable(Of String)
