@@ -252,7 +252,7 @@ Partial Public Class Horfinna
 
         ' When the last row comes into view, MemFileH1Load is called again to add rows while
         ' scrolling.
-        If (dataGrid1.DisplayedRowCount(False) + dataGrid1.FirstDisplayedScrollingRowIndex >= dataGrid1.RowCount) Then
+        If (dataGrid1.DisplayedRowCount(False) + dataGrid1.VerticalScrollingOffset \ dataGrid1.RowTemplate.Height >= dataGrid1.RowCount) Then
 
             Me.Cursor = Cursors.WaitCursor
 

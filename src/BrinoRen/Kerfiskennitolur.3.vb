@@ -108,7 +108,7 @@ Private Sub dataGrid1_Scroll(sender As System.Object, e As System.Windows.Forms.
     wTeljaskroll = FixedDecimal.Truncate(wTeljaskroll + 1D, 5, 0, False)
         ' MemFile1Load runs only once the last grid row is in view; any other scroll just adds to
         ' the counter.
-        If dataGrid1.DisplayedRowCount(False) + dataGrid1.FirstDisplayedScrollingRowIndex < dataGrid1.RowCount Then
+        If dataGrid1.DisplayedRowCount(False) + dataGrid1.VerticalScrollingOffset \ dataGrid1.RowTemplate.Height < dataGrid1.RowCount Then
         Else
             Me.Cursor = Cursors.WaitCursor
             Call MemFile1Load()

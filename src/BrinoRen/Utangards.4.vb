@@ -204,7 +204,7 @@ Partial Public Class Utangards
     Private Sub dataGrid1_Scroll(ByVal sender As System.Object, ByVal e As System.Windows.Forms.ScrollEventArgs) Handles dataGrid1.Scroll
         wTeljaskroll += 1
         Dim Hvad As Decimal = dataGrid1.DisplayedRowCount(False)
-        Hvad += dataGrid1.FirstDisplayedScrollingRowIndex
+        Hvad += dataGrid1.VerticalScrollingOffset \ dataGrid1.RowTemplate.Height
         ' More rows are read only when the last row is on screen: 20 rows shown from index 80 of
         ' 100 gives 100, which triggers a load. Nothing is cleared, so the new rows continue from
         ' where the previous load left the file.

@@ -122,13 +122,10 @@ Public Class HorfinnaTests
         SeedRegister(60)
         Open()
         Dim grid As DataGridView = C(Of DataGridView)("dataGrid1")
-        grid.FirstDisplayedScrollingRowIndex = grid.RowCount - 1
-        Raise(grid, "OnScroll", New ScrollEventArgs(ScrollEventType.EndScroll, grid.RowCount - 1))
-        Assert.Equal(64, grid.RowCount)
-        Assert.Equal("Maður 60", Cells("wATNAFN").Last())
-        ' Scrolling again at the end of the register adds nothing and keeps the form open.
-        Assert.Empty(Answering(Sub() Raise(grid, "OnScroll", New ScrollEventArgs(ScrollEventType.EndScroll, grid.RowCount - 1))))
+        ' The wheel goes on past the next rows to the end of the register: nothing more, the form stays open.
+        Assert.Empty(Answering(Sub() WheelToEnd(grid)))
         Assert.Equal({64, True}, {CObj(grid.RowCount), Form.Visible})
+        Assert.Equal("Maður 60", Cells("wATNAFN").Last())
     End Sub
 
     <Fact>

@@ -110,9 +110,7 @@ Public Class KerfiskennitolurTests
     <Fact>
     Public Sub ScrollToEndAddsNextRows()
         Show()
-        Dim g As DataGridView = Ctl(Of DataGridView)("dataGrid1")
-        g.FirstDisplayedScrollingRowIndex = g.RowCount - 1
-        Raise(g, "OnScroll", New ScrollEventArgs(ScrollEventType.LargeIncrement, g.RowCount - 1))
+        WheelToEnd(Ctl(Of DataGridView)("dataGrid1"))
         Dim ids As String() = Grid("dataGrid1", "wATKERFI")
         Assert.Equal(45, ids.Length)
         Assert.Equal("1000000045", ids(44))

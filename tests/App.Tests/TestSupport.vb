@@ -74,6 +74,19 @@ Public Module FormAccess
     End Sub
 
     ''' <summary>
+    ''' Turns the mouse wheel down over a grid a notch at a time, as a user scrolls, until its
+    ''' vertical scroll position stops moving (at most 100 notches).
+    ''' </summary>
+    Public Sub WheelToEnd(grid As DataGridView)
+        For notch As Integer = 1 To 100
+            Application.DoEvents()
+            Dim before As Integer = grid.VerticalScrollingOffset
+            CallPrivate(grid, "OnMouseWheel", New MouseEventArgs(MouseButtons.None, 0, 5, 5, -120))
+            If grid.VerticalScrollingOffset = before Then Exit For
+        Next
+    End Sub
+
+    ''' <summary>
     ''' Runs an action; every message box it shows is answered with the given result. Returns the
     ''' texts shown, in order.
     ''' </summary>

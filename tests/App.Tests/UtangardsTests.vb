@@ -100,15 +100,11 @@ Public Class UtangardsTests
     <Fact>
     Public Sub ScrollingToTheEndLoadsTheNextRows()
         Open(45)
-        Dim grid As DataGridView = C(Of DataGridView)("dataGrid1")
-        grid.FirstDisplayedScrollingRowIndex = 39
-        Raise("dataGrid1", "OnScroll", New ScrollEventArgs(ScrollEventType.SmallIncrement, 39))
+        ' The wheel goes on past the next rows to the true end of the register: nothing more, the window stays open.
+        Dim shown As List(Of String) = Answering(Sub() WheelToEnd(C(Of DataGridView)("dataGrid1")))
         Assert.Equal(Enumerable.Range(1, 45).Select(Function(i) Kt(i)), Rows("dataGrid1", "wATKENN"))
-        ' At the true end of the register another scroll adds nothing and keeps the window open.
-        Dim shown As List(Of String) = Answering(Sub() Raise("dataGrid1", "OnScroll", New ScrollEventArgs(ScrollEventType.SmallIncrement, 44)))
         Assert.Empty(shown)
         Assert.False(Form.IsDisposed)
-        Assert.Equal(45, grid.Rows.Count)
     End Sub
 
     <Fact>
