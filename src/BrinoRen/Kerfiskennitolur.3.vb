@@ -154,9 +154,10 @@ End Sub
 #Region "Kerfiskennitolur_MouseClick M o u s e C l i c k"
 ''' <summary>
 ''' A single click only positions MemFileU1 on the row and clears the detail view; the person's data
-''' loads on double click.
+''' loads on double click. A right click, which opens the list's menu, leaves both alone.
 ''' </summary>
 Private Sub dataGrid1_MouseClick(sender As System.Object, e As System.Windows.Forms.MouseEventArgs) Handles dataGrid1.MouseClick
+    If e.Button = MouseButtons.Right Then Exit Sub
     cRRN1 = FixedDecimal.Truncate(AVRConvert.ToDecimal(dataGrid1.SelectedRows(0).Cells("wRRN1").Value.ToString()), 5, 0, False)
     MemFileU1.ChainRRN("*FILE", AVRConvert.ToInt32(cRRN1), False)
     Call HreinsaEinst()

@@ -261,7 +261,8 @@ Partial Public Class Utangards
     Private Sub dataGrid1_MouseClick(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles dataGrid1.MouseClick
 
         ' A single click only moves to the row and clears the details; the person is shown on
-        ' double-click.
+        ' double-click. A right click, which opens the list's menu, leaves both alone.
+        If e.Button = MouseButtons.Right Then Exit Sub
         cRRN1 = CDec(dataGrid1.SelectedRows(0).Cells("wRRN1").Value.ToString)
         MemFileU1.ChainRRN("*FILE", CInt(cRRN1), False)
 

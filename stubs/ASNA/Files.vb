@@ -222,12 +222,11 @@ Namespace ASNA.VisualRPG.Runtime
 
         Public Overrides Sub Write(formatName As String, indicators As Char(), Optional ByRef errorInd As Char = "0"c)
             populateBuffer(formatName)
-            Dim store As RecordStore = Me.Store
-            If store.Rows().Any(Function(r) Compare(r, Function(f) View(f), keyFields) = 0) Then
+            If KeyTaken(Nothing) Then
                 errorInd = "1"c
                 Return
             End If
-            store.Add(View)
+            Store.Add(View)
         End Sub
 
         Public Overrides Sub Update(formatName As String, indicators As Char(), Optional ByRef errorInd As Char = "0"c)
@@ -236,8 +235,17 @@ Namespace ASNA.VisualRPG.Runtime
                 Return
             End If
             populateBuffer(formatName)
+            If KeyTaken(current) Then
+                errorInd = "1"c
+                Return
+            End If
             Store.Replace(current, View)
         End Sub
+
+        ''' <summary>Whether a record other than the given one already holds the key now in the buffer.</summary>
+        Private Function KeyTaken(except As DataRow) As Boolean
+            Return Store.Rows().Any(Function(r) r IsNot except AndAlso Compare(r, Function(f) View(f), keyFields) = 0)
+        End Function
 
         Public Sub DeleteCurrent(formatName As String, ByRef errorInd As Char)
             If current Is Nothing OrElse current.RowState = DataRowState.Detached Then

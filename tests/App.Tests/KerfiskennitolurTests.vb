@@ -270,6 +270,18 @@ Public Class KerfiskennitolurTests
     End Sub
 
     <Fact>
+    Public Sub ChangeOntoAnotherOfThePersonsNumbersIsRefused()
+        Data.Seed("AM0011P1", "ATSKEN=1000000007|ATSIMI=5551234|ATSIST=H|ATSILY=Heimasími", "ATSKEN=1000000007|ATSIMI=8881234|ATSIST=V|ATSILY=Vinnusími")
+        Show()
+        Open("1000000007")
+        Dim before As String() = Phones()
+        PhoneMode("toolStripMnuBreyta")
+        Ctl(Of TextBox)("txtwNumer").Text = "8881234"
+        Assert.Equal({"Ekki var hægt að breyta færslu !"}, Answering(Sub() Ctl(Of Button)("btnChange").PerformClick()))
+        Assert.Equal(before, Phones())
+    End Sub
+
+    <Fact>
     Public Sub DeletePhone()
         Show()
         Open("1000000007")
@@ -292,6 +304,8 @@ Public Class KerfiskennitolurTests
     Public Sub CopyMenus()
         Show()
         Open("1000000010")
+        ' The list's menu opens on a right click, which raises the grid's MouseClick too.
+        Raise(Ctl(Of DataGridView)("dataGrid1"), "OnMouseClick", New MouseEventArgs(MouseButtons.Right, 1, 5, 5, 0))
         Ctl(Of ToolStripMenuItem)("MnuAfritaKerfis").PerformClick()
         Assert.Equal("1000000010", Clipboard.GetText())
         Ctl(Of ToolStripMenuItem)("MnuAfritaKtolu").PerformClick()

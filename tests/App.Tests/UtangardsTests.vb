@@ -267,6 +267,16 @@ Public Class UtangardsTests
     End Sub
 
     <Fact>
+    Public Sub CopyLineAfterRightClickKeepsThePostcodeAndPlace()
+        OpenPerson()
+        View(0)
+        ' The list's menu opens on a right click, which raises the grid's MouseClick too.
+        Raise("dataGrid1", "OnMouseClick", New MouseEventArgs(MouseButtons.Right, 1, 5, 5, 0))
+        C(Of ToolStripMenuItem)("MnuAfritaLinu").PerformClick()
+        Assert.Equal(Kt(1) & "  Jón Jónsson   Laugavegur 1  101 Reykjavík  DK Danmörk", Clipboard.GetText())
+    End Sub
+
+    <Fact>
     Public Sub TilBakaCloses()
         Open(1)
         C(Of Button)("btnBuid").PerformClick()
