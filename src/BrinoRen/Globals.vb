@@ -101,6 +101,10 @@ Public Class Globals
                 ' Only an exact "OK" continues. The initial two-space value leads to Exit.
                 If ( xgblTilBaka.ToString() = "OK") Then
                     Call FerliDB.Open( ErrorIndicator )
+                    If ErrorIndicator = "1"c Then
+                        System.Windows.Forms.Application.Exit()
+                        Return
+                    End If
                     Upphafsmynd.Hide()
                     Dim Talnefen1 As Talnefen = New Talnefen
                     Call Talnefen1.ShowDialog()
@@ -123,6 +127,10 @@ Public Class Globals
                     Call Grunnar2.ShowDialog()
                     If ( xgblTilBaka.ToString() = "OK") Then
                         Call FerliDB.Open( ErrorIndicator )
+                        If ErrorIndicator = "1"c Then
+                            System.Windows.Forms.Application.Exit()
+                            Return
+                        End If
                         Upphafsmynd.Hide()
                         Dim Talnefen1 As Talnefen = New Talnefen
                         Call Talnefen1.ShowDialog()
