@@ -243,6 +243,7 @@ Partial Public Class Horfinna
     Private Sub btnSimiEyda_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnSimiEyda.Click
         ' The record to delete is found by the number loaded into the panel, not by the box, which
         ' is disabled in delete mode.
+        wSimanumer = CDec(0)
         wSimanumer = MemUnit.MemUnitsToDecimal(MemUnit.MergeRight(MemUnit.CharToMemUnitsSigned(yATSIMI.Trim()), MemUnit.DecimalToMemUnitsSigned(wSimanumer, 15, 0)), 15, 0)
         Thread.SetData(Thread.GetNamedDataSlot("%error"), False)
         With TryCast(AM0011P, AM0011P_f).KeyAM0011P1
@@ -439,6 +440,7 @@ Partial Public Class Horfinna
 
         ' Reads the relative record number from the hidden wRRN1 cell and positions MemFileH1 on
         ' that row.
+        If dataGrid1.SelectedRows.Count = 0 Then Exit Sub
         cRRN1 = FixedDecimal.Truncate(AVRConvert.ToDecimal(dataGrid1.SelectedRows(0).Cells("wRRN1").Value.ToString()), 5, 0, False)
 
         DirectCast(MemFileH1, RpgFile).ChainRRN("*FILE", AVRConvert.ToInt32(cRRN1), False)
