@@ -248,7 +248,11 @@ Private Sub Einstaklingur()
         lykill05.KeyPartCount = 1
         AM0005P.ChainKey("*FILE", DirectCast(AM0005P, AM0005P_f).KeyAM0005P1, False)
         agp = If(agp = "0"c AndAlso Not Convert.ToBoolean(Thread.GetData(Thread.GetNamedDataSlot("%notfound"))), "0"c, "1"c)
-        txtEPostfang.Text = FixedDecimal.ConvertToString(ATPONR, 3, 0, False) & " " & APPOST
+        If agp = "0"c Then
+            txtEPostfang.Text = FixedDecimal.ConvertToString(ATPONR, 3, 0, False) & " " & APPOST
+        Else
+            txtEPostfang.Text = FixedDecimal.ConvertToString(ATPONR, 3, 0, False) & " - Finnst ekki"
+        End If
     End If
     If HelperFunctions.CompareStrings(ATSVPO, "    ") <> 0 Then
         txtESvfelag.Visible = True
