@@ -174,7 +174,7 @@ Namespace BrinoRen
                 txtwNumer.Enabled = False
                 txtwLysing.Enabled = False
                 cbogSimaTeg.Enabled = False
-                MSG.Text = "Nú er hægt að breyta gildinu"
+                MSG.Text = "Nú er hægt að eyða færslunni"
 
                 groupBoxSimi.Visible = True
                 LoadSimaData()
