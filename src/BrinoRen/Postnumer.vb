@@ -213,6 +213,7 @@ Partial Public Class Postnumer
         'Setja nýja færslu inn
 
         LoadFields()                'Bæta gögnum í pakka
+        APUMBO = 0
         Thread.SetData(Thread.GetNamedDataSlot("%error"), False)
         Dim file As DBFile = AM0005P
         Dim result As Char = "0"c
