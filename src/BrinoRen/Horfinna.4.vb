@@ -209,6 +209,7 @@ Partial Public Class Horfinna
 
         ' wRRN1 holds the row's record number in MemFileH1, so the chain re-reads that row's
         ' fields before NaiAdila shows them.
+        If dataGrid1.SelectedRows.Count = 0 Then Exit Sub
         cRRN1 = FixedDecimal.Truncate(AVRConvert.ToDecimal(dataGrid1.SelectedRows(0).Cells("wRRN1").Value.ToString()), 5, 0, False)
 
         MemFileH1.ChainRRN("*FILE", CInt(cRRN1), False)

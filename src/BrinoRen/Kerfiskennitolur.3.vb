@@ -84,6 +84,7 @@ End Sub
 Private Sub dataGrid1_DoubleClick(sender As Object, e As System.EventArgs) Handles dataGrid1.DoubleClick
     ' The hidden column wRRN1 holds the row's record number in MemFileU1, truncated to five
     ' digits. A selected row is required.
+    If dataGrid1.SelectedRows.Count = 0 Then Exit Sub
     cRRN1 = FixedDecimal.Truncate(AVRConvert.ToDecimal(dataGrid1.SelectedRows(0).Cells("wRRN1").Value.ToString()), 5, 0, False)
     MemFileU1.ChainRRN("*FILE", AVRConvert.ToInt32(cRRN1), False)
     Paktal = MemUnit.MergeRight(xATKERFI, Paktal)
@@ -158,6 +159,7 @@ End Sub
 ''' </summary>
 Private Sub dataGrid1_MouseClick(sender As System.Object, e As System.Windows.Forms.MouseEventArgs) Handles dataGrid1.MouseClick
     If e.Button = MouseButtons.Right Then Exit Sub
+    If dataGrid1.SelectedRows.Count = 0 Then Exit Sub
     cRRN1 = FixedDecimal.Truncate(AVRConvert.ToDecimal(dataGrid1.SelectedRows(0).Cells("wRRN1").Value.ToString()), 5, 0, False)
     MemFileU1.ChainRRN("*FILE", AVRConvert.ToInt32(cRRN1), False)
     Call HreinsaEinst()

@@ -174,6 +174,7 @@ Partial Public Class Utangards
     Private Sub dataGrid1_DoubleClick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles dataGrid1.DoubleClick
         ' The wRRN1 column holds the row's record number in MemFileU1; chaining to it loads that
         ' row's fields, including xATKENN, before NaiAdila reads them.
+        If dataGrid1.SelectedRows.Count = 0 Then Exit Sub
         cRRN1 = CDec(dataGrid1.SelectedRows(0).Cells("wRRN1").Value.ToString)
         MemFileU1.ChainRRN("*FILE", CInt(cRRN1), False)
 
@@ -263,6 +264,7 @@ Partial Public Class Utangards
         ' A single click only moves to the row and clears the details; the person is shown on
         ' double-click. A right click, which opens the list's menu, leaves both alone.
         If e.Button = MouseButtons.Right Then Exit Sub
+        If dataGrid1.SelectedRows.Count = 0 Then Exit Sub
         cRRN1 = CDec(dataGrid1.SelectedRows(0).Cells("wRRN1").Value.ToString)
         MemFileU1.ChainRRN("*FILE", CInt(cRRN1), False)
 
