@@ -353,7 +353,11 @@ Partial Public Class Utangards
             AM0005P.ChainKey("*FILE", DirectCast(AM0005P, AM0005P_f).KeyAM0005P1, False)
             NotFoundInd = If(NotFoundInd = "0"c AndAlso Not CBool(Thread.GetData(Thread.GetNamedDataSlot("%notfound"))), "0"c, "1"c)
             ' The postcode is shown as three digits followed by APPOST.
-            txtEPostfang.Text = (FixedDecimal.ConvertToString(ATPONR, 3, 0, False) + " " + APPOST)
+            If NotFoundInd = "0"c Then
+                txtEPostfang.Text = (FixedDecimal.ConvertToString(ATPONR, 3, 0, False) + " " + APPOST)
+            Else
+                txtEPostfang.Text = FixedDecimal.ConvertToString(ATPONR, 3, 0, False) + " - Finnst ekki"
+            End If
         End If
 
         If HelperFunctions.CompareStrings(ATSVPO, "    ") <> 0 Then
