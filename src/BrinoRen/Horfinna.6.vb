@@ -104,7 +104,7 @@ Partial Public Class Horfinna
         txtwNumer.Enabled = False
         txtwLysing.Enabled = False
         cbogSimaTeg.Enabled = False
-        MSG.Text = "Nú er hægt að breyta gildinu"
+        MSG.Text = "Nú er hægt að eyða færslunni"
         groupBoxSimi.Visible = True
         ' As in the change menu, the panel must be visible before this call or no data is loaded.
         LoadSimaData()

@@ -189,7 +189,7 @@ Partial Public Class Utangards
         Me.txtwNumer.Enabled = False
         Me.txtwLysing.Enabled = False
         Me.cbogSimaTeg.Enabled = False
-        MSG.Text = "Nú er hægt að breyta gildinu"
+        MSG.Text = "Nú er hægt að eyða færslunni"
         groupBoxSimi.Visible = True
         LoadSimaData()
         Me.btnSimiAdd.Visible = False
