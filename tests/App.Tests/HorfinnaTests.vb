@@ -181,6 +181,10 @@ Public Class HorfinnaTests
         Raise(C(Of DataGridView)("dataGrid1"), "OnMouseClick", New MouseEventArgs(MouseButtons.Left, 1, 5, 5, 0))
         Assert.Equal("", C(Of Label)("lblKennitalaogNafn").Text.Trim())
         Assert.Equal("Tvísmella þarf á línuna til að birta upplýsingar um aðila !", C(Of Label)("MSG").Text)
+        C(Of DataGridView)("dataGrid1").ClearSelection()
+        Raise(C(Of DataGridView)("dataGrid1"), "OnMouseClick", New MouseEventArgs(MouseButtons.Left, 1, 5, 5, 0))
+        Raise(C(Of DataGridView)("dataGrid1"), "OnDoubleClick", EventArgs.Empty)
+        Assert.Equal("", C(Of Label)("lblKennitalaogNafn").Text.Trim())
     End Sub
 
     <Fact>
@@ -251,11 +255,11 @@ Public Class HorfinnaTests
         Assert.Equal({"5559999"}, Phones())
         Assert.Equal("Búið að uppfæra færsluna", C(Of Label)("MSG").Text)
         Assert.Equal({"Símanúmer til fyrir..."}, PhoneAction("toolStripMnuNy", "5559999", "btnSimiAdd"))
-        PhoneAction("toolStripMnuNy", "8881111", "btnSimiAdd")
-        Assert.Equal({"5559999", "8881111"}, Phones().OrderBy(Function(p) p))
+        PhoneAction("toolStripMnuNy", "3548881111", "btnSimiAdd")
+        Assert.Equal({"3548881111", "5559999"}, Phones().OrderBy(Function(p) p))
         Assert.Equal(2, C(Of DataGridView)("dataGrid2").RowCount)
         PhoneAction("toolStripMnyEyda", Nothing, "btnSimiEyda")
-        Assert.Single(Phones())
+        Assert.Equal({"3548881111"}, Phones())
         Assert.Equal("Búið að eyða færslunnni", C(Of Label)("MSG").Text)
     End Sub
 

@@ -174,6 +174,9 @@ Public Class KerfiskennitolurTests
         Assert.Equal("100000-0007  Nafni Hákon Jónsson", Ctl(Of Label)("lblKennitalaogNafn").Text)
         Assert.Equal({"Laugavegur 7", "101 Reykjavík", "0000 Reykjavíkurborg", "1000 Kópavogur", "DK Danmörk", "5000000009 Umboð ehf", "15.03.1980", "Kona 18 ára og eldri"},
                      {"txtEHeimili", "txtEPostfang", "txtESvfelag", "txtESkattsvf", "txtERikisfang", "txtEUmbodsm", "txtFDagur", "txtEKyn"}.Select(Function(n) Ctl(Of TextBox)(n).Text.TrimEnd()))
+        Data.Seed("AM0005P1", "APPONR=600|APPOST=Akureyri")
+        Open("1000000007")
+        Assert.Equal("101 - Finnst ekki", Ctl(Of TextBox)("txtEPostfang").Text)
     End Sub
 
     <Fact>

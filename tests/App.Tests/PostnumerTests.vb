@@ -111,6 +111,7 @@ Public Class PostnumerTests
         Ctl(Of Button)("btnAdd").PerformClick()
         Assert.Equal("Færsla var stofnuð", Ctl(Of Label)("Msg").Text)
         Assert.Contains("190 Vogar", Stored())
+        Assert.Equal("0", Data.Records("AM0005P1").First(Function(r) r("APPONR") = "190")("APUMBO"))
         Assert.Equal({"190", "200", "600"}, Codes())
     End Sub
 

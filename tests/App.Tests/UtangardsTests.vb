@@ -179,6 +179,9 @@ Public Class UtangardsTests
         Assert.Equal(Kt(1), log("ALKENN"))
         Assert.Equal("Þjóðarsýn/U - Færsla skoðuð", log("ALTEXT").Trim())
         Assert.Equal({"Þjóðarsýn/U - Færsla skoðuð"}, Rows("dataGridLoggU", "yALTEXT"))
+        Data.Seed("AM0005P1", "APPONR=600|APPOST=Akureyri")
+        View(0)
+        Assert.Equal("101 - Finnst ekki", C(Of TextBox)("txtEPostfang").Text)
     End Sub
 
     <Fact>
