@@ -135,7 +135,7 @@ Partial Public Class Horfinna
       Protected Overrides Sub populateBuffer(ByVal fieldList As String)
 
          ' Set all fields from the corresponding class fields
-         With buffer.lc
+         With buffer.AM0001P1Format
             .ATEINK = F_ATEINK
             .ATKENN = F_ATKENN
             .ATNAFN = F_ATNAFN
@@ -183,7 +183,7 @@ Partial Public Class Horfinna
 
          ' Only fields whose names appear in fieldNames are copied. Every other buffer field keeps
          ' whatever it last held, whether from an earlier read or an earlier populate call.
-         With buffer.lc
+         With buffer.AM0001P1Format
             ' The names are uppercased in place, so the caller's array comes back changed and
             ' matching ignores case: "f_ateink" selects F_ATEINK. The Do loop runs its body before
             ' it tests the bound, so fieldNames must hold at least one element, and no element may
@@ -323,7 +323,7 @@ Partial Public Class Horfinna
       Protected Overrides Sub populateFields()
 
          ' Set class fields to corresponding buffer fields
-         With buffer.lc
+         With buffer.AM0001P1Format
             F_ATEINK = .ATEINK
             F_ATKENN = .ATKENN
             F_ATNAFN = .ATNAFN
@@ -481,7 +481,7 @@ Partial Public Class Horfinna
       Protected Overrides Sub populateBuffer(ByVal fieldList As String)
 
          ' Set all fields from the corresponding class fields
-         With buffer.ld
+         With buffer.AM0003P1Format
             .ATISNR = ATISNR
             .ATISLY = ATISLY
          End With
@@ -492,7 +492,7 @@ Partial Public Class Horfinna
 
          ' Same preconditions as in AM0001Fyr_f: at least one name, no Nothing element, and the
          ' array is uppercased in place. Names here carry no prefix.
-         With buffer.ld
+         With buffer.AM0003P1Format
             Dim i As Int32 = -1
             Do
                i = i + 1
@@ -511,7 +511,7 @@ Partial Public Class Horfinna
       Protected Overrides Sub populateFields()
 
          ' Set class fields to corresponding buffer fields
-         With buffer.ld
+         With buffer.AM0003P1Format
             ATISNR = .ATISNR
             ATISLY = .ATISLY
          End With
@@ -590,7 +590,7 @@ Partial Public Class Horfinna
       Protected Overrides Sub populateBuffer(ByVal fieldList As String)
 
          ' Set all fields from the corresponding class fields
-         With buffer.le
+         With buffer.AM0004P1Format
             .ASSVNR = ASSVNR
             .ASSVFE = ASSVFE
             .ASSVTG = ASSVTG
@@ -601,7 +601,7 @@ Partial Public Class Horfinna
       Protected Overrides Sub populateBufferWithFields(ByVal formatName As String, ByVal fieldNames() As String)
 
          ' The array must hold at least one non-Nothing name, and it is uppercased in place.
-         With buffer.le
+         With buffer.AM0004P1Format
             Dim i As Int32 = -1
             Do
                i = i + 1
@@ -623,7 +623,7 @@ Partial Public Class Horfinna
       Protected Overrides Sub populateFields()
 
          ' Set class fields to corresponding buffer fields
-         With buffer.le
+         With buffer.AM0004P1Format
             ASSVNR = .ASSVNR
             ASSVFE = .ASSVFE
             ASSVTG = .ASSVTG
@@ -703,7 +703,7 @@ Partial Public Class Horfinna
       Protected Overrides Sub populateBuffer(ByVal fieldList As String)
 
          ' Set all fields from the corresponding class fields
-         With buffer.lf
+         With buffer.AM0005P1Format
             .APPONR = APPONR
             .APPOST = APPOST
             .APUMBO = APUMBO
@@ -714,7 +714,7 @@ Partial Public Class Horfinna
       Protected Overrides Sub populateBufferWithFields(ByVal formatName As String, ByVal fieldNames() As String)
 
          ' The array must hold at least one non-Nothing name, and it is uppercased in place.
-         With buffer.lf
+         With buffer.AM0005P1Format
             Dim i As Int32 = -1
             Do
                i = i + 1
@@ -736,7 +736,7 @@ Partial Public Class Horfinna
       Protected Overrides Sub populateFields()
 
          ' Set class fields to corresponding buffer fields
-         With buffer.lf
+         With buffer.AM0005P1Format
             APPONR = .APPONR
             APPOST = .APPOST
             APUMBO = .APUMBO
@@ -816,7 +816,7 @@ Partial Public Class Horfinna
       Protected Overrides Sub populateBuffer(ByVal fieldList As String)
 
          ' Set all fields from the corresponding class fields
-         With buffer.lg
+         With buffer.AM0008P1Format
             .AMKENN = AMKENN
             .AMAUTH = AMAUTH
             .AMTEXT = AMTEXT
@@ -832,7 +832,7 @@ Partial Public Class Horfinna
       Protected Overrides Sub populateBufferWithFields(ByVal formatName As String, ByVal fieldNames() As String)
 
          ' The array must hold at least one non-Nothing name, and it is uppercased in place.
-         With buffer.lg
+         With buffer.AM0008P1Format
             Dim i As Int32 = -1
             Do
                i = i + 1
@@ -869,7 +869,7 @@ Partial Public Class Horfinna
       Protected Overrides Sub populateFields()
 
          ' Set class fields to corresponding buffer fields
-         With buffer.lg
+         With buffer.AM0008P1Format
             AMKENN = .AMKENN
             AMAUTH = .AMAUTH
             AMTEXT = .AMTEXT
@@ -956,7 +956,7 @@ Partial Public Class Horfinna
       Protected Overrides Sub populateBuffer(ByVal fieldList As String)
 
          ' Set all fields from the corresponding class fields
-         With buffer.lh
+         With buffer.AM0016P1Format
             .ALKENN = ALKENN
             .ALTEXT = ALTEXT
             .ALSTDD = ALSTDD

@@ -51,7 +51,7 @@ Partial Public Class Horfinna
         ''' Writes every field into the record, which is the reverse of populateFields.
         ''' </summary>
         Protected Overrides Sub populateBuffer(tableName As String)
-            With buffer.li
+            With buffer.AM0011P1Format
                 .ATSKEN = ATSKEN
                 .ATSIMI = ATSIMI
                 .ATSIST = ATSIST
@@ -67,7 +67,7 @@ Partial Public Class Horfinna
         ''' held, so a partial write leaves the earlier values in place.
         ''' </summary>
         Protected Overrides Sub populateBufferWithFields(tableName As String, fields() As String)
-            With buffer.li
+            With buffer.AM0011P1Format
                 Dim i As Integer = 0
                 ' Do...Loop While runs the body once before testing, so fields must hold at least
                 ' one name; an empty array throws IndexOutOfRangeException at fields(0). The names
@@ -109,7 +109,7 @@ Partial Public Class Horfinna
         ''' touch.
         ''' </summary>
         Protected Overrides Sub populateFields()
-            Dim row As FileData.Horfinna_AM0011P.AM0011P1 = buffer.li
+            Dim row As FileData.Horfinna_AM0011P.AM0011P1 = buffer.AM0011P1Format
             ATSKEN = row.ATSKEN
             ATSIMI = row.ATSIMI
             ATSIST = row.ATSIST
@@ -304,7 +304,7 @@ Partial Public Class Horfinna
         ''' place, and unlisted record fields are left unchanged.
         ''' </summary>
         Protected Overrides Sub populateBufferWithFields(tableName As String, fields() As String)
-            With buffer.lh
+            With buffer.AM0016P1Format
                 Dim i As Integer = 0
                 Do
                     fields(i) = fields(i).ToUpper
@@ -338,7 +338,7 @@ Partial Public Class Horfinna
         ''' Overwrites all seven fields from the current AM0016P1 record.
         ''' </summary>
         Protected Overrides Sub populateFields()
-            Dim row As FileData.Horfinna_AM0016P.AM0016P1 = buffer.lh
+            Dim row As FileData.Horfinna_AM0016P.AM0016P1 = buffer.AM0016P1Format
             ALKENN = row.ALKENN
             ALTEXT = row.ALTEXT
             ALSTDD = row.ALSTDD
@@ -495,7 +495,7 @@ Partial Public Class Horfinna
         End Function
 
         Protected Overrides Sub populateBuffer(tableName As String)
-            With buffer.lm
+            With buffer.AM0050P1Format
                 .ALKENN = ALKENN
                 .ALSNAF = ALSNAF
                 .ALBNAF = ALBNAF
@@ -506,7 +506,7 @@ Partial Public Class Horfinna
         ''' Same rules as AM0011P_f: fields needs at least one name and is upper-cased in place.
         ''' </summary>
         Protected Overrides Sub populateBufferWithFields(tableName As String, fields() As String)
-            With buffer.lm
+            With buffer.AM0050P1Format
                 Dim i As Integer = 0
                 Do
                     fields(i) = fields(i).ToUpper
@@ -525,7 +525,7 @@ Partial Public Class Horfinna
         End Sub
 
         Protected Overrides Sub populateFields()
-            Dim row As FileData.Horfinna_AM0050P.AM0050P1 = buffer.lm
+            Dim row As FileData.Horfinna_AM0050P.AM0050P1 = buffer.AM0050P1Format
             ALKENN = row.ALKENN
             ALSNAF = row.ALSNAF
             ALBNAF = row.ALBNAF

@@ -10,11 +10,11 @@ Partial Public Class Horfinna
 
 
     ''' <summary>
-    ''' Copies all fourteen screen fields into buffer.ky, overwriting each one. Use
+    ''' Copies all fourteen screen fields into buffer.AM0020P1Format, overwriting each one. Use
     ''' populateBufferWithFields to change only some.
     ''' </summary>
     Protected Overrides Sub populateBuffer(pRRN As String)
-      With buffer.ky
+      With buffer.AM0020P1Format
         .ATKENN = ATKENN
         .ATNAFN = ATNAFN
         .ATRANA = ATRANA
@@ -33,7 +33,7 @@ Partial Public Class Horfinna
     End Sub
 
     Protected Overrides Sub populateBufferWithFields(pRRN As String, pFieldNames As String())
-      With buffer.ky
+      With buffer.AM0020P1Format
         Dim idx = 0
         ' The body runs before the length test, so pFieldNames must hold at least one entry, and
         ' no entry may be Nothing.
@@ -44,7 +44,7 @@ Partial Public Class Horfinna
           pFieldNames(idx) = pFieldNames(idx).ToUpper
           idx += 1
         Loop While idx < pFieldNames.Length
-        ' Only listed fields are copied, and every other field of buffer.ky keeps what it held
+        ' Only listed fields are copied, and every other field of buffer.AM0020P1Format keeps what it held
         ' before. A name listed twice is copied once, and a name not matched here is ignored.
         If Array.IndexOf(pFieldNames, "ATKENN") >= 0 Then .ATKENN = ATKENN
         If Array.IndexOf(pFieldNames, "ATNAFN") >= 0 Then .ATNAFN = ATNAFN
@@ -64,10 +64,10 @@ Partial Public Class Horfinna
     End Sub
 
     ''' <summary>
-    ''' Reverse of populateBuffer: every screen field is overwritten from buffer.ky.
+    ''' Reverse of populateBuffer: every screen field is overwritten from buffer.AM0020P1Format.
     ''' </summary>
     Protected Overrides Sub populateFields()
-      With buffer.ky
+      With buffer.AM0020P1Format
         ATKENN = .ATKENN
         ATNAFN = .ATNAFN
         ATRANA = .ATRANA
@@ -114,7 +114,7 @@ Partial Public Class Horfinna
     End Sub
   End Class
   ''' <summary>
-  ''' Moves the same fourteen fields as AM0020P_f, but through buffer.kz. A field added to one of
+  ''' Moves the same fourteen fields as AM0020P_f, but through buffer.AM0020P1Format. A field added to one of
   ''' these classes has to be added to each copy method of the others as well.
   ''' </summary>
   Public Class AM0023L_f
@@ -144,7 +144,7 @@ Partial Public Class Horfinna
     End Function
 
     Protected Overrides Sub populateBuffer(pRRN As String)
-      With buffer.kz
+      With buffer.AM0020P1Format
         .ATKENN = ATKENN
         .ATNAFN = ATNAFN
         .ATRANA = ATRANA
@@ -163,7 +163,7 @@ Partial Public Class Horfinna
     End Sub
 
     Protected Overrides Sub populateBufferWithFields(pRRN As String, pFieldNames As String())
-      With buffer.kz
+      With buffer.AM0020P1Format
         Dim idx = 0
         ' The body runs before the length test, so pFieldNames must hold at least one entry, and
         ' no entry may be Nothing. The entries are upper-cased in the caller's array.
@@ -171,7 +171,7 @@ Partial Public Class Horfinna
           pFieldNames(idx) = pFieldNames(idx).ToUpper
           idx += 1
         Loop While idx < pFieldNames.Length
-        ' Fields not named keep their previous value in buffer.kz.
+        ' Fields not named keep their previous value in buffer.AM0020P1Format.
         If Array.IndexOf(pFieldNames, "ATKENN") >= 0 Then .ATKENN = ATKENN
         If Array.IndexOf(pFieldNames, "ATNAFN") >= 0 Then .ATNAFN = ATNAFN
         If Array.IndexOf(pFieldNames, "ATRANA") >= 0 Then .ATRANA = ATRANA
@@ -190,7 +190,7 @@ Partial Public Class Horfinna
     End Sub
 
     Protected Overrides Sub populateFields()
-      With buffer.kz
+      With buffer.AM0020P1Format
         ATKENN = .ATKENN
         ATNAFN = .ATNAFN
         ATRANA = .ATRANA
@@ -234,7 +234,7 @@ Partial Public Class Horfinna
     End Sub
   End Class
   ''' <summary>
-  ''' Same fourteen fields again, reached through buffer.la.
+  ''' Same fourteen fields again, reached through buffer.AM0020P1Format.
   ''' </summary>
   Public Class AM0024L_f
     Inherits DBFile
@@ -262,7 +262,7 @@ Partial Public Class Horfinna
     End Function
 
     Protected Overrides Sub populateBuffer(pRRN As String)
-      With buffer.la
+      With buffer.AM0020P1Format
         .ATKENN = ATKENN
         .ATNAFN = ATNAFN
         .ATRANA = ATRANA
@@ -281,7 +281,7 @@ Partial Public Class Horfinna
     End Sub
 
     Protected Overrides Sub populateBufferWithFields(pRRN As String, pFieldNames As String())
-      With buffer.la
+      With buffer.AM0020P1Format
         Dim idx = 0
         ' The same rules hold as above: at least one entry, none Nothing, and names upper-cased in
         ' place.
@@ -289,7 +289,7 @@ Partial Public Class Horfinna
           pFieldNames(idx) = pFieldNames(idx).ToUpper
           idx += 1
         Loop While idx < pFieldNames.Length
-        ' Fields not named keep their previous value in buffer.la.
+        ' Fields not named keep their previous value in buffer.AM0020P1Format.
         If Array.IndexOf(pFieldNames, "ATKENN") >= 0 Then .ATKENN = ATKENN
         If Array.IndexOf(pFieldNames, "ATNAFN") >= 0 Then .ATNAFN = ATNAFN
         If Array.IndexOf(pFieldNames, "ATRANA") >= 0 Then .ATRANA = ATRANA
@@ -308,7 +308,7 @@ Partial Public Class Horfinna
     End Sub
 
     Protected Overrides Sub populateFields()
-      With buffer.la
+      With buffer.AM0020P1Format
         ATKENN = .ATKENN
         ATNAFN = .ATNAFN
         ATRANA = .ATRANA
@@ -381,7 +381,7 @@ Partial Public Class Horfinna
     ''' lists do not line up with the other three classes.
     ''' </summary>
     Protected Overrides Sub populateBuffer(pRRN As String)
-      With buffer.lc
+      With buffer.AM0001P1Format
         .ATEINK = ATEINK
         .ATKENN = ATKENN
         .ATNAFN = ATNAFN
@@ -425,7 +425,7 @@ Partial Public Class Horfinna
     End Sub
 
     Protected Overrides Sub populateBufferWithFields(pRRN As String, pFieldNames As String())
-      With buffer.lc
+      With buffer.AM0001P1Format
         Dim idx = 0
         ' The body runs before the length test, so an empty pFieldNames cannot be passed. Entries
         ' are upper-cased in place.
@@ -433,7 +433,7 @@ Partial Public Class Horfinna
           pFieldNames(idx) = pFieldNames(idx).ToUpper
           idx += 1
         Loop While idx < pFieldNames.Length
-        ' Fields not named keep their previous value in buffer.lc.
+        ' Fields not named keep their previous value in buffer.AM0001P1Format.
         If Array.IndexOf(pFieldNames, "ATEINK") >= 0 Then .ATEINK = ATEINK
         If Array.IndexOf(pFieldNames, "ATKENN") >= 0 Then .ATKENN = ATKENN
         If Array.IndexOf(pFieldNames, "ATNAFN") >= 0 Then .ATNAFN = ATNAFN
@@ -477,10 +477,10 @@ Partial Public Class Horfinna
     End Sub
 
     ''' <summary>
-    ''' Loads all 39 screen fields from buffer.lc, in the same order as populateBuffer.
+    ''' Loads all 39 screen fields from buffer.AM0001P1Format, in the same order as populateBuffer.
     ''' </summary>
     Protected Overrides Sub populateFields()
-      With buffer.lc
+      With buffer.AM0001P1Format
         ATEINK = .ATEINK
         ATKENN = .ATKENN
         ATNAFN = .ATNAFN

@@ -173,7 +173,7 @@ Partial Public Class Kerfiskennitolur
         End Function
 
         Protected Overrides Sub populateBuffer(ByVal recordFormatName As String)
-            Dim bufr As Buffers.Kerfiskennitolur_AM0540P.AM0540P1 = Me.buffer.ev
+            Dim bufr As Buffers.Kerfiskennitolur_AM0540P.AM0540P1 = Me.buffer.AM0540P1Format
             bufr.ATEIN2 = Kerfiskennitolur.ATEIN2
             bufr.ATFDAGS = Kerfiskennitolur.ATFDAGS
             bufr.ATKTALA = Kerfiskennitolur.ATKTALA
@@ -196,7 +196,7 @@ Partial Public Class Kerfiskennitolur
         End Sub
 
         Protected Overrides Sub populateBufferWithFields(fieldList As String, fieldArray() As String)
-            Dim bufr As Buffers.Kerfiskennitolur_AM0540P.AM0540P1 = Me.buffer.ev
+            Dim bufr As Buffers.Kerfiskennitolur_AM0540P.AM0540P1 = Me.buffer.AM0540P1Format
 
             Dim i As Integer = 0
             Do
@@ -225,7 +225,7 @@ Partial Public Class Kerfiskennitolur
         End Sub
 
         Protected Overrides Sub populateFields()
-            Dim bufr As Buffers.Kerfiskennitolur_AM0540P.AM0540P1 = Me.buffer.ev
+            Dim bufr As Buffers.Kerfiskennitolur_AM0540P.AM0540P1 = Me.buffer.AM0540P1Format
             Kerfiskennitolur.ATEIN2 = bufr.ATEIN2
             Kerfiskennitolur.ATFDAGS = bufr.ATFDAGS
             Kerfiskennitolur.ATKTALA = bufr.ATKTALA
@@ -302,7 +302,7 @@ Partial Public Class Kerfiskennitolur
         End Function
 
         Protected Overrides Sub populateBuffer(ByVal recordFormatName As String)
-            Dim bufr As Buffers.Kerfiskennitolur_AM0541L.AM0540P1 = Me.buffer.ew
+            Dim bufr As Buffers.Kerfiskennitolur_AM0541L.AM0540P1 = Me.buffer.AM0540P1Format
             bufr.ATEIN2 = Kerfiskennitolur.ATEIN2
             bufr.ATFDAGS = Kerfiskennitolur.ATFDAGS
             bufr.ATKTALA = Kerfiskennitolur.ATKTALA
@@ -325,7 +325,7 @@ Partial Public Class Kerfiskennitolur
         End Sub
 
         Protected Overrides Sub populateBufferWithFields(fieldList As String, fieldArray() As String)
-            Dim bufr As Buffers.Kerfiskennitolur_AM0541L.AM0540P1 = Me.buffer.ew
+            Dim bufr As Buffers.Kerfiskennitolur_AM0541L.AM0540P1 = Me.buffer.AM0540P1Format
 
             Dim i As Integer = 0
             Do
@@ -354,7 +354,7 @@ Partial Public Class Kerfiskennitolur
         End Sub
 
         Protected Overrides Sub populateFields()
-            Dim bufr As Buffers.Kerfiskennitolur_AM0541L.AM0540P1 = Me.buffer.ew
+            Dim bufr As Buffers.Kerfiskennitolur_AM0541L.AM0540P1 = Me.buffer.AM0540P1Format
             Kerfiskennitolur.ATEIN2 = bufr.ATEIN2
             Kerfiskennitolur.ATFDAGS = bufr.ATFDAGS
             Kerfiskennitolur.ATKTALA = bufr.ATKTALA

@@ -13,7 +13,7 @@ Partial Public Class Kerfiskennitolur
         ''' </summary>
         Protected Overrides Sub populateBuffer(ByVal myFormat As String)
 
-            With buffer.ex
+            With buffer.AM0540P1Format
                 .ATEIN2 = ATEIN2
                 .ATFDAgs = ATFDAgs
                 .ATKTALA = ATKTALA
@@ -51,7 +51,7 @@ Partial Public Class Kerfiskennitolur
                 x += 1
             Loop While x < myFields.Length
             ' Fields not named in myFields keep whatever the buffer record held before this call.
-            With buffer.ex
+            With buffer.AM0540P1Format
                 ' After the loop, each name is matched exactly against an uppercase literal, so
                 ' "atein2" and "AtEin2" both select ATEIN2. A name not listed here is ignored, and
                 ' a repeated name has no extra effect.
@@ -87,7 +87,7 @@ Partial Public Class Kerfiskennitolur
         ''' </summary>
         Protected Overrides Sub populateFields()
 
-            With buffer.ex
+            With buffer.AM0540P1Format
                 ATEIN2 = .ATEIN2
                 ATFDAGs = .ATFDAgs
                 ATKTALA = .ATKTALA
@@ -192,7 +192,7 @@ Partial Public Class Kerfiskennitolur
         ''' </summary>
         Protected Overrides Sub populateBuffer(ByVal myFormat As String)
 
-            With buffer.ey
+            With buffer.AM0004P1Format
                 .ASSVNR = ASSVNR
                 .ASSVFE = ASSVFE
                 .ASSVTG = ASSVTG
@@ -209,7 +209,7 @@ Partial Public Class Kerfiskennitolur
                 myFields(i) = myFields(i).ToUpper
                 i += 1
             Loop While i < myFields.Length
-            With buffer.ey
+            With buffer.AM0004P1Format
                 If Array.IndexOf(myFields, "ASSVNR") >= 0 Then .ASSVNR = ASSVNR
                 If Array.IndexOf(myFields, "ASSVFE") >= 0 Then .ASSVFE = ASSVFE
                 If Array.IndexOf(myFields, "ASSVTG") >= 0 Then .ASSVTG = ASSVTG
@@ -219,7 +219,7 @@ Partial Public Class Kerfiskennitolur
 
         Protected Overrides Sub populateFields()
 
-            With buffer.ey
+            With buffer.AM0004P1Format
                 ASSVNR = .ASSVNR
                 ASSVFE = .ASSVFE
                 ASSVTG = .ASSVTG
@@ -280,7 +280,7 @@ Partial Public Class Kerfiskennitolur
 
         Protected Overrides Sub populateBuffer(ByVal myFormat As String)
 
-            With buffer.ez
+            With buffer.AM0005P1Format
                 .APPONR = APPONR
                 .APPOST = APPOST
                 .APUMBO = APUMBO
@@ -296,7 +296,7 @@ Partial Public Class Kerfiskennitolur
                 myFields(i) = myFields(i).ToUpper
                 i += 1
             Loop While i < myFields.Length
-            With buffer.ez
+            With buffer.AM0005P1Format
                 If Array.IndexOf(myFields, "APPONR") >= 0 Then .APPONR = APPONR
                 If Array.IndexOf(myFields, "APPOST") >= 0 Then .APPOST = APPOST
                 If Array.IndexOf(myFields, "APUMBO") >= 0 Then .APUMBO = APUMBO
@@ -306,7 +306,7 @@ Partial Public Class Kerfiskennitolur
 
         Protected Overrides Sub populateFields()
 
-            With buffer.ez
+            With buffer.AM0005P1Format
                 APPONR = .APPONR
                 APPOST = .APPOST
                 APUMBO = .APUMBO
@@ -365,7 +365,7 @@ Partial Public Class Kerfiskennitolur
 
         Protected Overrides Sub populateBuffer(ByVal myFormat As String)
 
-            With buffer.fa
+            With buffer.AM0006P1Format
                 .ARIFKO = ARIFKO
                 .ARFANG = ARFANG
             End With
@@ -380,7 +380,7 @@ Partial Public Class Kerfiskennitolur
                 myFields(i) = myFields(i).ToUpper
                 i += 1
             Loop While i < myFields.Length
-            With buffer.fa
+            With buffer.AM0006P1Format
                 If Array.IndexOf(myFields, "ARIFKO") >= 0 Then .ARIFKO = ARIFKO
                 If Array.IndexOf(myFields, "ARFANG") >= 0 Then .ARFANG = ARFANG
             End With
@@ -389,7 +389,7 @@ Partial Public Class Kerfiskennitolur
 
         Protected Overrides Sub populateFields()
 
-            With buffer.fa
+            With buffer.AM0006P1Format
                 ARIFKO = .ARIFKO
                 ARFANG = .ARFANG
             End With
@@ -446,7 +446,7 @@ Partial Public Class Kerfiskennitolur
 
         Protected Overrides Sub populateBuffer(ByVal myFormat As String)
 
-            With buffer.fb
+            With buffer.AM0008P1Format
                 .AMKENN = AMKENN
                 .AMAUTH = AMAUTH
                 .AMTEXT = AMTEXT
@@ -467,7 +467,7 @@ Partial Public Class Kerfiskennitolur
                 myFields(i) = myFields(i).ToUpper
                 i += 1
             Loop While i < myFields.Length
-            With buffer.fb
+            With buffer.AM0008P1Format
                 If Array.IndexOf(myFields, "AMKENN") >= 0 Then .AMKENN = AMKENN
                 If Array.IndexOf(myFields, "AMAUTH") >= 0 Then .AMAUTH = AMAUTH
                 If Array.IndexOf(myFields, "AMTEXT") >= 0 Then .AMTEXT = AMTEXT
@@ -482,7 +482,7 @@ Partial Public Class Kerfiskennitolur
 
         Protected Overrides Sub populateFields()
 
-            With buffer.fb
+            With buffer.AM0008P1Format
                 AMKENN = .AMKENN
                 AMAUTH = .AMAUTH
                 AMTEXT = .AMTEXT
@@ -552,7 +552,7 @@ Partial Public Class Kerfiskennitolur
 
         Protected Overrides Sub populateBuffer(ByVal myFormat As String)
 
-            With buffer.fc
+            With buffer.AM0016P1Format
                 .ALKENN = ALKENN
                 .ALTEXT = ALTEXT
                 .ALSTDD = ALSTDD
@@ -572,7 +572,7 @@ Partial Public Class Kerfiskennitolur
                 myFields(i) = myFields(i).ToUpper
                 i += 1
             Loop While i < myFields.Length
-            With buffer.fc
+            With buffer.AM0016P1Format
                 If Array.IndexOf(myFields, "ALKENN") >= 0 Then .ALKENN = ALKENN
                 If Array.IndexOf(myFields, "ALTEXT") >= 0 Then .ALTEXT = ALTEXT
                 If Array.IndexOf(myFields, "ALSTDD") >= 0 Then .ALSTDD = ALSTDD
@@ -586,7 +586,7 @@ Partial Public Class Kerfiskennitolur
 
         Protected Overrides Sub populateFields()
 
-            With buffer.fc
+            With buffer.AM0016P1Format
                 ALKENN = .ALKENN
                 ALTEXT = .ALTEXT
                 ALSTDD = .ALSTDD
@@ -654,7 +654,7 @@ Partial Public Class Kerfiskennitolur
 
         Protected Overrides Sub populateBuffer(ByVal myFormat As String)
 
-            With buffer.fd
+            With buffer.AM0011P1Format
                 .ATSKEN = ATSKEN
                 .ATSIMI = ATSIMI
                 .ATSIST = ATSIST
@@ -674,7 +674,7 @@ Partial Public Class Kerfiskennitolur
                 myFields(i) = myFields(i).ToUpper
                 i += 1
             Loop While i < myFields.Length
-            With buffer.fd
+            With buffer.AM0011P1Format
                 If Array.IndexOf(myFields, "ATSKEN") >= 0 Then .ATSKEN = ATSKEN
                 If Array.IndexOf(myFields, "ATSIMI") >= 0 Then .ATSIMI = ATSIMI
                 If Array.IndexOf(myFields, "ATSIST") >= 0 Then .ATSIST = ATSIST
@@ -688,7 +688,7 @@ Partial Public Class Kerfiskennitolur
 
         Protected Overrides Sub populateFields()
 
-            With buffer.fd
+            With buffer.AM0011P1Format
                 ATSKEN = .ATSKEN
                 ATSIMI = .ATSIMI
                 ATSIST = .ATSIST
@@ -758,7 +758,7 @@ Partial Public Class Kerfiskennitolur
         ''' </summary>
         Protected Overrides Sub populateBuffer(ByVal myFormat As String)
 
-            With buffer.fe
+            With buffer.AM0015P1Format
                 .ATSIST = ATSIST
                 .ATSITE = ATSITE
             End With
@@ -773,7 +773,7 @@ Partial Public Class Kerfiskennitolur
                 myFields(i) = myFields(i).ToUpper
                 i += 1
             Loop While i < myFields.Length
-            With buffer.fe
+            With buffer.AM0015P1Format
                 If Array.IndexOf(myFields, "ATSIST") >= 0 Then .ATSIST = ATSIST
                 If Array.IndexOf(myFields, "ATSITE") >= 0 Then .ATSITE = ATSITE
             End With

@@ -6,7 +6,7 @@ Partial Public Class Kerfiskennitolur
 
     Partial Public Class AM0015P_f : Inherits ASNA.VisualRPG.Runtime.DBFile
         Protected Overrides Sub populateFields()
-            Dim adgView As DbBuffers.Kerfiskennitolur_AM0015P.AM0015P1 = buffer.fe
+            Dim adgView As DbBuffers.Kerfiskennitolur_AM0015P.AM0015P1 = buffer.AM0015P1Format
             ' Database files reach the form fields through the Kerfiskennitolur name. The memory
             ' files instead go through the parent reference they are constructed with.
             Kerfiskennitolur.ATSIST = adgView.ATSIST
@@ -41,7 +41,7 @@ Partial Public Class Kerfiskennitolur
         ''' FormatName is not consulted; every call fills the AM0018P1 view.
         ''' </summary>
         Protected Overrides Sub populateBuffer(ByVal FormatName As String)
-            Dim adgView As DbBuffers.Kerfiskennitolur_AM0018P.AM0018P1 = buffer.ff
+            Dim adgView As DbBuffers.Kerfiskennitolur_AM0018P.AM0018P1 = buffer.AM0018P1Format
             adgView.AMARTAL = Kerfiskennitolur.AMARTAL
             adgView.AMDAGS = Kerfiskennitolur.AMDAGS
             adgView.AMTIMI = Kerfiskennitolur.AMTIMI
@@ -54,7 +54,7 @@ Partial Public Class Kerfiskennitolur
         ''' are ignored, and a name listed twice copies the same value twice.
         ''' </summary>
         Protected Overrides Sub populateBufferWithFields(ByVal FormatName As String, ByVal FieldNames() As String)
-            Dim adgView As DbBuffers.Kerfiskennitolur_AM0018P.AM0018P1 = buffer.ff
+            Dim adgView As DbBuffers.Kerfiskennitolur_AM0018P.AM0018P1 = buffer.AM0018P1Format
             Dim c As Integer = 0
             ' FieldNames must hold at least one entry. The body runs before the test, so an empty
             ' array raises IndexOutOfRangeException on FieldNames(0), and Nothing raises
@@ -76,7 +76,7 @@ Partial Public Class Kerfiskennitolur
         ''' Copies all six AM0018P1 columns into the form, overwriting whatever the form held.
         ''' </summary>
         Protected Overrides Sub populateFields()
-            Dim adgView As DbBuffers.Kerfiskennitolur_AM0018P.AM0018P1 = buffer.ff
+            Dim adgView As DbBuffers.Kerfiskennitolur_AM0018P.AM0018P1 = buffer.AM0018P1Format
             Kerfiskennitolur.AMARTAL = adgView.AMARTAL
             Kerfiskennitolur.AMDAGS = adgView.AMDAGS
             Kerfiskennitolur.AMTIMI = adgView.AMTIMI
@@ -117,7 +117,7 @@ Partial Public Class Kerfiskennitolur
         ''' ALBNAF.
         ''' </summary>
         Protected Overrides Sub populateBuffer(ByVal FormatName As String)
-            Dim adgView As DbBuffers.Kerfiskennitolur_AM0050P.AM0050P1 = buffer.fg
+            Dim adgView As DbBuffers.Kerfiskennitolur_AM0050P.AM0050P1 = buffer.AM0050P1Format
             adgView.ALKENN = Kerfiskennitolur.ALKENN
             adgView.ALSNAF = Kerfiskennitolur.ALSNAF
             adgView.ALBNAF = Kerfiskennitolur.ALBNAF
@@ -127,7 +127,7 @@ Partial Public Class Kerfiskennitolur
         ''' ALSNAF and ALBNAF can be selected.
         ''' </summary>
         Protected Overrides Sub populateBufferWithFields(ByVal FormatName As String, ByVal FieldNames() As String)
-            Dim adgView As DbBuffers.Kerfiskennitolur_AM0050P.AM0050P1 = buffer.fg
+            Dim adgView As DbBuffers.Kerfiskennitolur_AM0050P.AM0050P1 = buffer.AM0050P1Format
             Dim c As Integer = 0
             Do
                 FieldNames(c) = FieldNames(c).ToUpper()
@@ -141,7 +141,7 @@ Partial Public Class Kerfiskennitolur
         ''' Copies the three AM0050P1 columns into the form, overwriting whatever the form held.
         ''' </summary>
         Protected Overrides Sub populateFields()
-            Dim adgView As DbBuffers.Kerfiskennitolur_AM0050P.AM0050P1 = buffer.fg
+            Dim adgView As DbBuffers.Kerfiskennitolur_AM0050P.AM0050P1 = buffer.AM0050P1Format
             Kerfiskennitolur.ALKENN = adgView.ALKENN
             Kerfiskennitolur.ALSNAF = adgView.ALSNAF
             Kerfiskennitolur.ALBNAF = adgView.ALBNAF

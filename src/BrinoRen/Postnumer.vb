@@ -395,7 +395,7 @@ Partial Public Class Postnumer
         End Function
 
         Protected Overrides Sub populateBuffer(ByVal format As String)
-            With buffer.mo
+            With buffer.AM0005P1Format
                 .APPONR = parent.APPONR
                 .APPOST = parent.APPOST
                 .APUMBO = parent.APUMBO
@@ -403,7 +403,7 @@ Partial Public Class Postnumer
         End Sub
 
         Protected Overrides Sub populateBufferWithFields(ByVal format As String, ByVal eligibleFields() As String)
-            With buffer.mo
+            With buffer.AM0005P1Format
                 Dim i As Integer = 0
                 ' The body runs before the test, so eligibleFields must hold at least one name.
                 ' Names are upper-cased in place so the matching below ignores case.
@@ -418,7 +418,7 @@ Partial Public Class Postnumer
         End Sub
 
         Protected Overrides Sub populateFields()
-            With buffer.mo
+            With buffer.AM0005P1Format
                 parent.APPONR = .APPONR
                 parent.APPOST = .APPOST
                 parent.APUMBO = .APUMBO

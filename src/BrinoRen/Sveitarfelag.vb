@@ -119,7 +119,7 @@ Partial Public Class Sveitarfelag
         ''' Copies form fields into the record buffer before a write or update.
         ''' </summary>
         Protected Overrides Sub populateBuffer(ByVal recordFormat As String)
-            Dim rec As FileBuffers.Sveitarfelag_AM0004P.AM0004P1 = Me.buffer.nt
+            Dim rec As FileBuffers.Sveitarfelag_AM0004P.AM0004P1 = Me.buffer.AM0004P1Format
             Dim form As Sveitarfelag = parent
             rec.ASSVNR = form.ASSVNR
             rec.ASSVFE = form.ASSVFE
@@ -127,7 +127,7 @@ Partial Public Class Sveitarfelag
         End Sub
 
         Protected Overrides Sub populateBufferWithFields(ByVal recordFormat As String, ByVal fields() As String)
-            Dim rec As FileBuffers.Sveitarfelag_AM0004P.AM0004P1 = Me.buffer.nt
+            Dim rec As FileBuffers.Sveitarfelag_AM0004P.AM0004P1 = Me.buffer.AM0004P1Format
             Dim form As Sveitarfelag = parent
             Dim i9 As Integer = 0
             ' Do...Loop While runs its body before testing, so fields must hold at least one name
@@ -152,7 +152,7 @@ Partial Public Class Sveitarfelag
         ''' Copies the record just read into the form fields.
         ''' </summary>
         Protected Overrides Sub populateFields()
-            Dim rec As FileBuffers.Sveitarfelag_AM0004P.AM0004P1 = Me.buffer.nt
+            Dim rec As FileBuffers.Sveitarfelag_AM0004P.AM0004P1 = Me.buffer.AM0004P1Format
             Dim form As Sveitarfelag = parent
             form.ASSVNR = rec.ASSVNR
             form.ASSVFE = rec.ASSVFE

@@ -491,7 +491,7 @@ Partial Public Class Utangards
             ''' fields are Shared, every instance of this class reads the same values.
             ''' </summary>
             Protected Overrides Sub populateBuffer(ByVal format As String)
-                Dim record As a.Utangards_AM0001P.AM0001P1 = buffer.aet
+                Dim record As a.Utangards_AM0001P.AM0001P1 = buffer.AM0001P1Format
                 record.ATEINK = Utangards.ATEINK
                 record.ATKENN = Utangards.ATKENN
                 record.ATNAFN = Utangards.ATNAFN

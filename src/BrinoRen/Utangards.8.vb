@@ -11,7 +11,7 @@ Namespace BrinoRen
             ''' in fieldList keep whatever the buffer already held. Names match regardless of case.
             ''' </summary>
             Protected Overrides Sub populateBufferWithFields(recordFormatName As String, fieldList As String())
-                Dim record = buffer.aet
+                Dim record = buffer.AM0001P1Format
                 Dim i As Integer
                 Dim fieldCount = fieldList.Length
                 ' The condition is tested after the body, so fieldList must hold at least one
@@ -150,7 +150,7 @@ Namespace BrinoRen
             ''' those screen fields show.
             ''' </summary>
             Protected Overrides Sub populateFields()
-                Dim record = buffer.aet
+                Dim record = buffer.AM0001P1Format
                 Utangards.ATEINK = record.ATEINK
                 Utangards.ATKENN = record.ATKENN
                 Utangards.ATNAFN = record.ATNAFN

@@ -194,7 +194,7 @@ Partial Public Class Utangards
         End Function
 
         Protected Overrides Sub populateBuffer(recordFormat As String)
-            Dim b = buffer.afa
+            Dim b = buffer.AM0016P1Format
             b.ALKENN = ALKENN
             b.ALTEXT = ALTEXT
             b.ALSTDD = ALSTDD
@@ -205,7 +205,7 @@ Partial Public Class Utangards
         End Sub
 
         Protected Overrides Sub populateBufferWithFields(recordFormat As String, fields As String())
-            Dim b = buffer.afa
+            Dim b = buffer.AM0016P1Format
             Dim i As Integer = 0
             Do
                 fields(i) = fields(i).ToUpper()
@@ -235,7 +235,7 @@ Partial Public Class Utangards
         End Sub
 
         Protected Overrides Sub populateFields()
-            Dim b = buffer.afa
+            Dim b = buffer.AM0016P1Format
             ALKENN = b.ALKENN
             ALTEXT = b.ALTEXT
             ALSTDD = b.ALSTDD
@@ -304,7 +304,7 @@ Partial Public Class Utangards
         End Function
 
         Protected Overrides Sub populateBuffer(recordFormat As String)
-            Dim b = buffer.afb
+            Dim b = buffer.AM0011P1Format
             b.ATSKEN = ATSKEN
             b.ATSIMI = ATSIMI
             b.ATSIST = ATSIST
@@ -315,7 +315,7 @@ Partial Public Class Utangards
         End Sub
 
         Protected Overrides Sub populateBufferWithFields(recordFormat As String, fields As String())
-            Dim b = buffer.afb
+            Dim b = buffer.AM0011P1Format
             Dim i As Integer = 0
             Do
                 fields(i) = fields(i).ToUpper()
@@ -345,7 +345,7 @@ Partial Public Class Utangards
         End Sub
 
         Protected Overrides Sub populateFields()
-            Dim b = buffer.afb
+            Dim b = buffer.AM0011P1Format
             ATSKEN = b.ATSKEN
             ATSIMI = b.ATSIMI
             ATSIST = b.ATSIST

@@ -73,8 +73,8 @@ Namespace a
 
     Public Overrides Sub InitializeFormats()
       ' Tables.Item returns Nothing for an unknown name, so this string must equal the xs:element
-      ' name in xmlStr. lg stays Nothing until this runs.
-      Me.lg = New AM0008P1(MyBase.Tables.Item("AM0008P1"), Me)
+      ' name in xmlStr. AM0008P1Format stays Nothing until this runs.
+      Me.AM0008P1Format = New AM0008P1(MyBase.Tables.Item("AM0008P1"), Me)
     End Sub 'InitializeFormats
 
     Public Overrides Sub Initialize()
@@ -341,7 +341,7 @@ Namespace a
     ''' <summary>
     ''' This is Nothing until InitializeFormats runs, and it is replaced each time that method runs.
     ''' </summary>
-    Public lg As AM0008P1
+    Public AM0008P1Format As AM0008P1
 
   End Class 'Horfinna_AM0008P
 

@@ -77,10 +77,10 @@ Namespace a
    MyBase.New(info, context)
   End Sub
 
-  Public ld As AM0003P1
+  Public AM0003P1Format As AM0003P1
 
   Public Overrides Sub InitializeFormats()
-   ld = New AM0003P1(Me.Tables("AM0003P1"), Me)
+   AM0003P1Format = New AM0003P1(Me.Tables("AM0003P1"), Me)
   End Sub
 
   Public Overrides Sub Initialize()

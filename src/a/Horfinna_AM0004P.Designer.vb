@@ -84,10 +84,10 @@ Namespace a
    MyBase.New(info, context)
   End Sub
 
-  Public le As AM0004P1
+  Public AM0004P1Format As AM0004P1
 
   Public Overrides Sub InitializeFormats()
-   le = New AM0004P1(Me.Tables("AM0004P1"), Me)
+   AM0004P1Format = New AM0004P1(Me.Tables("AM0004P1"), Me)
   End Sub
 
   Public Overrides Sub Initialize()

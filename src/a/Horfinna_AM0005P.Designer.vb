@@ -66,10 +66,10 @@ Namespace a
    MyBase.New(info, context)
   End Sub
 
-  Public lf As AM0005P1
+  Public AM0005P1Format As AM0005P1
 
   Public Overrides Sub InitializeFormats()
-   lf = New AM0005P1(Me.Tables("AM0005P1"), Me)
+   AM0005P1Format = New AM0005P1(Me.Tables("AM0005P1"), Me)
   End Sub
 
   Public Overrides Sub Initialize()

@@ -15,7 +15,7 @@ Public Class Horfinna_AM0020P
   ''' This stays Nothing until InitializeFormats runs. Typed access to the single record format goes
   ''' through this field.
   ''' </summary>
-  Public ky As AM0020P1
+  Public AM0020P1Format As AM0020P1
 
   Public Sub New()
     ' The base class takes this string as the dataset name.
@@ -33,7 +33,7 @@ Public Class Horfinna_AM0020P
   Public Overrides Sub InitializeFormats()
     ' Tables("AM0020P1") returns Nothing if the schema has not been read yet, so this depends on
     ' the order in Initialize.
-    ky = New AM0020P1(Tables("AM0020P1"), Me)
+    AM0020P1Format = New AM0020P1(Tables("AM0020P1"), Me)
   End Sub
 
   Public Overrides Sub Initialize()

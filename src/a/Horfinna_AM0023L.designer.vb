@@ -120,7 +120,7 @@ Namespace a
 "    </xs:complexType>" & ControlChars.CrLf & _
 "  </xs:element>" & ControlChars.CrLf & _
 "</xs:schema>"
-      Public kz As AM0020P1
+      Public AM0020P1Format As AM0020P1
       
       Public Sub New()
          MyBase.New("Horfinna_AM0023L")
@@ -131,7 +131,7 @@ Namespace a
       End Sub
       
       Public Overrides Sub InitializeFormats()
-         kz = New AM0020P1(Me.Tables("AM0020P1"), Me)
+         AM0020P1Format = New AM0020P1(Me.Tables("AM0020P1"), Me)
       End Sub
       
       Public Overrides Sub Initialize()

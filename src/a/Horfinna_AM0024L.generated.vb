@@ -56,12 +56,12 @@ Public Class Horfinna_AM0024L
         MyBase.New(e, i)
     End Sub
 
-    Public la As AM0020P1
+    Public AM0020P1Format As AM0020P1
 
     Public Overrides Sub InitializeFormats()
-        ' Wraps the table built from the schema in the typed AM0020P1 class. la is assigned only
+        ' Wraps the table built from the schema in the typed AM0020P1 class. AM0020P1Format is assigned only
         ' here, so it is Nothing until this method has run.
-        la = New AM0020P1(Me.Tables("AM0020P1"), Me)
+        AM0020P1Format = New AM0020P1(Me.Tables("AM0020P1"), Me)
         Return 
     End Sub 
 

@@ -40,7 +40,7 @@ Namespace a
             "  </xs:element>" & ChrW(13) & ChrW(10) & _
             "</xs:schema>"
 
-        Public lm As AM0050P1
+        Public AM0050P1Format As AM0050P1
 
         Public Sub New()
             MyBase.New("Horfinna_AM0050P")
@@ -53,7 +53,7 @@ Namespace a
         End Sub
 
         Public Overrides Sub InitializeFormats()
-            lm = New AM0050P1(Me.Tables("AM0050P1"), Me)
+            AM0050P1Format = New AM0050P1(Me.Tables("AM0050P1"), Me)
         End Sub
 
         Public Overrides Sub Initialize()

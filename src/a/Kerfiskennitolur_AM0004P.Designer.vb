@@ -48,7 +48,7 @@ Public Class Kerfiskennitolur_AM0004P
   </xs:element>
 </xs:schema>]]></a>.Value()
 
-    Public ey As Kerfiskennitolur_AM0004P.AM0004P1
+    Public AM0004P1Format As Kerfiskennitolur_AM0004P.AM0004P1
 
     Public Sub New()
         MyBase.New("Kerfiskennitolur_AM0004P")
@@ -63,7 +63,7 @@ Public Class Kerfiskennitolur_AM0004P
 
     Public Overrides Sub InitializeFormats()
 
-        ey = New Kerfiskennitolur_AM0004P.AM0004P1(Me.Tables("AM0004P1"), Me)
+        AM0004P1Format = New Kerfiskennitolur_AM0004P.AM0004P1(Me.Tables("AM0004P1"), Me)
     End Sub
 
     Public Overrides Sub Initialize()

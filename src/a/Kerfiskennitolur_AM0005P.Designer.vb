@@ -36,7 +36,7 @@ Public Class Kerfiskennitolur_AM0005P
   </xs:element>
 </xs:schema>]]></a>.Value()
 
-    Public ez As Kerfiskennitolur_AM0005P.AM0005P1
+    Public AM0005P1Format As Kerfiskennitolur_AM0005P.AM0005P1
 
     Public Sub New()
         MyBase.New("Kerfiskennitolur_AM0005P")
@@ -51,7 +51,7 @@ Public Class Kerfiskennitolur_AM0005P
 
     Public Overrides Sub InitializeFormats()
 
-        ez = New Kerfiskennitolur_AM0005P.AM0005P1(Me.Tables("AM0005P1"), Me)
+        AM0005P1Format = New Kerfiskennitolur_AM0005P.AM0005P1(Me.Tables("AM0005P1"), Me)
     End Sub
 
     Public Overrides Sub Initialize()

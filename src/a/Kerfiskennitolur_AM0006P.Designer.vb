@@ -41,7 +41,7 @@ Public Class Kerfiskennitolur_AM0006P
   </xs:element>
 </xs:schema>]]></a>.Value()
 
-    Public fa As Kerfiskennitolur_AM0006P.AM0006P1
+    Public AM0006P1Format As Kerfiskennitolur_AM0006P.AM0006P1
 
     Public Sub New()
         MyBase.New("Kerfiskennitolur_AM0006P")
@@ -56,7 +56,7 @@ Public Class Kerfiskennitolur_AM0006P
 
     Public Overrides Sub InitializeFormats()
 
-        fa = New Kerfiskennitolur_AM0006P.AM0006P1(Me.Tables("AM0006P1"), Me)
+        AM0006P1Format = New Kerfiskennitolur_AM0006P.AM0006P1(Me.Tables("AM0006P1"), Me)
     End Sub
 
     Public Overrides Sub Initialize()

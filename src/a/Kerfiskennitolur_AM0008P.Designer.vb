@@ -58,7 +58,7 @@ Public Class Kerfiskennitolur_AM0008P
     End Sub
 
     Public Overrides Sub InitializeFormats()
-        Me.fb = New AM0008P1(MyBase.Tables("AM0008P1"), Me)
+        Me.AM0008P1Format = New AM0008P1(MyBase.Tables("AM0008P1"), Me)
     End Sub
 
     Public Overrides Sub Initialize()
@@ -66,7 +66,7 @@ Public Class Kerfiskennitolur_AM0008P
         Me.InitializeFormats()
     End Sub
 
-    Public fb As AM0008P1
+    Public AM0008P1Format As AM0008P1
     <Global.System.Serializable()> Public Class AM0008P1
         Inherits ASNA.DataGate.Client.AdgTable
         Public Sub New(e As System.Data.DataTable, i As ASNA.DataGate.Client.AdgDataSet)

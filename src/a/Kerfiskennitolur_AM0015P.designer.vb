@@ -12,7 +12,7 @@ Namespace a
 Public Class Kerfiskennitolur_AM0015P
     Inherits AdgDataSet
 
-    Public fe As AM0015P1
+    Public AM0015P1Format As AM0015P1
 
     Public Sub New()
         MyBase.New("Kerfiskennitolur_AM0015P")
@@ -22,7 +22,7 @@ Public Class Kerfiskennitolur_AM0015P
     End Sub
 
     Public Overrides Sub InitializeFormats()
-        Me.fe = New AM0015P1(Me.Tables("AM0015P1"), Me)
+        Me.AM0015P1Format = New AM0015P1(Me.Tables("AM0015P1"), Me)
     End Sub
 
     Public Overrides Sub Initialize()

@@ -12,7 +12,7 @@ Namespace a
 Public Class Kerfiskennitolur_AM0018P
     Inherits AdgDataSet
 
-    Public ff As AM0018P1
+    Public AM0018P1Format As AM0018P1
 
     Public Sub New()
         MyBase.New("Kerfiskennitolur_AM0018P")
@@ -22,7 +22,7 @@ Public Class Kerfiskennitolur_AM0018P
     End Sub
 
     Public Overrides Sub InitializeFormats()
-        Me.ff = New AM0018P1(Me.Tables("AM0018P1"), Me)
+        Me.AM0018P1Format = New AM0018P1(Me.Tables("AM0018P1"), Me)
     End Sub
 
     Public Overrides Sub Initialize()

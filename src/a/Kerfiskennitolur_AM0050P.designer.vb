@@ -12,7 +12,7 @@ Namespace a
 Public Class Kerfiskennitolur_AM0050P
     Inherits AdgDataSet
 
-    Public fg As AM0050P1
+    Public AM0050P1Format As AM0050P1
 
     Public Sub New()
         MyBase.New("Kerfiskennitolur_AM0050P")
@@ -22,7 +22,7 @@ Public Class Kerfiskennitolur_AM0050P
     End Sub
 
     Public Overrides Sub InitializeFormats()
-        Me.fg = New AM0050P1(Me.Tables("AM0050P1"), Me)
+        Me.AM0050P1Format = New AM0050P1(Me.Tables("AM0050P1"), Me)
     End Sub
 
     Public Overrides Sub Initialize()

@@ -18,10 +18,10 @@ Public Class Kerfiskennitolur_AM0540P
         MyBase.New(info, context)
     End Sub
     
-    Public ev As AM0540P1
+    Public AM0540P1Format As AM0540P1
     
     Public Overrides Sub InitializeFormats()
-        Me.ev = New AM0540P1(Me.Tables("AM0540P1"), Me)
+        Me.AM0540P1Format = New AM0540P1(Me.Tables("AM0540P1"), Me)
     End Sub
     
     Public Overrides Sub Initialize()

@@ -25,7 +25,7 @@ Public Class Kerfiskennitolur_AM0541L
     ''' <summary>
     ''' This is set only by InitializeFormats and remains Nothing until that method has run.
     ''' </summary>
-    Public ew As AM0540P1
+    Public AM0540P1Format As AM0540P1
 
     Shared Sub New()
 
@@ -196,13 +196,13 @@ Public Class Kerfiskennitolur_AM0541L
     Public Overrides Sub InitializeFormats() 
         ' The table name must equal the record element name in xmlStr. Renaming either one alone
         ' makes the lookup return Nothing.
-        ew = New AM0540P1(Tables("AM0540P1"), Me)
+        AM0540P1Format = New AM0540P1(Tables("AM0540P1"), Me)
     End Sub
 
     Public Overrides Sub Initialize() 
         ' The schema must be read before InitializeFormats runs, because the AM0540P1 table only
         ' exists once ReadXmlSchema has created it. In the other order, the DataTableCollection
-        ' lookup by name returns Nothing and ew is built on no table.
+        ' lookup by name returns Nothing and AM0540P1Format is built on no table.
         ReadXmlSchema(New System.IO.StringReader(xmlStr))
         InitializeFormats()
     End Sub

@@ -59,7 +59,7 @@ Public Class Kerfiskennitolur_AM0542L
     End Sub
 
     Public Overrides Sub InitializeFormats()
-        ex = New AM0540P1(Tables("AM0540P1"), Me)
+        AM0540P1Format = New AM0540P1(Tables("AM0540P1"), Me)
     End Sub
 
     Public Overrides Sub Initialize()
@@ -67,7 +67,7 @@ Public Class Kerfiskennitolur_AM0542L
         InitializeFormats()
     End Sub
 
-    Public ex As AM0540P1
+    Public AM0540P1Format As AM0540P1
 
     <Serializable()> _
     Public Class AM0540P1

@@ -36,7 +36,7 @@ Namespace a
 "  </xs:element>" & ControlChars.CrLf & _
 "</xs:schema>"
 
-        Public mo As Postnumer_AM0005P.AM0005P1
+        Public AM0005P1Format As Postnumer_AM0005P.AM0005P1
 
     Public Sub New()
         MyBase.New("Postnumer_AM0005P")
@@ -52,7 +52,7 @@ Namespace a
 
 
         Public Overrides Sub InitializeFormats()
-            mo = New AM0005P1(Me.Tables("AM0005P1"), Me)
+            AM0005P1Format = New AM0005P1(Me.Tables("AM0005P1"), Me)
         End Sub
 
         Public Overrides Sub Initialize()

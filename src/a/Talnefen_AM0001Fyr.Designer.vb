@@ -21,13 +21,13 @@ Public Class Talnefen_AM0001Fyr
         MyBase.New(info, context)
     End Sub
 
-    Public xo As AM0001P1
+    Public AM0001P1Format As AM0001P1
 
     Public Shared Shadows ReadOnly xmlStr As String
 
 
     Public Overrides Sub InitializeFormats()
-        xo = New AM0001P1(MyBase.Tables("AM0001P1"), Me)
+        AM0001P1Format = New AM0001P1(MyBase.Tables("AM0001P1"), Me)
     End Sub
 
     Public Overrides Sub Initialize()

@@ -15,18 +15,18 @@ Public Class Talnefen_AM0001L
     ''' </summary>
     Public Overrides Sub InitializeFormats()
         ' The table is looked up by name, so this string must match the element name in xmlStr
-        ' exactly. Renaming only one of them leaves xn wrapping Nothing.
-        xn = New AM0001P1(Me.Tables("AM0001P1"), Me)
+        ' exactly. Renaming only one of them leaves AM0001P1Format wrapping Nothing.
+        AM0001P1Format = New AM0001P1(Me.Tables("AM0001P1"), Me)
     End Sub
 
     ''' <summary>
-    ''' Loads the one-format schema from xmlStr and then binds xn to the table it creates. The order
+    ''' Loads the one-format schema from xmlStr and then binds AM0001P1Format to the table it creates. The order
     ''' of the two calls matters.
     ''' </summary>
     Public Overrides Sub Initialize()
         ' The schema has to be read before InitializeFormats runs, because reading it is what
         ' creates the AM0001P1 table. DataTableCollection returns Nothing for a name it does not
-        ' hold. If these two lines were swapped, xn would silently wrap Nothing and nothing would
+        ' hold. If these two lines were swapped, AM0001P1Format would silently wrap Nothing and nothing would
         ' fail at this point.
         Me.ReadXmlSchema(New System.IO.StringReader(xmlStr))
         InitializeFormats()
@@ -35,7 +35,7 @@ Public Class Talnefen_AM0001L
     ''' <summary>
     ''' Typed access to the record table. It stays Nothing until InitializeFormats has run.
     ''' </summary>
-    Public xn As AM0001P1
+    Public AM0001P1Format As AM0001P1
 
     Public Sub New()
         MyBase.New("Talnefen_AM0001L")

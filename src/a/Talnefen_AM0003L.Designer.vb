@@ -241,7 +241,7 @@ Public Class Talnefen_AM0003L
     End Sub
 
     Public Overrides Sub InitializeFormats()
-        xk = New AM0001P1(Me.Tables("AM0001P1"), Me)
+        AM0001P1Format = New AM0001P1(Me.Tables("AM0001P1"), Me)
     End Sub
 
     Public Overrides Sub Initialize()
@@ -719,7 +719,7 @@ Public Class Talnefen_AM0003L
 
 	#Region "Format objects"
 
-    Public xk As AM0001P1
+    Public AM0001P1Format As AM0001P1
 
 	#End Region
 

@@ -5,7 +5,7 @@ Imports ASNA.DataGate.Common
 Namespace a
 ''' <summary>
 ''' Typed data set over the single record format AM0001P1. Each row's cells are reached through the
-''' AM0001P1 wrapper in xl, and records are keyed by ATRANA through the nested Key class.
+''' AM0001P1 wrapper in AM0001P1Format, and records are keyed by ATRANA through the nested Key class.
 ''' </summary>
 <Serializable()> _
 <ToolboxItem(False)> _
@@ -255,7 +255,7 @@ Public Class Talnefen_AM0004L
     ''' this name.
     ''' </summary>
     Public Overrides Sub InitializeFormats()
-        xl = New AM0001P1(MyBase.Tables("AM0001P1"), Me)
+        AM0001P1Format = New AM0001P1(MyBase.Tables("AM0001P1"), Me)
     End Sub
     ''' <summary>
     ''' The order matters: the schema has to be read before InitializeFormats runs, because until
@@ -708,7 +708,7 @@ Public Class Talnefen_AM0004L
         ''' <summary>
         ''' Typed wrapper for the AM0001P1 table. It stays Nothing until InitializeFormats has run.
         ''' </summary>
-        Public xl As AM0001P1
+        Public AM0001P1Format As AM0001P1
 #End Region
 
 End Class

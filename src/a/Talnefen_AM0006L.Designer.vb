@@ -216,7 +216,7 @@ Namespace a
       MyBase.New(e, i)
     End Sub
     Public Overrides Sub InitializeFormats()
-      xm = New AM0001P1(Tables("AM0001P1"), Me)
+      AM0001P1Format = New AM0001P1(Tables("AM0001P1"), Me)
     End Sub
     Public Overrides Sub Initialize()
       ReadXmlSchema(New System.IO.StringReader(xmlStr))
@@ -701,6 +701,6 @@ Namespace a
         End Property
       End Class
     End Class
-    Public xm As AM0001P1
+    Public AM0001P1Format As AM0001P1
   End Class
 End Namespace

@@ -61,7 +61,7 @@ Public Class Talnefen_AM0011P
     End Sub
 
     Public Overrides Sub InitializeFormats()
-        xv = New AM0011P1(Me.Tables("AM0011P1"), Me)
+        AM0011P1Format = New AM0011P1(Me.Tables("AM0011P1"), Me)
     End Sub
 
     Public Overrides Sub Initialize()
@@ -69,7 +69,7 @@ Public Class Talnefen_AM0011P
         InitializeFormats()
     End Sub
 
-    Public xv As AM0011P1
+    Public AM0011P1Format As AM0011P1
 
     <System.Serializable()> _
     Public Class AM0011P1

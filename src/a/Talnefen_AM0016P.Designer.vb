@@ -49,7 +49,7 @@ Public Class Talnefen_AM0016P
     End Sub
 
     Public Overrides Sub InitializeFormats()
-        xu = New AM0016P1(Me.Tables("AM0016P1"), Me)
+        AM0016P1Format = New AM0016P1(Me.Tables("AM0016P1"), Me)
     End Sub
 
     Public Overrides Sub Initialize()
@@ -57,7 +57,7 @@ Public Class Talnefen_AM0016P
         InitializeFormats()
     End Sub
 
-    Public xu As AM0016P1
+    Public AM0016P1Format As AM0016P1
 
     <System.Serializable()> _
     Public Class AM0016P1

@@ -111,7 +111,7 @@ Public Class Talnefen_AM0560P
   Public Overrides Sub InitializeFormats()
     ' The table is looked up by the element name in xmlStr. Before the schema is read there is no
     ' such table, and the lookup yields Nothing.
-    yc = New AM0560P1(MyBase.Tables("AM0560P1"), Me)
+    AM0560P1Format = New AM0560P1(MyBase.Tables("AM0560P1"), Me)
   End Sub
 
   Public Overrides Sub Initialize()
@@ -124,7 +124,7 @@ Public Class Talnefen_AM0560P
   ''' Holds Nothing until InitializeFormats runs. Each call replaces it with a new wrapper, so a
   ''' reference taken earlier keeps pointing at the old one.
   ''' </summary>
-  Public yc As AM0560P1
+  Public AM0560P1Format As AM0560P1
   ''' <summary>
   ''' Typed view of one AM0560P1 row. Each property reads and writes a fixed column position in that
   ''' row.

@@ -109,8 +109,8 @@ Public Class Talnefen_AM0561L
 
   Public Overrides Sub InitializeFormats()
     ' The table exists only after xmlStr has been read. Before that the lookup yields Nothing, and
-    ' yd would wrap no table.
-    yd = New AM0560P1(MyBase.Tables("AM0560P1"), Me)
+    ' AM0560P1Format would wrap no table.
+    AM0560P1Format = New AM0560P1(MyBase.Tables("AM0560P1"), Me)
   End Sub
 
   Public Overrides Sub Initialize()
@@ -124,7 +124,7 @@ Public Class Talnefen_AM0561L
   ''' Talnefen_AM0560P.AM0560P1 despite the same name and layout, so a row wrapper from one data set
   ''' cannot be assigned to a field of the other.
   ''' </summary>
-  Public yd As AM0560P1
+  Public AM0560P1Format As AM0560P1
   ''' <summary>
   ''' Typed view of one AM0560P1 row. The column positions are the same as in Talnefen_AM0560P,
   ''' because the record sequence is the same.

@@ -220,7 +220,7 @@ Namespace a
         ''' Typed wrapper over the AM0001P1 table. It stays Nothing until InitializeFormats runs,
         ''' and each call replaces it with a new wrapper.
         ''' </summary>
-        Public aet As AM0001P1
+        Public AM0001P1Format As AM0001P1
 
         ''' <summary>
         ''' Parameterless constructor. It always passes the fixed name "Utangards_AM0001P".
@@ -243,7 +243,7 @@ Namespace a
         ''' Nothing instead of failing here.
         ''' </summary>
         Public Overrides Sub InitializeFormats()
-            MyClass.aet = New AM0001P1(Tables("AM0001P1"), Me)
+            MyClass.AM0001P1Format = New AM0001P1(Tables("AM0001P1"), Me)
         End Sub
 
         ''' <summary>

@@ -65,7 +65,7 @@ Inherits ASNA.DataGate.Client.AdgDataSet
 "  </xs:element>" + vbCrLf +
 "</xs:schema>"
 
-    Public afb As Utangards_AM0011P.AM0011P1
+    Public AM0011P1Format As Utangards_AM0011P.AM0011P1
 
     Public Sub New()
        MyBase.New("Utangards_AM0011P")
@@ -77,7 +77,7 @@ Inherits ASNA.DataGate.Client.AdgDataSet
     End Sub
 
     Public Overrides Sub InitializeFormats()
-       afb = New AM0011P1(MyBase.Tables("AM0011P1"), Me)
+       AM0011P1Format = New AM0011P1(MyBase.Tables("AM0011P1"), Me)
     End Sub
 
     Public Overrides Sub Initialize()

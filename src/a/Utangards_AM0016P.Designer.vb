@@ -53,7 +53,7 @@ Inherits ASNA.DataGate.Client.AdgDataSet
 "  </xs:element>" + vbCrLf +
 "</xs:schema>"
 
-    Public afa As Utangards_AM0016P.AM0016P1
+    Public AM0016P1Format As Utangards_AM0016P.AM0016P1
 
     Public Sub New()
        MyBase.New("Utangards_AM0016P")
@@ -65,7 +65,7 @@ Inherits ASNA.DataGate.Client.AdgDataSet
     End Sub
 
     Public Overrides Sub InitializeFormats()
-       afa = New AM0016P1(MyBase.Tables("AM0016P1"), Me)
+       AM0016P1Format = New AM0016P1(MyBase.Tables("AM0016P1"), Me)
     End Sub
 
     Public Overrides Sub Initialize()

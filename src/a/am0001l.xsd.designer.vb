@@ -26,7 +26,7 @@ Namespace a
             "             <xs:element name=""ATL112"" msprop:length=""12"" msprop:fieldType=""Char"" msprop:di" & "rection=""6"" default=""            "">" & ControlChars.CrLf & "                <xs:simpleType>" & ControlChars.CrLf & "                  <xs:restriction base=""xs:string"">" & ControlChars.CrLf & "                    <xs:maxLength value=""12"" />" & ControlChars.CrLf & "                  </xs:restriction>" & ControlChars.CrLf & "                </xs:simpleType>" & ControlChars.CrLf & "              </xs:element>" & ControlChars.CrLf & "              <xs:element name=""ATNYSK"" msprop:dgtype=""Packed"" msprop:direction=""6"" msprop:fieldType=""Packed"" msprop:scale=""0"" msprop:precision=""6"" type=""xs:decimal"" default=""0"" />" & ControlChars.CrLf & "              <xs:element name=""ATNYRA"" msprop:length=""1"" msprop:fieldType=""Char"" msprop:direction=""6"" default="" "">" & ControlChars.CrLf & "                <xs:simpleType>" & ControlChars.CrLf & "                  <xs:restriction base=""xs:" &
             "string"">" & ControlChars.CrLf & "                    <xs:maxLength value=""1"" />" & ControlChars.CrLf & "                  </xs:restriction>" & ControlChars.CrLf & "                </xs:simpleType>" & ControlChars.CrLf & "              </xs:element>" & ControlChars.CrLf & "              <xs:element name=""ATKDAG"" msprop:dgtype=""Packed"" msprop:direction=""6"" msprop:fieldType=""Packed"" msprop:scale=""0"" msprop:precision=""6"" type=""xs:decimal"" default=""0"" />" & ControlChars.CrLf & "            </xs:sequence>" & ControlChars.CrLf & "          </xs:complexType>" & ControlChars.CrLf & "        </xs:element>" & ControlChars.CrLf & "      </xs:choice>" & ControlChars.CrLf & "    </xs:complexType>" & ControlChars.CrLf & "  </xs:element>" & ControlChars.CrLf & "</xs:schema>"
 
-        Public lc As Horfinna_AM0001Fyr.AM0001P1
+        Public AM0001P1Format As Horfinna_AM0001Fyr.AM0001P1
 
         Public Sub New()
             MyBase.New("Horfinna_AM0001Fyr")
@@ -37,7 +37,7 @@ Namespace a
         End Sub
 
         Public Overrides Sub InitializeFormats()
-            Me.lc = New AM0001P1(Me.Tables("AM0001P1"), Me)
+            Me.AM0001P1Format = New AM0001P1(Me.Tables("AM0001P1"), Me)
         End Sub
 
         Public Overrides Sub Initialize()
