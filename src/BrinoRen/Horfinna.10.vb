@@ -1,11 +1,11 @@
 Imports ASNA.VisualRPG.Runtime
 
-Imports AM0001FyrBuffer = a.Horfinna_AM0001Fyr
-Imports AM0003PBuffer = a.Horfinna_AM0003P
-Imports AM0004PBuffer = a.Horfinna_AM0004P
-Imports AM0005PBuffer = a.Horfinna_AM0005P
-Imports AM0008PBuffer = a.Horfinna_AM0008P
-Imports AM0016PBuffer = a.Horfinna_AM0016P
+Imports AM0001FyrBuffer = FileBuffers.Horfinna_AM0001Fyr
+Imports AM0003PBuffer = FileBuffers.Horfinna_AM0003P
+Imports AM0004PBuffer = FileBuffers.Horfinna_AM0004P
+Imports AM0005PBuffer = FileBuffers.Horfinna_AM0005P
+Imports AM0008PBuffer = FileBuffers.Horfinna_AM0008P
+Imports AM0016PBuffer = FileBuffers.Horfinna_AM0016P
 
 Namespace BrinoRen
 Partial Public Class Horfinna

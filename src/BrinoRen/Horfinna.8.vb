@@ -1,6 +1,6 @@
 Imports ASNA.DataGate.Client
 Imports ASNA.VisualRPG.Runtime
-Imports a
+Imports FileBuffers
 
 Namespace BrinoRen
 Partial Public Class Horfinna

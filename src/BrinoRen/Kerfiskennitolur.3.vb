@@ -1,13 +1,13 @@
 Imports System.Threading
 Imports ASNA.VisualRPG.Runtime
 Imports ASNA.DataGate.Client
-Imports a.Kerfiskennitolur_AM0540P
-Imports a.Kerfiskennitolur_AM0008P
-Imports a.Kerfiskennitolur_AM0001P
-Imports a.Kerfiskennitolur_AM0005P
-Imports a.Kerfiskennitolur_AM0006P
-Imports a.Kerfiskennitolur_AM0050P
-Imports a.Kerfiskennitolur_AM0004P
+Imports FileBuffers.Kerfiskennitolur_AM0540P
+Imports FileBuffers.Kerfiskennitolur_AM0008P
+Imports FileBuffers.Kerfiskennitolur_AM0001P
+Imports FileBuffers.Kerfiskennitolur_AM0005P
+Imports FileBuffers.Kerfiskennitolur_AM0006P
+Imports FileBuffers.Kerfiskennitolur_AM0050P
+Imports FileBuffers.Kerfiskennitolur_AM0004P
 
 Namespace BrinoRen
 Partial Public Class Kerfiskennitolur

@@ -674,8 +674,8 @@ Partial Public Class Kerfiskennitolur
     Partial Public Class AM0001P_f
         Inherits ASNA.VisualRPG.Runtime.DBFile
 
-        Public KeyAM0001P1 As a.Kerfiskennitolur_AM0001P.AM0001P1.Key
-        Public KezAM0001P1 As a.Kerfiskennitolur_AM0001P.AM0001P1.Key
+        Public KeyAM0001P1 As FileBuffers.Kerfiskennitolur_AM0001P.AM0001P1.Key
+        Public KezAM0001P1 As FileBuffers.Kerfiskennitolur_AM0001P.AM0001P1.Key
 
         Public Sub New(fileName As String, memberName As String, recordWait As Integer, fileType As String, netBlock As Boolean, blockingFactor As Integer, commitControl As String, userOpen As String, nameFormat As String, addRecords As Boolean, autoOpen As Boolean, closeAction As System.Action)
             MyBase.New("AM0001P", fileName, memberName, recordWait, fileType, netBlock, blockingFactor, commitControl, userOpen, nameFormat, addRecords, autoOpen, closeAction)
@@ -686,9 +686,9 @@ Partial Public Class Kerfiskennitolur
         ''' objects are dropped whenever this runs.
         ''' </summary>
         Protected Overrides Function allocateBuffer() As ASNA.DataGate.Client.AdgDataSet
-            buffer = New a.Kerfiskennitolur_AM0001P()
-            KeyAM0001P1 = New a.Kerfiskennitolur_AM0001P.AM0001P1.Key()
-            KezAM0001P1 = New a.Kerfiskennitolur_AM0001P.AM0001P1.Key()
+            buffer = New FileBuffers.Kerfiskennitolur_AM0001P()
+            KeyAM0001P1 = New FileBuffers.Kerfiskennitolur_AM0001P.AM0001P1.Key()
+            KezAM0001P1 = New FileBuffers.Kerfiskennitolur_AM0001P.AM0001P1.Key()
             Return buffer
         End Function
 

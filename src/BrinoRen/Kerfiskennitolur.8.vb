@@ -409,18 +409,18 @@ Partial Public Class Kerfiskennitolur
     ''' view.
     ''' </summary>
     Private Class MemFileLoggU_f : Inherits ASNA.VisualRPG.Runtime.MemoryFile
-        Private buffer As b.Kerfiskennitolur_MemFileLoggU
+        Private buffer As MemoryFileBuffers.Kerfiskennitolur_MemFileLoggU
         Private parent As Kerfiskennitolur
         Public Sub New(ByVal parent As Kerfiskennitolur)
             MyBase.New("MemFileLoggU")
             Me.parent = parent
         End Sub
         Protected Overrides Function allocateBuffer() As ASNA.DataGate.Client.AdgDataSet
-            buffer = New b.Kerfiskennitolur_MemFileLoggU
+            buffer = New MemoryFileBuffers.Kerfiskennitolur_MemFileLoggU
             Return buffer
         End Function
         Protected Overrides Sub populateBuffer(ByVal FormatName As String)
-            Dim adgView As b.Kerfiskennitolur_MemFileLoggU.MemFileLoggFmtU = buffer.LoggFormat
+            Dim adgView As MemoryFileBuffers.Kerfiskennitolur_MemFileLoggU.MemFileLoggFmtU = buffer.LoggFormat
             ' Trailing blanks are removed here and restored by populateFields, so a fixed-width
             ' value survives the round trip.
             adgView.xALTEXT = parent.xALTEXT.TrimEnd()
@@ -433,7 +433,7 @@ Partial Public Class Kerfiskennitolur
         ''' Non-empty FieldNames is required, and the caller's array is upper-cased in place.
         ''' </summary>
         Protected Overrides Sub populateBufferWithFields(ByVal FormatName As String, ByVal FieldNames() As String)
-            Dim adgView As b.Kerfiskennitolur_MemFileLoggU.MemFileLoggFmtU = buffer.LoggFormat
+            Dim adgView As MemoryFileBuffers.Kerfiskennitolur_MemFileLoggU.MemFileLoggFmtU = buffer.LoggFormat
             Dim c As Integer = 0
             Do
                 FieldNames(c) = FieldNames(c).ToUpper()
@@ -446,7 +446,7 @@ Partial Public Class Kerfiskennitolur
             If Array.IndexOf(FieldNames, "XALRRN1") >= 0 Then adgView.xALRRN1 = parent.xALRRN1
         End Sub
         Protected Overrides Sub populateFields()
-            Dim adgView As b.Kerfiskennitolur_MemFileLoggU.MemFileLoggFmtU = buffer.LoggFormat
+            Dim adgView As MemoryFileBuffers.Kerfiskennitolur_MemFileLoggU.MemFileLoggFmtU = buffer.LoggFormat
             ' xALSTUS is held at 20 characters and the two date/time-like fields at 8. These match
             ' ClearMemFileLoggFmtU.
             parent.xALTEXT = ASNA.VisualRPG.Runtime.FixedString.AdjustRightLength(adgView.xALTEXT, 30)

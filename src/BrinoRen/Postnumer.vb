@@ -444,7 +444,7 @@ Partial Public Class Postnumer
     ''' </summary>
     Private Class MemPonr_f
         Inherits MemoryFile
-        Private buffer As b.Postnumer_MemPonr
+        Private buffer As MemoryFileBuffers.Postnumer_MemPonr
         Private parent As Postnumer
 
         Public Sub New(ByVal t As Postnumer)
@@ -453,7 +453,7 @@ Partial Public Class Postnumer
         End Sub
 
         Protected Overrides Function allocateBuffer() As AdgDataSet
-            buffer = New b.Postnumer_MemPonr()
+            buffer = New MemoryFileBuffers.Postnumer_MemPonr()
             Return buffer
         End Function
 

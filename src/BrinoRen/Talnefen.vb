@@ -60,9 +60,9 @@ Partial Public Class Talnefen
 
     Private Class AM0065P_f
         Inherits DBFile
-        Private buffer As a.Talnefen_AM0065P
+        Private buffer As FileBuffers.Talnefen_AM0065P
         Private parent As Talnefen
-        Public KeyAM0065P1 As a.Talnefen_AM0065P.AM0065P1.Key
+        Public KeyAM0065P1 As FileBuffers.Talnefen_AM0065P.AM0065P1.Key
 
         Public Sub New(ByVal t As Talnefen, ByVal library As String, ByVal jrn As String, ByVal minEntLen As Integer, ByVal memberName As String, ByVal grantUpdate As Boolean, ByVal commitment As Integer, ByVal whereCondition As String, ByVal orderBy As String, ByVal namingConv As String,
                                 ByVal activateGroup As Boolean, ByVal ignoreOpenException As Boolean, ByVal errorHandler As Action)
@@ -71,8 +71,8 @@ Partial Public Class Talnefen
         End Sub
 
         Protected Overrides Function allocateBuffer() As AdgDataSet
-            buffer = New a.Talnefen_AM0065P()
-            KeyAM0065P1 = New a.Talnefen_AM0065P.AM0065P1.Key()
+            buffer = New FileBuffers.Talnefen_AM0065P()
+            KeyAM0065P1 = New FileBuffers.Talnefen_AM0065P.AM0065P1.Key()
             Return buffer
         End Function
 

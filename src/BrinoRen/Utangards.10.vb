@@ -35,7 +35,7 @@ Partial Public Class Utangards
     Private Class MemFileLoggU_f
         Inherits MemoryFile
 
-        Private buffer As b.Utangards_MemFileLoggU
+        Private buffer As MemoryFileBuffers.Utangards_MemFileLoggU
         Private parent As Utangards
 
         Public Sub New(parent As Utangards)
@@ -45,7 +45,7 @@ Partial Public Class Utangards
         End Sub
 
         Protected Overrides Function allocateBuffer() As ASNA.DataGate.Client.AdgDataSet
-            buffer = New b.Utangards_MemFileLoggU()
+            buffer = New MemoryFileBuffers.Utangards_MemFileLoggU()
 
             Return buffer
         End Function

@@ -463,14 +463,14 @@ Partial Public Class Utangards
             ''' Set in allocateBuffer. populateBuffer reads it, so populateBuffer must not run
             ''' before allocateBuffer has set it.
             ''' </summary>
-            Private buffer As a.Utangards_AM0001P
-            Public KeyAM0001P1 As a.Utangards_AM0001P.AM0001P1.Key
+            Private buffer As FileBuffers.Utangards_AM0001P
+            Public KeyAM0001P1 As FileBuffers.Utangards_AM0001P.AM0001P1.Key
             ''' <summary>
             ''' A second key object of the same type as KeyAM0001P1. Both are replaced whenever
             ''' allocateBuffer runs, so references to the old keys held elsewhere stop tracking the
             ''' file.
             ''' </summary>
-            Public KezAM0001P1 As a.Utangards_AM0001P.AM0001P1.Key
+            Public KezAM0001P1 As FileBuffers.Utangards_AM0001P.AM0001P1.Key
             Public Sub New(ByVal filename As String, ByVal library As String, ByVal recordLength As Integer, ByVal devices As String, ByVal usePassThrough As Boolean, ByVal recordFormatLockWait As Integer, ByVal commitLockLevel As String, ByVal accessIntention As String, ByVal namingConvention As String, ByVal allocateNow As Boolean, ByVal recordFormatLock As Boolean, ByVal errorHandler As [Action])
                 MyBase.New("AM0001P", filename, library, recordLength, devices, usePassThrough, recordFormatLockWait, commitLockLevel, accessIntention, namingConvention, allocateNow, recordFormatLock, errorHandler)
             End Sub
@@ -480,9 +480,9 @@ Partial Public Class Utangards
             ''' in the previous ones are not carried over.
             ''' </summary>
             Protected Overrides Function allocateBuffer() As ASNA.DataGate.Client.AdgDataSet
-                buffer = New a.Utangards_AM0001P
-                KeyAM0001P1 = New a.Utangards_AM0001P.AM0001P1.Key()
-                KezAM0001P1 = New a.Utangards_AM0001P.AM0001P1.Key()
+                buffer = New FileBuffers.Utangards_AM0001P
+                KeyAM0001P1 = New FileBuffers.Utangards_AM0001P.AM0001P1.Key()
+                KezAM0001P1 = New FileBuffers.Utangards_AM0001P.AM0001P1.Key()
                 Return buffer
             End Function
             ''' <summary>
@@ -491,7 +491,7 @@ Partial Public Class Utangards
             ''' fields are Shared, every instance of this class reads the same values.
             ''' </summary>
             Protected Overrides Sub populateBuffer(ByVal format As String)
-                Dim record As a.Utangards_AM0001P.AM0001P1 = buffer.AM0001P1Format
+                Dim record As FileBuffers.Utangards_AM0001P.AM0001P1 = buffer.AM0001P1Format
                 record.ATEINK = Utangards.ATEINK
                 record.ATKENN = Utangards.ATKENN
                 record.ATNAFN = Utangards.ATNAFN

@@ -445,9 +445,9 @@ Namespace BrinoRen
             ''' The buffer type is Utangards_AM0041L, but the record it exposes is AM0040P1, so the
             ''' field copies below match AM0040P_f line for line.
             ''' </summary>
-            Private buffer As a.Utangards_AM0041L
-            Public KeyAM0040P1 As a.Utangards_AM0041L.AM0040P1.Key
-            Public KezAM0040P1 As a.Utangards_AM0041L.AM0040P1.Key
+            Private buffer As FileBuffers.Utangards_AM0041L
+            Public KeyAM0040P1 As FileBuffers.Utangards_AM0041L.AM0040P1.Key
+            Public KezAM0040P1 As FileBuffers.Utangards_AM0041L.AM0040P1.Key
             Public Sub New(filename As String, name As String, maxWidth As Integer, picFormat As String, isFile As Boolean, maxRecords As Integer, genOptions As String, extName As String, fileSuffix As String, openForRelativeOnly As Boolean, isExternallyDescribed As Boolean, changeBufferAction As System.Action)
                 ' Passes "AM0041L" as the fixed file name, even though the record format is named
                 ' AM0040P1.
@@ -455,11 +455,11 @@ Namespace BrinoRen
             End Sub
 
             Protected Overrides Function allocateBuffer() As ASNA.DataGate.Client.AdgDataSet
-                buffer = New a.Utangards_AM0041L()
+                buffer = New FileBuffers.Utangards_AM0041L()
                 ' Both key objects are typed on AM0041L's own AM0040P1.Key, so they are distinct
                 ' from the keys held by AM0040P_f.
-                KeyAM0040P1 = New a.Utangards_AM0041L.AM0040P1.Key()
-                KezAM0040P1 = New a.Utangards_AM0041L.AM0040P1.Key()
+                KeyAM0040P1 = New FileBuffers.Utangards_AM0041L.AM0040P1.Key()
+                KezAM0040P1 = New FileBuffers.Utangards_AM0041L.AM0040P1.Key()
                 Return buffer
             End Function
 
@@ -616,17 +616,17 @@ Namespace BrinoRen
         Public Class AM0004P_f
             Inherits ASNA.VisualRPG.Runtime.DBFile
 
-            Private buffer As a.Utangards_AM0004P
-            Public KeyAM0004P1 As a.Utangards_AM0004P.AM0004P1.Key
-            Public KezAM0004P1 As a.Utangards_AM0004P.AM0004P1.Key
+            Private buffer As FileBuffers.Utangards_AM0004P
+            Public KeyAM0004P1 As FileBuffers.Utangards_AM0004P.AM0004P1.Key
+            Public KezAM0004P1 As FileBuffers.Utangards_AM0004P.AM0004P1.Key
             Public Sub New(filename As String, name As String, maxWidth As Integer, picFormat As String, isFile As Boolean, maxRecords As Integer, genOptions As String, extName As String, fileSuffix As String, openForRelativeOnly As Boolean, isExternallyDescribed As Boolean, changeBufferAction As System.Action)
                 MyBase.New("AM0004P", filename, name, maxWidth, picFormat, isFile, maxRecords, genOptions, extName, fileSuffix, openForRelativeOnly, isExternallyDescribed, changeBufferAction)
             End Sub
 
             Protected Overrides Function allocateBuffer() As ASNA.DataGate.Client.AdgDataSet
-                buffer = New a.Utangards_AM0004P()
-                KeyAM0004P1 = New a.Utangards_AM0004P.AM0004P1.Key()
-                KezAM0004P1 = New a.Utangards_AM0004P.AM0004P1.Key()
+                buffer = New FileBuffers.Utangards_AM0004P()
+                KeyAM0004P1 = New FileBuffers.Utangards_AM0004P.AM0004P1.Key()
+                KezAM0004P1 = New FileBuffers.Utangards_AM0004P.AM0004P1.Key()
                 Return buffer
             End Function
 
@@ -696,17 +696,17 @@ Namespace BrinoRen
         Public Class AM0005P_f
             Inherits ASNA.VisualRPG.Runtime.DBFile
 
-            Private buffer As a.Utangards_AM0005P
-            Public KeyAM0005P1 As a.Utangards_AM0005P.AM0005P1.Key
-            Public KezAM0005P1 As a.Utangards_AM0005P.AM0005P1.Key
+            Private buffer As FileBuffers.Utangards_AM0005P
+            Public KeyAM0005P1 As FileBuffers.Utangards_AM0005P.AM0005P1.Key
+            Public KezAM0005P1 As FileBuffers.Utangards_AM0005P.AM0005P1.Key
             Public Sub New(filename As String, name As String, maxWidth As Integer, picFormat As String, isFile As Boolean, maxRecords As Integer, genOptions As String, extName As String, fileSuffix As String, openForRelativeOnly As Boolean, isExternallyDescribed As Boolean, changeBufferAction As System.Action)
                 MyBase.New("AM0005P", filename, name, maxWidth, picFormat, isFile, maxRecords, genOptions, extName, fileSuffix, openForRelativeOnly, isExternallyDescribed, changeBufferAction)
             End Sub
 
             Protected Overrides Function allocateBuffer() As ASNA.DataGate.Client.AdgDataSet
-                buffer = New a.Utangards_AM0005P()
-                KeyAM0005P1 = New a.Utangards_AM0005P.AM0005P1.Key()
-                KezAM0005P1 = New a.Utangards_AM0005P.AM0005P1.Key()
+                buffer = New FileBuffers.Utangards_AM0005P()
+                KeyAM0005P1 = New FileBuffers.Utangards_AM0005P.AM0005P1.Key()
+                KezAM0005P1 = New FileBuffers.Utangards_AM0005P.AM0005P1.Key()
                 Return buffer
             End Function
 
@@ -776,9 +776,9 @@ Namespace BrinoRen
             ''' Moves data between record format AM0006P1 of file AM0006P and the screen fields
             ''' ARIFKO and ARFANG.
             ''' </summary>
-            Private buffer As a.Utangards_AM0006P
-            Public KeyAM0006P1 As a.Utangards_AM0006P.AM0006P1.Key
-            Public KezAM0006P1 As a.Utangards_AM0006P.AM0006P1.Key
+            Private buffer As FileBuffers.Utangards_AM0006P
+            Public KeyAM0006P1 As FileBuffers.Utangards_AM0006P.AM0006P1.Key
+            Public KezAM0006P1 As FileBuffers.Utangards_AM0006P.AM0006P1.Key
             Public Sub New(filename As String, name As String, maxWidth As Integer, picFormat As String, isFile As Boolean, maxRecords As Integer, genOptions As String, extName As String, fileSuffix As String, openForRelativeOnly As Boolean, isExternallyDescribed As Boolean, changeBufferAction As System.Action)
                 MyBase.New("AM0006P", filename, name, maxWidth, picFormat, isFile, maxRecords, genOptions, extName, fileSuffix, openForRelativeOnly, isExternallyDescribed, changeBufferAction)
             End Sub
@@ -788,9 +788,9 @@ Namespace BrinoRen
             ''' key objects with new instances.
             ''' </summary>
             Protected Overrides Function allocateBuffer() As ASNA.DataGate.Client.AdgDataSet
-                buffer = New a.Utangards_AM0006P()
-                KeyAM0006P1 = New a.Utangards_AM0006P.AM0006P1.Key()
-                KezAM0006P1 = New a.Utangards_AM0006P.AM0006P1.Key()
+                buffer = New FileBuffers.Utangards_AM0006P()
+                KeyAM0006P1 = New FileBuffers.Utangards_AM0006P.AM0006P1.Key()
+                KezAM0006P1 = New FileBuffers.Utangards_AM0006P.AM0006P1.Key()
                 Return buffer
             End Function
 

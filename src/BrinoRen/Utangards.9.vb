@@ -29,9 +29,9 @@ Partial Public Class Utangards
     Public Class AM0008P_f
         Inherits ASNA.VisualRPG.Runtime.DBFile
 
-        Private buffer As a.Utangards_AM0008P
-        Public KeyAM0008P1 As a.Utangards_AM0008P.AM0008P1.Key
-        Public KezAM0008P1 As a.Utangards_AM0008P.AM0008P1.Key
+        Private buffer As FileBuffers.Utangards_AM0008P
+        Public KeyAM0008P1 As FileBuffers.Utangards_AM0008P.AM0008P1.Key
+        Public KezAM0008P1 As FileBuffers.Utangards_AM0008P.AM0008P1.Key
 
         Public Sub New( _
                       FileName As String,
@@ -56,9 +56,9 @@ Partial Public Class Utangards
         Protected Overrides Function allocateBuffer() As ASNA.DataGate.Client.AdgDataSet
             ' The populate methods read buffer, which stays Nothing until this runs. Both key
             ' objects are replaced as well, so key values set before a reallocation are lost.
-            buffer = New a.Utangards_AM0008P
-            KeyAM0008P1 = New a.Utangards_AM0008P.AM0008P1.Key
-            KezAM0008P1 = New a.Utangards_AM0008P.AM0008P1.Key
+            buffer = New FileBuffers.Utangards_AM0008P
+            KeyAM0008P1 = New FileBuffers.Utangards_AM0008P.AM0008P1.Key
+            KezAM0008P1 = New FileBuffers.Utangards_AM0008P.AM0008P1.Key
             Return buffer
         End Function
 
@@ -164,9 +164,9 @@ Partial Public Class Utangards
     Public Class AM0016P_f
         Inherits ASNA.VisualRPG.Runtime.DBFile
 
-        Private buffer As a.Utangards_AM0016P
-        Public KeyAM0016P1 As a.Utangards_AM0016P.AM0016P1.Key
-        Public KezAM0016P1 As a.Utangards_AM0016P.AM0016P1.Key
+        Private buffer As FileBuffers.Utangards_AM0016P
+        Public KeyAM0016P1 As FileBuffers.Utangards_AM0016P.AM0016P1.Key
+        Public KezAM0016P1 As FileBuffers.Utangards_AM0016P.AM0016P1.Key
 
         Public Sub New( _
                       FileName As String,
@@ -187,9 +187,9 @@ Partial Public Class Utangards
         End Sub
 
         Protected Overrides Function allocateBuffer() As ASNA.DataGate.Client.AdgDataSet
-            buffer = New a.Utangards_AM0016P
-            KeyAM0016P1 = New a.Utangards_AM0016P.AM0016P1.Key
-            KezAM0016P1 = New a.Utangards_AM0016P.AM0016P1.Key
+            buffer = New FileBuffers.Utangards_AM0016P
+            KeyAM0016P1 = New FileBuffers.Utangards_AM0016P.AM0016P1.Key
+            KezAM0016P1 = New FileBuffers.Utangards_AM0016P.AM0016P1.Key
             Return buffer
         End Function
 
@@ -274,9 +274,9 @@ Partial Public Class Utangards
     Public Class AM0011P_f
         Inherits ASNA.VisualRPG.Runtime.DBFile
 
-        Private buffer As a.Utangards_AM0011P
-        Public KeyAM0011P1 As a.Utangards_AM0011P.AM0011P1.Key
-        Public KezAM0011P1 As a.Utangards_AM0011P.AM0011P1.Key
+        Private buffer As FileBuffers.Utangards_AM0011P
+        Public KeyAM0011P1 As FileBuffers.Utangards_AM0011P.AM0011P1.Key
+        Public KezAM0011P1 As FileBuffers.Utangards_AM0011P.AM0011P1.Key
 
         Public Sub New( _
                       FileName As String,
@@ -297,9 +297,9 @@ Partial Public Class Utangards
         End Sub
 
         Protected Overrides Function allocateBuffer() As ASNA.DataGate.Client.AdgDataSet
-            buffer = New a.Utangards_AM0011P
-            KeyAM0011P1 = New a.Utangards_AM0011P.AM0011P1.Key
-            KezAM0011P1 = New a.Utangards_AM0011P.AM0011P1.Key
+            buffer = New FileBuffers.Utangards_AM0011P
+            KeyAM0011P1 = New FileBuffers.Utangards_AM0011P.AM0011P1.Key
+            KezAM0011P1 = New FileBuffers.Utangards_AM0011P.AM0011P1.Key
             Return buffer
         End Function
 
@@ -383,9 +383,9 @@ Partial Public Class Utangards
     Public Class AM0015P_f
         Inherits ASNA.VisualRPG.Runtime.DBFile
 
-        Private buffer As a.Utangards_AM0015P
-        Public KeyAM0015P1 As a.Utangards_AM0015P.AM0015P1.Key
-        Public KezAM0015P1 As a.Utangards_AM0015P.AM0015P1.Key
+        Private buffer As FileBuffers.Utangards_AM0015P
+        Public KeyAM0015P1 As FileBuffers.Utangards_AM0015P.AM0015P1.Key
+        Public KezAM0015P1 As FileBuffers.Utangards_AM0015P.AM0015P1.Key
 
         Public Sub New( _
                       FileName As String,
@@ -406,9 +406,9 @@ Partial Public Class Utangards
         End Sub
 
         Protected Overrides Function allocateBuffer() As ASNA.DataGate.Client.AdgDataSet
-            buffer = New a.Utangards_AM0015P
-            KeyAM0015P1 = New a.Utangards_AM0015P.AM0015P1.Key
-            KezAM0015P1 = New a.Utangards_AM0015P.AM0015P1.Key
+            buffer = New FileBuffers.Utangards_AM0015P
+            KeyAM0015P1 = New FileBuffers.Utangards_AM0015P.AM0015P1.Key
+            KezAM0015P1 = New FileBuffers.Utangards_AM0015P.AM0015P1.Key
             Return buffer
         End Function
 
@@ -461,9 +461,9 @@ Partial Public Class Utangards
     Public Class AM0018P_f
         Inherits ASNA.VisualRPG.Runtime.DBFile
 
-        Private buffer As a.Utangards_AM0018P
-        Public KeyAM0018P1 As a.Utangards_AM0018P.AM0018P1.Key
-        Public KezAM0018P1 As a.Utangards_AM0018P.AM0018P1.Key
+        Private buffer As FileBuffers.Utangards_AM0018P
+        Public KeyAM0018P1 As FileBuffers.Utangards_AM0018P.AM0018P1.Key
+        Public KezAM0018P1 As FileBuffers.Utangards_AM0018P.AM0018P1.Key
 
         Public Sub New( _
                       FileName As String,
@@ -484,9 +484,9 @@ Partial Public Class Utangards
         End Sub
 
         Protected Overrides Function allocateBuffer() As ASNA.DataGate.Client.AdgDataSet
-            buffer = New a.Utangards_AM0018P
-            KeyAM0018P1 = New a.Utangards_AM0018P.AM0018P1.Key
-            KezAM0018P1 = New a.Utangards_AM0018P.AM0018P1.Key
+            buffer = New FileBuffers.Utangards_AM0018P
+            KeyAM0018P1 = New FileBuffers.Utangards_AM0018P.AM0018P1.Key
+            KezAM0018P1 = New FileBuffers.Utangards_AM0018P.AM0018P1.Key
             Return buffer
         End Function
 
@@ -565,9 +565,9 @@ Partial Public Class Utangards
     Public Class AM0050P_f
         Inherits ASNA.VisualRPG.Runtime.DBFile
 
-        Private buffer As a.Utangards_AM0050P
-        Public KeyAM0050P1 As a.Utangards_AM0050P.AM0050P1.Key
-        Public KezAM0050P1 As a.Utangards_AM0050P.AM0050P1.Key
+        Private buffer As FileBuffers.Utangards_AM0050P
+        Public KeyAM0050P1 As FileBuffers.Utangards_AM0050P.AM0050P1.Key
+        Public KezAM0050P1 As FileBuffers.Utangards_AM0050P.AM0050P1.Key
 
         Public Sub New( _
                       FileName As String,
@@ -588,9 +588,9 @@ Partial Public Class Utangards
         End Sub
 
         Protected Overrides Function allocateBuffer() As ASNA.DataGate.Client.AdgDataSet
-            buffer = New a.Utangards_AM0050P
-            KeyAM0050P1 = New a.Utangards_AM0050P.AM0050P1.Key
-            KezAM0050P1 = New a.Utangards_AM0050P.AM0050P1.Key
+            buffer = New FileBuffers.Utangards_AM0050P
+            KeyAM0050P1 = New FileBuffers.Utangards_AM0050P.AM0050P1.Key
+            KezAM0050P1 = New FileBuffers.Utangards_AM0050P.AM0050P1.Key
             Return buffer
         End Function
 
@@ -651,7 +651,7 @@ Partial Public Class Utangards
     Private Class MemFileU1_f
         Inherits ASNA.VisualRPG.Runtime.MemoryFile
 
-        Private buffer As b.Utangards_MemFileU1
+        Private buffer As MemoryFileBuffers.Utangards_MemFileU1
         Private parent As Utangards
 
         ''' <summary>
@@ -664,7 +664,7 @@ Partial Public Class Utangards
         End Sub
 
         Protected Overrides Function allocateBuffer() As ASNA.DataGate.Client.AdgDataSet
-            buffer = New b.Utangards_MemFileU1
+            buffer = New MemoryFileBuffers.Utangards_MemFileU1
             Return buffer
         End Function
 
@@ -783,7 +783,7 @@ Partial Public Class Utangards
     Private Class MemFileU2_f
         Inherits ASNA.VisualRPG.Runtime.MemoryFile
 
-        Private buffer As b.Utangards_MemFileU2
+        Private buffer As MemoryFileBuffers.Utangards_MemFileU2
         Private parent As Utangards
 
         ''' <summary>
@@ -796,7 +796,7 @@ Partial Public Class Utangards
         End Sub
 
         Protected Overrides Function allocateBuffer() As ASNA.DataGate.Client.AdgDataSet
-            buffer = New b.Utangards_MemFileU2
+            buffer = New MemoryFileBuffers.Utangards_MemFileU2
             Return buffer
         End Function
 
@@ -873,7 +873,7 @@ Partial Public Class Utangards
     Partial Private Class MemFileU3_f
         Inherits ASNA.VisualRPG.Runtime.MemoryFile
 
-        Private buffer As b.Utangards_MemFileU3
+        Private buffer As MemoryFileBuffers.Utangards_MemFileU3
         Private parent As Utangards
 
         ''' <summary>
@@ -886,7 +886,7 @@ Partial Public Class Utangards
         End Sub
 
         Protected Overrides Function allocateBuffer() As ASNA.DataGate.Client.AdgDataSet
-            buffer = New b.Utangards_MemFileU3
+            buffer = New MemoryFileBuffers.Utangards_MemFileU3
             Return buffer
         End Function
 

@@ -1,0 +1,183 @@
+Option Strict Off
+Option Explicit On
+
+Imports ASNA.DataGate.Common
+Imports ASNA.DataGate.Client
+Imports System.Windows.Forms
+Imports System.ComponentModel.Design.Serialization
+Imports System.ComponentModel
+
+Namespace FileBuffers
+    <System.Serializable(), _
+       System.ComponentModel.ToolboxItem(False)> _
+    Public Class Talnefen_AM0004P
+        Inherits AdgDataSet
+
+        ' The following string is the set of 
+        ' XML schema definitions for all 
+        ' formats in this data set. 
+
+        Public Shared ReadOnly xmlStr As String = "<?xml version=""1.0"" encoding=""utf-16""?>
+<xs:schema id=""GenericDataLinkDataSet"" targetNamespace=""http://www.tempuri.org/AMFIL%2FAM0004P.xsd"" xmlns:mstns=""http://www.tempuri.org/AMFIL%2FAM0004P.xsd"" xmlns=""http://www.tempuri.org/AMFIL%2FAM0004P.xsd"" xmlns:xs=""http://www.w3.org/2001/XMLSchema"" xmlns:msdata=""urn:schemas-microsoft-com:xml-msdata"" xmlns:msprop=""urn:schemas-microsoft-com:xml-msprop"" attributeFormDefault=""qualified"" elementFormDefault=""qualified"">
+  <xs:element name=""GenericDataLinkDataSet"" msdata:IsDataSet=""true"" msdata:UseCurrentLocale=""true"" msprop:cFormats=""1"">
+    <xs:complexType>
+      <xs:choice minOccurs=""0"" maxOccurs=""unbounded"">
+        <xs:element name=""AM0004P1"" msprop:formatID=""yNioNCcPWM+M8Dv32QtPzDD32Vc="" msprop:iFormat=""0"" msprop:key=""&lt;?xml version=&quot;1.0&quot; encoding=&quot;utf-16&quot;?&gt;&#xD;&#xA;&lt;xs:schema id=&quot;AM0004P1_key&quot; xmlns=&quot;&quot; xmlns:xs=&quot;http://www.w3.org/2001/XMLSchema&quot; xmlns:msdata=&quot;urn:schemas-microsoft-com:xml-msdata&quot; xmlns:msprop=&quot;urn:schemas-microsoft-com:xml-msprop&quot;&gt;&#xD;&#xA;  &lt;xs:element name=&quot;AM0004P1_key&quot; msdata:IsDataSet=&quot;true&quot; msdata:UseCurrentLocale=&quot;true&quot;&gt;&#xD;&#xA;    &lt;xs:complexType&gt;&#xD;&#xA;      &lt;xs:choice minOccurs=&quot;0&quot; maxOccurs=&quot;unbounded&quot;&gt;&#xD;&#xA;        &lt;xs:element name=&quot;AM0004P1_key&quot; msprop:formatID=&quot;yNioNCcPWM+M8Dv32QtPzDD32Vc=&quot; msprop:iFormat=&quot;0&quot; msprop:format=&quot;AM0004P1&quot;&gt;&#xD;&#xA;          &lt;xs:complexType&gt;&#xD;&#xA;            &lt;xs:sequence&gt;&#xD;&#xA;              &lt;xs:element name=&quot;ASSVNR&quot; msprop:length=&quot;4&quot; msprop:fieldType=&quot;Char&quot; msprop:direction=&quot;6&quot; default=&quot;    &quot;&gt;&#xD;&#xA;                &lt;xs:simpleType&gt;&#xD;&#xA;                  &lt;xs:restriction base=&quot;xs:string&quot;&gt;&#xD;&#xA;                    &lt;xs:maxLength value=&quot;4&quot; /&gt;&#xD;&#xA;                  &lt;/xs:restriction&gt;&#xD;&#xA;                &lt;/xs:simpleType&gt;&#xD;&#xA;              &lt;/xs:element&gt;&#xD;&#xA;            &lt;/xs:sequence&gt;&#xD;&#xA;          &lt;/xs:complexType&gt;&#xD;&#xA;        &lt;/xs:element&gt;&#xD;&#xA;      &lt;/xs:choice&gt;&#xD;&#xA;    &lt;/xs:complexType&gt;&#xD;&#xA;  &lt;/xs:element&gt;&#xD;&#xA;&lt;/xs:schema&gt;"" msprop:format=""AM0004P1"">
+          <xs:complexType>
+            <xs:sequence>
+              <xs:element name=""ASSVNR"" msprop:length=""4"" msprop:fieldType=""Char"" msprop:direction=""6"" default=""    "">
+                <xs:simpleType>
+                  <xs:restriction base=""xs:string"">
+                    <xs:maxLength value=""4"" />
+                  </xs:restriction>
+                </xs:simpleType>
+              </xs:element>
+              <xs:element name=""ASSVFE"" msprop:length=""30"" msprop:fieldType=""Char"" msprop:direction=""6"" default=""                              "">
+                <xs:simpleType>
+                  <xs:restriction base=""xs:string"">
+                    <xs:maxLength value=""30"" />
+                  </xs:restriction>
+                </xs:simpleType>
+              </xs:element>
+              <xs:element name=""ASSVTG"" msprop:length=""30"" msprop:fieldType=""Char"" msprop:direction=""6"" default=""                              "">
+                <xs:simpleType>
+                  <xs:restriction base=""xs:string"">
+                    <xs:maxLength value=""30"" />
+                  </xs:restriction>
+                </xs:simpleType>
+              </xs:element>
+            </xs:sequence>
+          </xs:complexType>
+        </xs:element>
+      </xs:choice>
+    </xs:complexType>
+  </xs:element>
+</xs:schema>"
+
+        Public fmtAM0004P1 As AM0004P1
+
+        ' Constructor
+        Public Sub New()
+            MyBase.New("Talnefen_AM0004P")
+        End Sub
+
+        Protected Sub New(ByVal info As System.Runtime.Serialization.SerializationInfo, ByVal context As System.Runtime.Serialization.StreamingContext)
+            MyBase.New(info, context)
+        End Sub
+
+        Public Overrides Sub InitializeFormats()
+            fmtAM0004P1 = New AM0004P1(Tables("AM0004P1"), Me)
+        End Sub
+
+        Public Overrides Sub Initialize()
+            ReadXmlSchema(New System.IO.StringReader(xmlStr))
+            InitializeFormats()
+        End Sub
+
+
+        <System.Serializable()> _
+        Public Class AM0004P1
+            Inherits AdgTable
+
+            ' Constructor
+            Public Sub New(ByVal t As DataTable, ByVal ds As AdgDataSet)
+                MyBase.New(t, ds)
+
+            End Sub
+
+
+            <FieldType(ASNA.DataGate.Common.DataTypes.String)> _
+             <VectorLength(4)> _
+             <Direction(6)> _
+            Public Property ASSVNR() As String
+                Get
+                    Return CStr(Row(0))
+                End Get
+                Set(ByVal Value As String)
+                    Row(0) = Value
+                End Set
+            End Property
+
+            <FieldType(ASNA.DataGate.Common.DataTypes.String)> _
+             <VectorLength(30)> _
+             <Direction(6)> _
+            Public Property ASSVFE() As String
+                Get
+                    Return CStr(Row(1))
+                End Get
+                Set(ByVal Value As String)
+                    Row(1) = Value
+                End Set
+            End Property
+
+            <FieldType(ASNA.DataGate.Common.DataTypes.String)> _
+             <VectorLength(30)> _
+             <Direction(6)> _
+            Public Property ASSVTG() As String
+                Get
+                    Return CStr(Row(2))
+                End Get
+                Set(ByVal Value As String)
+                    Row(2) = Value
+                End Set
+            End Property
+
+            <System.Serializable()> _
+             Public Class Key
+                Inherits AdgKeyTable
+
+                Private Shared keyFormat As DataTable
+
+                Shared Sub New()
+
+                    Dim tmpDS As New DataSet("AM0004P1_key")
+                    tmpDS.ReadXmlSchema(New System.IO.StringReader("<?xml version=""1.0"" encoding=""utf-16""?>
+<xs:schema id=""AM0004P1_key"" xmlns="""" xmlns:xs=""http://www.w3.org/2001/XMLSchema"" xmlns:msdata=""urn:schemas-microsoft-com:xml-msdata"" xmlns:msprop=""urn:schemas-microsoft-com:xml-msprop"">
+  <xs:element name=""AM0004P1_key"" msdata:IsDataSet=""true"" msdata:UseCurrentLocale=""true"">
+    <xs:complexType>
+      <xs:choice minOccurs=""0"" maxOccurs=""unbounded"">
+        <xs:element name=""AM0004P1_key"" msprop:formatID=""yNioNCcPWM+M8Dv32QtPzDD32Vc="" msprop:iFormat=""0"" msprop:format=""AM0004P1"">
+          <xs:complexType>
+            <xs:sequence>
+              <xs:element name=""ASSVNR"" msprop:length=""4"" msprop:fieldType=""Char"" msprop:direction=""6"" default=""    "">
+                <xs:simpleType>
+                  <xs:restriction base=""xs:string"">
+                    <xs:maxLength value=""4"" />
+                  </xs:restriction>
+                </xs:simpleType>
+              </xs:element>
+            </xs:sequence>
+          </xs:complexType>
+        </xs:element>
+      </xs:choice>
+    </xs:complexType>
+  </xs:element>
+</xs:schema>"))
+                    keyFormat = tmpDS.Tables(0)
+
+                End Sub
+
+                Sub New()
+                    MyBase.New(keyFormat)
+                End Sub
+
+                <Direction(6)> _
+                <FieldType(ASNA.DataGate.Common.DataTypes.String)> _
+             <VectorLength(4)> _
+                Public Property ASSVNR() As String
+                    Get
+                        Return CStr(Row(0))
+                    End Get
+                    Set(ByVal Value As String)
+                        Row(0) = Value
+
+                    End Set
+                End Property
+
+            End Class
+
+        End Class
+
+    End Class
+
+End Namespace

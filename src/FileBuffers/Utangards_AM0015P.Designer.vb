@@ -1,0 +1,147 @@
+Option Strict Off
+Option Explicit On
+
+Imports System.Runtime.Serialization
+
+Namespace FileBuffers
+<Serializable(), System.ComponentModel.ToolboxItem(false)> Public Class Utangards_AM0015P
+    Inherits ASNA.DataGate.Client.AdgDataSet
+
+    <Serializable()> Public Class AM0015P1
+        Inherits ASNA.DataGate.Client.AdgTable
+
+        ''' <summary>Initialize a new auto-generated instance of the AM0015P1 table class.</summary>
+        Public Sub New(ByVal t As System.Data.DataTable, ByVal d As ASNA.DataGate.Client.AdgDataSet)
+            MyBase.New(t, d)
+        End Sub
+
+        <ASNA.DataGate.Client.FieldTypeAttribute(ASNA.DataGate.Common.DataTypes.Char), _
+         ASNA.DataGate.Client.VectorLengthAttribute(1), _
+         ASNA.DataGate.Client.DirectionAttribute(6)> _
+        Public Property ATSIST() As String
+            Get
+                Return DirectCast(MyBase.Row(0), String)
+            End Get
+            Set(ByVal Value As String)
+                MyBase.Row(0) = Value
+            End Set
+        End Property
+
+        <ASNA.DataGate.Client.FieldTypeAttribute(ASNA.DataGate.Common.DataTypes.Char), _
+         ASNA.DataGate.Client.VectorLengthAttribute(8), _
+         ASNA.DataGate.Client.DirectionAttribute(6)> _
+        Public Property ATSITE() As String
+            Get
+                Return DirectCast(MyBase.Row(1), String)
+            End Get
+            Set(ByVal Value As String)
+                MyBase.Row(1) = Value
+            End Set
+        End Property
+
+        <Serializable()> Public Class Key
+            Inherits ASNA.DataGate.Client.AdgKeyTable
+
+            ''' <summary>Initialize a new Program Key.</summary>
+            Public Sub New()
+                MyBase.New(keyFormat)
+            End Sub
+
+            <ASNA.DataGate.Client.FieldTypeAttribute(ASNA.DataGate.Common.DataTypes.Char), _
+             ASNA.DataGate.Client.VectorLengthAttribute(1), _
+             ASNA.DataGate.Client.DirectionAttribute(6)> _
+            Public Property ATSIST() As String
+                Get
+                    Return DirectCast(MyBase.Row(0), String)
+                End Get
+                Set(ByVal Value As String)
+                    MyBase.Row(0) = Value
+                End Set
+            End Property
+
+
+            Private Shared keyFormat As System.Data.DataTable
+
+
+            Shared Sub New()
+                Dim ds As New System.Data.DataSet("AM0015P1_key")
+                ds.ReadXmlSchema(New System.IO.StringReader("<?xml version=""1.0"" encoding=""utf-16""?>" & vbCrLf & _
+                            "<xs:schema id=""AM0015P1_key"" xmlns="""" xmlns:xs=""http://www.w3.org/2001/XMLSchema"" xmlns:msdata=""urn:schemas-microsoft-com:xml-msdata"" xmlns:msprop=""urn:schemas-microsoft-com:xml-msprop"">" & vbCrLf & _
+                            "  <xs:element name=""AM0015P1_key"" msdata:IsDataSet=""true"" msdata:UseCurrentLocale=""true"">" & vbCrLf & _
+                            "    <xs:complexType>" & vbCrLf & _
+                            "      <xs:choice minOccurs=""0"" maxOccurs=""unbounded"">" & vbCrLf & _
+                            "        <xs:element name=""AM0015P1_key"" msprop:formatID=""WlUNo2a4QQAlNZFAVeWj2yEdXuk="" msprop:iFormat=""0"" msprop:format=""AM0015P1"">" & vbCrLf & _
+                            "          <xs:complexType>" & vbCrLf & _
+                            "            <xs:sequence>" & vbCrLf & _
+                            "              <xs:element name=""ATSIST"" msprop:length=""1"" msprop:fieldType=""Char"" msprop:direction=""6"" default="" "">" & vbCrLf & _
+                  "                <xs:simpleType>" & vbCrLf & _
+                  "                  <xs:restriction base=""xs:string"">" & vbCrLf & _
+                  "                    <xs:maxLength value=""1"" />" & vbCrLf & _
+                  "                  </xs:restriction>" & vbCrLf & _
+                  "                </xs:simpleType>" & vbCrLf & _
+                  "              </xs:element>" & vbCrLf & _
+                  "            </xs:sequence>" & vbCrLf & _
+                  "          </xs:complexType>" & vbCrLf & _
+                  "        </xs:element>" & vbCrLf & _
+                  "      </xs:choice>" & vbCrLf & _
+                  "    </xs:complexType>" & vbCrLf & _
+                  "  </xs:element>" & vbCrLf & _
+                  "</xs:schema>"))
+                keyFormat = ds.Tables(0)
+            End Sub
+
+        End Class
+
+    End Class
+
+    Public RecordFormat As Utangards_AM0015P.AM0015P1
+
+    Public Sub New()
+        MyBase.New("Utangards_AM0015P")
+    End Sub
+
+    Protected Sub New(ByVal e As SerializationInfo, ByVal i As StreamingContext)
+        MyBase.New(e, i)
+    End Sub
+
+    Public Overrides Sub InitializeFormats()
+        RecordFormat = New Utangards_AM0015P.AM0015P1(MyBase.Tables("AM0015P1"), Me)
+    End Sub
+
+    Public Shared ReadOnly xmlStr As String = "<?xml version=""1.0"" encoding=""utf-16""?>" & vbCrLf & _
+    "<xs:schema id=""GenericDataLinkDataSet"" targetNamespace=""http://www.tempuri.org/AMFIL%2FAM0015P.xsd"" xmlns:mstns=""http://www.tempuri.org/AMFIL%2FAM0015P.xsd"" xmlns=""http://www.tempuri.org/AMFIL%2FAM0015P.xsd"" xmlns:xs=""http://www.w3.org/2001/XMLSchema"" xmlns:msdata=""urn:schemas-microsoft-com:xml-msdata"" xmlns:msprop=""urn:schemas-microsoft-com:xml-msprop"" attributeFormDefault=""qualified"" elementFormDefault=""qualified"">" & vbCrLf & _
+    "  <xs:element name=""GenericDataLinkDataSet"" msdata:IsDataSet=""true"" msdata:UseCurrentLocale=""true"" msprop:cFormats=""1"">" & vbCrLf & _
+    "    <xs:complexType>" & vbCrLf & _
+    "      <xs:choice minOccurs=""0"" maxOccurs=""unbounded"">" & vbCrLf & _
+    "        <xs:element name=""AM0015P1"" msprop:formatID=""WlUNo2a4QQAlNZFAVeWj2yEdXuk="" msprop:iFormat=""0"" msprop:key=""&lt;?xml version=&quot;1.0&quot; encoding=&quot;utf-16&quot;?&gt;&#xD;&#xA;&lt;xs:schema id=&quot;AM0015P1_key&quot; xmlns=&quot;&quot; xmlns:xs=&quot;http://www.w3.org/2001/XMLSchema&quot; xmlns:msdata=&quot;urn:schemas-microsoft-com:xml-msdata&quot; xmlns:msprop=&quot;urn:schemas-microsoft-com:xml-msprop&quot;&gt;&#xD;&#xA;  &lt;xs:element name=&quot;AM0015P1_key&quot; msdata:IsDataSet=&quot;true&quot; msdata:UseCurrentLocale=&quot;true&quot;&gt;&#xD;&#xA;    &lt;xs:complexType&gt;&#xD;&#xA;      &lt;xs:choice minOccurs=&quot;0&quot; maxOccurs=&quot;unbounded&quot;&gt;&#xD;&#xA;        &lt;xs:element name=&quot;AM0015P1_key&quot; msprop:formatID=&quot;WlUNo2a4QQAlNZFAVeWj2yEdXuk=&quot; msprop:iFormat=&quot;0&quot; msprop:format=&quot;AM0015P1&quot;&gt;&#xD;&#xA;          &lt;xs:complexType&gt;&#xD;&#xA;            &lt;xs:sequence&gt;&#xD;&#xA;              &lt;xs:element name=&quot;ATSIST&quot; msprop:length=&quot;1&quot; msprop:fieldType=&quot;Char&quot; msprop:direction=&quot;6&quot; default=&quot; &quot;&gt;&#xD;&#xA;                &lt;xs:simpleType&gt;&#xD;&#xA;                  &lt;xs:restriction base=&quot;xs:string&quot;&gt;&#xD;&#xA;                    &lt;xs:maxLength value=&quot;1&quot; /&gt;&#xD;&#xA;                  &lt;/xs:restriction&gt;&#xD;&#xA;                &lt;/xs:simpleType&gt;&#xD;&#xA;              &lt;/xs:element&gt;&#xD;&#xA;            &lt;/xs:sequence&gt;&#xD;&#xA;          &lt;/xs:complexType&gt;&#xD;&#xA;        &lt;/xs:element&gt;&#xD;&#xA;      &lt;/xs:choice&gt;&#xD;&#xA;    &lt;/xs:complexType&gt;&#xD;&#xA;  &lt;/xs:element&gt;&#xD;&#xA;&lt;/xs:schema&gt;"" msprop:format=""AM0015P1"">" & vbCrLf & _
+    "          <xs:complexType>" & vbCrLf & _
+    "            <xs:sequence>" & vbCrLf & _
+    "              <xs:element name=""ATSIST"" msprop:length=""1"" msprop:fieldType=""Char"" msprop:direction=""6"" default="" "">" & vbCrLf & _
+    "                <xs:simpleType>" & vbCrLf & _
+    "                  <xs:restriction base=""xs:string"">" & vbCrLf & _
+    "                    <xs:maxLength value=""1"" />" & vbCrLf & _
+    "                  </xs:restriction>" & vbCrLf & _
+    "                </xs:simpleType>" & vbCrLf & _
+    "              </xs:element>" & vbCrLf & _
+    "              <xs:element name=""ATSITE"" msprop:length=""8"" msprop:fieldType=""Char"" msprop:direction=""6"" default=""        "">" & vbCrLf & _
+    "                <xs:simpleType>" & vbCrLf & _
+    "                  <xs:restriction base=""xs:string"">" & vbCrLf & _
+    "                    <xs:maxLength value=""8"" />" & vbCrLf & _
+    "                  </xs:restriction>" & vbCrLf & _
+    "                </xs:simpleType>" & vbCrLf & _
+    "              </xs:element>" & vbCrLf & _
+    "            </xs:sequence>" & vbCrLf & _
+    "          </xs:complexType>" & vbCrLf & _
+    "        </xs:element>" & vbCrLf & _
+    "      </xs:choice>" & vbCrLf & _
+    "    </xs:complexType>" & vbCrLf & _
+    "  </xs:element>" & vbCrLf & _
+    "</xs:schema>"
+
+    Public Overrides Sub Initialize()
+        ReadXmlSchema(New System.IO.StringReader(xmlStr))
+        InitializeFormats()
+    End Sub
+
+End Class
+End Namespace
