@@ -121,20 +121,20 @@ Partial Public Class Horfinna
 
 
         ''' <summary>
-        ''' When smuga is False, the key fields ATSKEN and ATSIMI are zeroed as well. When smuga is
-        ''' True they are kept and only the remaining fields are reset. orSmuga has no effect in
+        ''' When keepKeys is False, the key fields ATSKEN and ATSIMI are zeroed as well. When keepKeys is
+        ''' True they are kept and only the remaining fields are reset. clearAll has no effect in
         ''' this method.
         ''' </summary>
-        Friend Sub ClearAM0011P1(smuga As Boolean,
-                                orSmuga As Boolean)
+        Friend Sub ClearAM0011P1(keepKeys As Boolean,
+                                clearAll As Boolean)
 
-            If Not (smuga) Then
-                If orSmuga Then
+            If Not (keepKeys) Then
+                If clearAll Then
                 End If
                 ATSKEN = 0
                 ATSIMI = 0
             End If
-            If orSmuga Then
+            If clearAll Then
             End If
             ATSIST = " "
             ' Forty spaces, the same width MemFileH2_f pads yATSILY to.
@@ -205,17 +205,17 @@ Partial Public Class Horfinna
 
 
         ''' <summary>
-        ''' AREKST is reset only when smuga is False. ARSKYR is blanked on every call.
+        ''' AREKST is reset only when keepKeys is False. ARSKYR is blanked on every call.
         ''' </summary>
-        Friend Sub ClearAM0014P1(smuga As Boolean,
-                                orSmuga As Boolean)
+        Friend Sub ClearAM0014P1(keepKeys As Boolean,
+                                clearAll As Boolean)
 
-            If Not (smuga) Then
-                If orSmuga Then
+            If Not (keepKeys) Then
+                If clearAll Then
                 End If
                 AREKST = "  "
             End If
-            If orSmuga Then
+            If clearAll Then
             End If
             ARSKYR = "                                                  "
         End Sub
@@ -278,18 +278,18 @@ Partial Public Class Horfinna
 
 
         ''' <summary>
-        ''' ATSIST is kept when smuga is True, whereas AM0011P_f clears its ATSIST on every call.
+        ''' ATSIST is kept when keepKeys is True, whereas AM0011P_f clears its ATSIST on every call.
         ''' The same field name follows different reset rules in the two files.
         ''' </summary>
-        Friend Sub ClearAM0015P1(smuga As Boolean,
-                                orSmuga As Boolean)
+        Friend Sub ClearAM0015P1(keepKeys As Boolean,
+                                clearAll As Boolean)
 
-            If Not (smuga) Then
-                If orSmuga Then
+            If Not (keepKeys) Then
+                If clearAll Then
                 End If
                 ATSIST = " "
             End If
-            If orSmuga Then
+            If clearAll Then
             End If
             ATSITE = "        "
         End Sub
@@ -350,14 +350,14 @@ Partial Public Class Horfinna
 
 
         ''' <summary>
-        ''' When smuga is False, ALKENN and the four numeric fields ALSTAA, ALSTMM, ALSTDD and
+        ''' When keepKeys is False, ALKENN and the four numeric fields ALSTAA, ALSTMM, ALSTDD and
         ''' ALSTTT are zeroed. ALTEXT and ALSTUS are blanked on every call.
         ''' </summary>
-        Friend Sub ClearAM0016P1(smuga As Boolean,
-                                orSmuga As Boolean)
+        Friend Sub ClearAM0016P1(keepKeys As Boolean,
+                                clearAll As Boolean)
 
-            If Not (smuga) Then
-                If orSmuga Then
+            If Not (keepKeys) Then
+                If clearAll Then
                 End If
                 ALKENN = 0
                 ALSTAA = 0
@@ -365,7 +365,7 @@ Partial Public Class Horfinna
                 ALSTDD = 0
                 ALSTTT = 0
             End If
-            If orSmuga Then
+            If clearAll Then
             End If
             ALTEXT = "                              "
             ALSTUS = "                    "
@@ -449,23 +449,23 @@ Partial Public Class Horfinna
 
 
         ''' <summary>
-        ''' AMARTAL, AMDAGS and AMTIMI survive when smuga is True. AMDAGSC, AMFJOLDI and AMSKRA are
+        ''' AMARTAL, AMDAGS and AMTIMI survive when keepKeys is True. AMDAGSC, AMFJOLDI and AMSKRA are
         ''' reset on every call.
         ''' </summary>
-        Friend Sub ClearAM0018P1(smuga As Boolean,
-                                orSmuga As Boolean)
+        Friend Sub ClearAM0018P1(keepKeys As Boolean,
+                                clearAll As Boolean)
 
-            If Not (smuga) Then
-                If orSmuga Then
+            If Not (keepKeys) Then
+                If clearAll Then
                 End If
                 AMARTAL = 0
                 AMDAGS = 0
                 AMTIMI = 0
             End If
-            If orSmuga Then
+            If clearAll Then
             End If
             AMDAGSC = "          "
-            ' AMFJOLDI is numeric, yet unlike AMARTAL it is reset even when smuga is True.
+            ' AMFJOLDI is numeric, yet unlike AMARTAL it is reset even when keepKeys is True.
             AMFJOLDI = 0
             AMSKRA = "          "
         End Sub
@@ -533,17 +533,17 @@ Partial Public Class Horfinna
 
 
         ''' <summary>
-        ''' Only ALKENN is kept when smuga is True. Both name fields are blanked on every call.
+        ''' Only ALKENN is kept when keepKeys is True. Both name fields are blanked on every call.
         ''' </summary>
-        Friend Sub ClearAM0050P1(smuga As Boolean,
-                                orSmuga As Boolean)
+        Friend Sub ClearAM0050P1(keepKeys As Boolean,
+                                clearAll As Boolean)
 
-            If Not (smuga) Then
-                If orSmuga Then
+            If Not (keepKeys) Then
+                If clearAll Then
                 End If
                 ALKENN = 0
             End If
-            If orSmuga Then
+            If clearAll Then
             End If
             ALSNAF = "                               "
             ALBNAF = "                                                                                                                                                      "
@@ -664,12 +664,12 @@ Partial Public Class Horfinna
         End Sub
 
         ''' <summary>
-        ''' Only orSmuga decides: when it is True every field is reset, and when it is False nothing
-        ''' changes. smuga is not consulted. Booleans become False and numbers 0.
+        ''' Only clearAll decides: when it is True every field is reset, and when it is False nothing
+        ''' changes. keepKeys is not consulted. Booleans become False and numbers 0.
         ''' </summary>
-        Friend Sub ClearMemFile1Fmt(smuga As Boolean, orSmuga As Boolean)
+        Friend Sub ClearMemFile1Fmt(keepKeys As Boolean, clearAll As Boolean)
             Dim P = parent
-            If orSmuga Then
+            If clearAll Then
                 P.xATKENNStrik = "           "
                 P.xATKENN = "          "
                 P.xATNAFN = "                               "
@@ -768,11 +768,11 @@ Partial Public Class Horfinna
         End Sub
 
         ''' <summary>
-        ''' Resets only when orSmuga is True. smuga is not consulted.
+        ''' Resets only when clearAll is True. keepKeys is not consulted.
         ''' </summary>
-        Friend Sub ClearMemFile2Fmt(smuga As Boolean, orSmuga As Boolean)
+        Friend Sub ClearMemFile2Fmt(keepKeys As Boolean, clearAll As Boolean)
             Dim P = parent
-            If orSmuga Then
+            If clearAll Then
                 P.yATSIMI = "               "
                 P.yTEGUND = "        "
                 P.yATSILY = "                                        "
@@ -856,11 +856,11 @@ Partial Public Class Horfinna
         End Sub
 
         ''' <summary>
-        ''' Resets only when orSmuga is True.
+        ''' Resets only when clearAll is True.
         ''' </summary>
-        Friend Sub ClearMemFile3Fmt(smuga As Boolean, orSmuga As Boolean)
+        Friend Sub ClearMemFile3Fmt(keepKeys As Boolean, clearAll As Boolean)
             Dim P = parent
-            If orSmuga Then
+            If clearAll Then
                 P.xAMTEXT = "                                                  "
                 P.xAMDAGS = "        "
                 P.xAMSTUS = "          "

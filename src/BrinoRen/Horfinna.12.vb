@@ -18,9 +18,9 @@ Partial Public Class Horfinna
             End With
         End Sub
 
-        Friend Sub ClearMemFileLoggFmtH(ByVal retainVariablePrefixedFlds As Boolean, ByVal retainHfldPrefixedFlds As Boolean)
+        Friend Sub ClearMemFileLoggFmtH(ByVal keepKeys As Boolean, ByVal clearAll As Boolean)
             With parent
-                If retainHfldPrefixedFlds Then
+                If clearAll Then
                     ' Each space literal matches its field's width in populateFields, so cleared
                     ' fields keep their fixed length.
                     .xALTEXT = "                              "

@@ -85,15 +85,15 @@ Partial Public Class Horfinna
       End With
     End Sub
 
-    Friend Sub ClearAM0020P1(pResetKeys As Boolean, pResetNonKeys As Boolean)
-      ' ATKENN is reset only when pResetKeys is False. A call with pResetKeys True leaves it as it
+    Friend Sub ClearAM0020P1(keepKeys As Boolean, clearAll As Boolean)
+      ' ATKENN is reset only when keepKeys is False. A call with keepKeys True leaves it as it
       ' is.
-      If Not pResetKeys Then
-        If pResetNonKeys Then
+      If Not keepKeys Then
+        If clearAll Then
         End If
         ATKENN = 0
       End If
-      If pResetNonKeys Then
+      If clearAll Then
       End If
       ' The fields from here on are blanked on every call. Character fields become runs of spaces:
       ' ATSVFE and ATAFDR four, ATKYN and ATHJU one. Numeric fields become zero, never Nothing or
@@ -208,15 +208,15 @@ Partial Public Class Horfinna
       End With
     End Sub
 
-    Friend Sub ClearAM0020P1(pResetKeys As Boolean, pResetNonKeys As Boolean)
-      ' Here ATHEIM and ATRANA are the fields reset only when pResetKeys is False.
-      If Not pResetKeys Then
-        If pResetNonKeys Then
+    Friend Sub ClearAM0020P1(keepKeys As Boolean, clearAll As Boolean)
+      ' Here ATHEIM and ATRANA are the fields reset only when keepKeys is False.
+      If Not keepKeys Then
+        If clearAll Then
         End If
         ATHEIM = "                     "
         ATRANA = "                               "
       End If
-      If pResetNonKeys Then
+      If clearAll Then
       End If
       ' In this class ATKENN is cleared on every call, unlike in AM0020P_f.
       ATKENN = 0
@@ -326,14 +326,14 @@ Partial Public Class Horfinna
       End With
     End Sub
 
-    Friend Sub ClearAM0020P1(pResetKeys As Boolean, pResetNonKeys As Boolean)
-      ' Here only ATRANA depends on pResetKeys being False.
-      If Not pResetKeys Then
-        If pResetNonKeys Then
+    Friend Sub ClearAM0020P1(keepKeys As Boolean, clearAll As Boolean)
+      ' Here only ATRANA depends on keepKeys being False.
+      If Not keepKeys Then
+        If clearAll Then
         End If
         ATRANA = "                               "
       End If
-      If pResetNonKeys Then
+      If clearAll Then
       End If
       ' ATKENN and ATHEIM are cleared on every call in this class.
       ATKENN = 0

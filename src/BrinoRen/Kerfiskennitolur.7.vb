@@ -112,12 +112,12 @@ Partial Public Class Kerfiskennitolur
         End Sub
 
         ''' <summary>
-        ''' Resets the record to defaults. Only ATKTALA depends on clearKeys: it is blanked when
-        ''' clearKeys is False and kept when it is True. clearAll changes nothing in this method.
+        ''' Resets the record to defaults. Only ATKTALA depends on keepKeys: it is blanked when
+        ''' keepKeys is False and kept when it is True. clearAll changes nothing in this method.
         ''' </summary>
-        Friend Sub ClearAM0540P1(clearKeys As Boolean, clearAll As Boolean)
+        Friend Sub ClearAM0540P1(keepKeys As Boolean, clearAll As Boolean)
 
-            If Not clearKeys Then
+            If Not keepKeys Then
                 If clearAll Then
                 End If
                 ATKTALA = "          "
@@ -228,12 +228,12 @@ Partial Public Class Kerfiskennitolur
         End Sub
 
         ''' <summary>
-        ''' ASSVNR is blanked only when clearKeys is False. clearAll has no effect; ASSVFE and
+        ''' ASSVNR is blanked only when keepKeys is False. clearAll has no effect; ASSVFE and
         ''' ASSVTG are blanked on every call.
         ''' </summary>
-        Friend Sub ClearAM0004P1(clearKeys As Boolean, clearAll As Boolean)
+        Friend Sub ClearAM0004P1(keepKeys As Boolean, clearAll As Boolean)
 
-            If Not clearKeys Then
+            If Not keepKeys Then
                 If clearAll Then
                 End If
                 ASSVNR = "    "
@@ -315,12 +315,12 @@ Partial Public Class Kerfiskennitolur
         End Sub
 
         ''' <summary>
-        ''' APPONR is zeroed only when clearKeys is False. APUMBO is also numeric but is not keyed
+        ''' APPONR is zeroed only when keepKeys is False. APUMBO is also numeric but is not keyed
         ''' here, so it is zeroed on every call.
         ''' </summary>
-        Friend Sub ClearAM0005P1(clearKeys As Boolean, clearAll As Boolean)
+        Friend Sub ClearAM0005P1(keepKeys As Boolean, clearAll As Boolean)
 
-            If Not clearKeys Then
+            If Not keepKeys Then
                 If clearAll Then
                 End If
                 APPONR = 0
@@ -397,11 +397,11 @@ Partial Public Class Kerfiskennitolur
         End Sub
 
         ''' <summary>
-        ''' ARIFKO is blanked only when clearKeys is False, while ARFANG is blanked on every call.
+        ''' ARIFKO is blanked only when keepKeys is False, while ARFANG is blanked on every call.
         ''' </summary>
-        Friend Sub ClearAM0006P1(clearKeys As Boolean, clearAll As Boolean)
+        Friend Sub ClearAM0006P1(keepKeys As Boolean, clearAll As Boolean)
 
-            If Not clearKeys Then
+            If Not keepKeys Then
                 If clearAll Then
                 End If
                 ARIFKO = "  "
@@ -496,13 +496,13 @@ Partial Public Class Kerfiskennitolur
         End Sub
 
         ''' <summary>
-        ''' AMKENN and the four AMST numeric fields are zeroed together, only when clearKeys is
-        ''' False. AMAUTH, AMTEXT and AMSTUS are blanked on every call, so a clear with clearKeys
+        ''' AMKENN and the four AMST numeric fields are zeroed together, only when keepKeys is
+        ''' False. AMAUTH, AMTEXT and AMSTUS are blanked on every call, so a clear with keepKeys
         ''' True leaves those five numbers as they were.
         ''' </summary>
-        Friend Sub ClearAM0008P1(clearKeys As Boolean, clearAll As Boolean)
+        Friend Sub ClearAM0008P1(keepKeys As Boolean, clearAll As Boolean)
 
-            If Not clearKeys Then
+            If Not keepKeys Then
                 If clearAll Then
                 End If
                 AMKENN = 0
@@ -599,12 +599,12 @@ Partial Public Class Kerfiskennitolur
         End Sub
 
         ''' <summary>
-        ''' ALKENN and the four ALST numeric fields are zeroed only when clearKeys is False. ALTEXT
+        ''' ALKENN and the four ALST numeric fields are zeroed only when keepKeys is False. ALTEXT
         ''' and ALSTUS are blanked on every call.
         ''' </summary>
-        Friend Sub ClearAM0016P1(clearKeys As Boolean, clearAll As Boolean)
+        Friend Sub ClearAM0016P1(keepKeys As Boolean, clearAll As Boolean)
 
-            If Not clearKeys Then
+            If Not keepKeys Then
                 If clearAll Then
                 End If
                 ALKENN = 0
@@ -701,12 +701,12 @@ Partial Public Class Kerfiskennitolur
         End Sub
 
         ''' <summary>
-        ''' ATSKEN and ATSIMI are zeroed only when clearKeys is False. ATSIBR is numeric but outside
+        ''' ATSKEN and ATSIMI are zeroed only when keepKeys is False. ATSIBR is numeric but outside
         ''' that pair, so it is zeroed on every call along with the text fields.
         ''' </summary>
-        Friend Sub ClearAM0011P1(clearKeys As Boolean, clearAll As Boolean)
+        Friend Sub ClearAM0011P1(keepKeys As Boolean, clearAll As Boolean)
 
-            If Not clearKeys Then
+            If Not keepKeys Then
                 If clearAll Then
                 End If
                 ATSKEN = 0

@@ -12,8 +12,8 @@ Partial Public Class Kerfiskennitolur
             Kerfiskennitolur.ATSIST = adgView.ATSIST
             Kerfiskennitolur.ATSITE = adgView.ATSITE
         End Sub
-        Friend Sub ClearAM0015P1(ByVal IncludeKeys As Boolean, ByVal IncludeNonKeys As Boolean)
-            If Not IncludeKeys Then
+        Friend Sub ClearAM0015P1(ByVal keepKeys As Boolean, ByVal clearAll As Boolean)
+            If Not keepKeys Then
                 Kerfiskennitolur.ATSIST = " "
             End If
             Kerfiskennitolur.ATSITE = "        "
@@ -84,8 +84,8 @@ Partial Public Class Kerfiskennitolur
             Kerfiskennitolur.AMFJOLDI = adgView.AMFJOLDI
             Kerfiskennitolur.AMSKRA = adgView.AMSKRA
         End Sub
-        Friend Sub ClearAM0018P1(ByVal IncludeKeys As Boolean, ByVal IncludeNonKeys As Boolean)
-            If Not IncludeKeys Then
+        Friend Sub ClearAM0018P1(ByVal keepKeys As Boolean, ByVal clearAll As Boolean)
+            If Not keepKeys Then
                 Kerfiskennitolur.AMARTAL = 0
                 Kerfiskennitolur.AMDAGS = 0
                 Kerfiskennitolur.AMTIMI = 0
@@ -146,8 +146,8 @@ Partial Public Class Kerfiskennitolur
             Kerfiskennitolur.ALSNAF = adgView.ALSNAF
             Kerfiskennitolur.ALBNAF = adgView.ALBNAF
         End Sub
-        Friend Sub ClearAM0050P1(ByVal IncludeKeys As Boolean, ByVal IncludeNonKeys As Boolean)
-            If Not IncludeKeys Then
+        Friend Sub ClearAM0050P1(ByVal keepKeys As Boolean, ByVal clearAll As Boolean)
+            If Not keepKeys Then
                 Kerfiskennitolur.ALKENN = 0
             End If
             Kerfiskennitolur.ALSNAF = "                               "
@@ -249,12 +249,12 @@ Partial Public Class Kerfiskennitolur
             parent.xRRN1 = adgView.xRRN1
         End Sub
         ''' <summary>
-        ''' Only IncludeNonKeys is checked; when it is False, no field changes. The blank literals
+        ''' Only clearAll is checked; when it is False, no field changes. The blank literals
         ''' have the same widths populateFields uses (10 blanks for xATKERFI, 31 for xATNAFN), so
         ''' cleared fields keep their fixed length.
         ''' </summary>
-        Friend Sub ClearMemFile1Fmt(ByVal IncludeKeys As Boolean, ByVal IncludeNonKeys As Boolean)
-            If IncludeNonKeys Then
+        Friend Sub ClearMemFile1Fmt(ByVal keepKeys As Boolean, ByVal clearAll As Boolean)
+            If clearAll Then
                 parent.xATKERFIStrik = "           "
                 parent.xATKERFI = "          "
                 parent.xATKTALAstrik = "           "
@@ -328,11 +328,11 @@ Partial Public Class Kerfiskennitolur
             parent.yRRN1 = adgView.yRRN1
         End Sub
         ''' <summary>
-        ''' Only IncludeNonKeys is checked. The blank literals match the 15, 8, 40, 8 and 1 widths
+        ''' Only clearAll is checked. The blank literals match the 15, 8, 40, 8 and 1 widths
         ''' used in populateFields.
         ''' </summary>
-        Friend Sub ClearMemFile2Fmt(ByVal IncludeKeys As Boolean, ByVal IncludeNonKeys As Boolean)
-            If IncludeNonKeys Then
+        Friend Sub ClearMemFile2Fmt(ByVal keepKeys As Boolean, ByVal clearAll As Boolean)
+            If clearAll Then
                 parent.yATSIMI = "               "
                 parent.yTEGUND = "        "
                 parent.yATSILY = "                                        "
@@ -391,11 +391,11 @@ Partial Public Class Kerfiskennitolur
             parent.xAMRRN1 = adgView.xAMRRN1
         End Sub
         ''' <summary>
-        ''' Only IncludeNonKeys is checked. The blank literals match the 50, 8 and 10 widths used in
+        ''' Only clearAll is checked. The blank literals match the 50, 8 and 10 widths used in
         ''' populateFields.
         ''' </summary>
-        Friend Sub ClearMemFile3Fmt(ByVal IncludeKeys As Boolean, ByVal IncludeNonKeys As Boolean)
-            If IncludeNonKeys Then
+        Friend Sub ClearMemFile3Fmt(ByVal keepKeys As Boolean, ByVal clearAll As Boolean)
+            If clearAll Then
                 parent.xAMTEXT = "                                                  "
                 parent.xAMDAGS = "        "
                 parent.xAMSTUS = "          "
@@ -456,11 +456,11 @@ Partial Public Class Kerfiskennitolur
             parent.xALRRN1 = adgView.xALRRN1
         End Sub
         ''' <summary>
-        ''' Only IncludeNonKeys is checked. The blank literals match the 30, 8, 8 and 20 widths used
+        ''' Only clearAll is checked. The blank literals match the 30, 8, 8 and 20 widths used
         ''' in populateFields.
         ''' </summary>
-        Friend Sub ClearMemFileLoggFmtU(ByVal IncludeKeys As Boolean, ByVal IncludeNonKeys As Boolean)
-            If IncludeNonKeys Then
+        Friend Sub ClearMemFileLoggFmtU(ByVal keepKeys As Boolean, ByVal clearAll As Boolean)
+            If clearAll Then
                 parent.xALTEXT = "                              "
                 parent.xALDAGS = "        "
                 parent.xALSTTT = "        "

@@ -425,9 +425,9 @@ Partial Public Class Postnumer
             End With
         End Sub
 
-        Friend Sub ClearAM0005P1(ByVal clearKey As Boolean, ByVal clearNonKey As Boolean)
+        Friend Sub ClearAM0005P1(ByVal keepKeys As Boolean, ByVal clearAll As Boolean)
             With parent
-                If Not clearKey Then
+                If Not keepKeys Then
                     .APPONR = 0
                 End If
                 ' APPOST and APUMBO are cleared whatever the flags say.

@@ -159,9 +159,9 @@ Partial Public Class Sveitarfelag
             form.ASSVTG = rec.ASSVTG
         End Sub
 
-        Friend Sub ClearAM0004P1(ByVal all As Boolean, ByVal opt As Boolean)
+        Friend Sub ClearAM0004P1(ByVal keepKeys As Boolean, ByVal clearAll As Boolean)
             With parent
-                If Not all Then
+                If Not keepKeys Then
                     .ASSVNR = "    "
                 End If
                 .ASSVFE = "                              "
@@ -227,10 +227,10 @@ Partial Public Class Sveitarfelag
             form.mRRN1 = rec.mRRN1
         End Sub
 
-        Friend Sub ClearMemFileFmt(ByVal all As Boolean, ByVal opt As Boolean)
+        Friend Sub ClearMemFileFmt(ByVal keepKeys As Boolean, ByVal clearAll As Boolean)
             With parent
-                ' Fields are cleared only when opt is True. Otherwise the current values remain.
-                If opt Then
+                ' Fields are cleared only when clearAll is True. Otherwise the current values remain.
+                If clearAll Then
                     .mSvfe = "    "
                     .mSveitarf = "                              "
                     .mSveittgf = "                              "

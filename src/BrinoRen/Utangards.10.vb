@@ -18,12 +18,12 @@ Partial Public Class Utangards
         End Sub
 
         Friend Sub ClearMemFile3Fmt(
-          expand As Boolean,
-          clearNonChildKeys As Boolean
+          keepKeys As Boolean,
+          clearAll As Boolean
         )
             With parent
                 ' When false, the screen fields keep their current values.
-                If clearNonChildKeys Then
+                If clearAll Then
                     .xAMTEXT = "                                                  "
                     .xAMDAGS = "        "
                     .xAMSTUS = "          "
@@ -111,11 +111,11 @@ Partial Public Class Utangards
         End Sub
 
         Friend Sub ClearMemFileLoggFmtU(
-          expand As Boolean,
-          clearNonChildKeys As Boolean
+          keepKeys As Boolean,
+          clearAll As Boolean
         )
             With parent
-                If clearNonChildKeys Then
+                If clearAll Then
                     .xALTEXT = "                              "
                     .xALDAGS = "        "
                     .xALSTTT = "        "

@@ -194,16 +194,16 @@ Namespace BrinoRen
 
             ''' <summary>
             ''' Resets this format's screen fields to blank defaults: space-filled strings for text
-            ''' and zero for numbers. ATKENN is reset only when clearUnUsedKeys is False. When it is
+            ''' and zero for numbers. ATKENN is reset only when keepKeys is False. When it is
             ''' True, ATKENN keeps its current value and every other field is still reset.
             ''' </summary>
-            Friend Sub ClearAM0001P1(clearUnUsedKeys As Boolean, clearRelationKeys As Boolean)
-                If (Not clearUnUsedKeys) Then
-                    If clearRelationKeys Then
+            Friend Sub ClearAM0001P1(keepKeys As Boolean, clearAll As Boolean)
+                If (Not keepKeys) Then
+                    If clearAll Then
                     End If
                     Utangards.ATKENN = 0D
                 End If
-                If clearRelationKeys Then
+                If clearAll Then
                 End If
                 ' Text fields get space-filled strings at the field's width, never empty strings.
                 ' For example, ATEINK gets 1 space, ATREK2 2, ATSOKN 3 and ATAFDR 4. If a field's
@@ -403,16 +403,16 @@ Namespace BrinoRen
             End Sub
 
             ''' <summary>
-            ''' ATKENN is the field kept when clearUnUsedKeys is True. All other fields of the
+            ''' ATKENN is the field kept when keepKeys is True. All other fields of the
             ''' format, including those shared with AM0001P_f, are blanked on every call.
             ''' </summary>
-            Friend Sub ClearAM0040P1(clearUnUsedKeys As Boolean, clearRelationKeys As Boolean)
-                If (Not clearUnUsedKeys) Then
-                    If clearRelationKeys Then
+            Friend Sub ClearAM0040P1(keepKeys As Boolean, clearAll As Boolean)
+                If (Not keepKeys) Then
+                    If clearAll Then
                     End If
                     Utangards.ATKENN = 0D
                 End If
-                If clearRelationKeys Then
+                If clearAll Then
                 End If
                 Utangards.ATEIN2 = "  "
                 Utangards.ATNANR = 0D
@@ -577,17 +577,17 @@ Namespace BrinoRen
             End Sub
 
             ''' <summary>
-            ''' Here ATRANA, not ATKENN, is the field kept when clearUnUsedKeys is True, and ATKENN
-            ''' is zeroed on every call. With clearUnUsedKeys True, ATRANA keeps its current value
+            ''' Here ATRANA, not ATKENN, is the field kept when keepKeys is True, and ATKENN
+            ''' is zeroed on every call. With keepKeys True, ATRANA keeps its current value
             ''' while ATKENN becomes 0. With False, both are blanked.
             ''' </summary>
-            Friend Sub ClearAM0040P1(clearUnUsedKeys As Boolean, clearRelationKeys As Boolean)
-                If (Not clearUnUsedKeys) Then
-                    If clearRelationKeys Then
+            Friend Sub ClearAM0040P1(keepKeys As Boolean, clearAll As Boolean)
+                If (Not keepKeys) Then
+                    If clearAll Then
                     End If
                     Utangards.ATRANA = "                               "
                 End If
-                If clearRelationKeys Then
+                If clearAll Then
                 End If
                 Utangards.ATEIN2 = "  "
                 Utangards.ATNANR = 0D
@@ -670,18 +670,18 @@ Namespace BrinoRen
             End Sub
 
             ''' <summary>
-            ''' ASSVNR is reset only when clearUnUsedKeys is False. ASSVFE and ASSVTG are reset on
+            ''' ASSVNR is reset only when keepKeys is False. ASSVFE and ASSVTG are reset on
             ''' every call.
             ''' </summary>
-            Friend Sub ClearAM0004P1(clearUnUsedKeys As Boolean, clearRelationKeys As Boolean)
-                If (Not clearUnUsedKeys) Then
-                    If clearRelationKeys Then
+            Friend Sub ClearAM0004P1(keepKeys As Boolean, clearAll As Boolean)
+                If (Not keepKeys) Then
+                    If clearAll Then
                     End If
                     ' The field kept on True is text here, so its blank is four spaces rather than
                     ' zero.
                     Utangards.ASSVNR = "    "
                 End If
-                If clearRelationKeys Then
+                If clearAll Then
                 End If
                 Utangards.ASSVFE = "                              "
                 Utangards.ASSVTG = "                              "
@@ -750,18 +750,18 @@ Namespace BrinoRen
             End Sub
 
             ''' <summary>
-            ''' APPONR is reset only when clearUnUsedKeys is False. APPOST and APUMBO are reset on
+            ''' APPONR is reset only when keepKeys is False. APPOST and APUMBO are reset on
             ''' every call.
             ''' </summary>
-            Friend Sub ClearAM0005P1(clearUnUsedKeys As Boolean, clearRelationKeys As Boolean)
-                If (Not clearUnUsedKeys) Then
-                    If clearRelationKeys Then
+            Friend Sub ClearAM0005P1(keepKeys As Boolean, clearAll As Boolean)
+                If (Not keepKeys) Then
+                    If clearAll Then
                     End If
                     ' APPONR is a separate screen field from ATPONR. Resetting it leaves the
                     ' postal number filled by AM0001P_f, AM0040P_f and AM0041L_f unchanged.
                     Utangards.APPONR = 0D
                 End If
-                If clearRelationKeys Then
+                If clearAll Then
                 End If
                 Utangards.APPOST = "                     "
                 Utangards.APUMBO = 0D
