@@ -502,7 +502,7 @@ Partial Public Class Horfinna
         ' The database connection is opened again before each file open, so each file opens on
         ' Globals.FerliDB whatever state the connection is in.
         Globals.FerliDB.Open()
-        AM0001P.Open(Globals.FerliDB, CType(128, AccessMode), False, False, CType(0, ServerCursors))
+        AM0001P.Open(Globals.FerliDB, AccessMode.Read, False, False, ServerCursors.Default)
         ATNAFN = "                               "
         ATRANA = "                               "
         ATHEIM = "                     "
@@ -513,7 +513,7 @@ Partial Public Class Horfinna
         ATNYNA = "                               "
         AM0020P = New AM0020P_f("AMFIL/AM0020P", "*FIRST", -1, "*FILE", True, -2, "*NONE", "*NONE", "*NAME", False, True, Nothing)
         Globals.FerliDB.Open()
-        AM0020P.Open(Globals.FerliDB, CType(128, AccessMode), False, False, CType(0, ServerCursors))
+        AM0020P.Open(Globals.FerliDB, AccessMode.Read, False, False, ServerCursors.Default)
         ATNAFN = "                               "
         ATRANA = "                               "
         ATHEIM = "                     "
@@ -524,7 +524,7 @@ Partial Public Class Horfinna
         ATNYNA = "                               "
         AM0023L = New AM0023L_f("AMFIL/AM0023L", "*FIRST", -1, "*FILE", True, -2, "*NONE", "*NONE", "*NAME", False, True, Nothing)
         Globals.FerliDB.Open()
-        AM0023L.Open(Globals.FerliDB, CType(128, AccessMode), False, False, CType(0, ServerCursors))
+        AM0023L.Open(Globals.FerliDB, AccessMode.Read, False, False, ServerCursors.Default)
         ATNAFN = "                               "
         ATRANA = "                               "
         ATHEIM = "                     "
@@ -535,7 +535,7 @@ Partial Public Class Horfinna
         ATNYNA = "                               "
         AM0024L = New AM0024L_f("AMFIL/AM0024L", "*FIRST", -1, "*FILE", True, -2, "*NONE", "*NONE", "*NAME", False, True, Nothing)
         Globals.FerliDB.Open()
-        AM0024L.Open(Globals.FerliDB, CType(128, AccessMode), False, False, CType(0, ServerCursors))
+        AM0024L.Open(Globals.FerliDB, AccessMode.Read, False, False, ServerCursors.Default)
         ATEINK = " "
         ATNAFN = "                               "
         ATRANA = "                               "
@@ -561,7 +561,7 @@ Partial Public Class Horfinna
         ATNYRA = " "
         AM0001L = New AM0001L_f("amfil/am0001L", "*FIRST", -1, "*FILE", True, -2, "*NONE", "*NONE", "*NAME", False, True, Nothing)
         Globals.FerliDB.Open()
-        AM0001L.Open(Globals.FerliDB, CType(128, AccessMode), False, False, CType(0, ServerCursors))
+        AM0001L.Open(Globals.FerliDB, AccessMode.Read, False, False, ServerCursors.Default)
         F_ATEINK = " "
         F_ATNAFN = "                               "
         F_ATRANA = "                               "
@@ -590,61 +590,61 @@ Partial Public Class Horfinna
         ' overwrite the other.
         AM0001Fyr = New AM0001Fyr_f("amfil/am0001L", "*FIRST", -1, "*FILE", True, -2, "*NONE", "*NONE", "*NAME", False, True, Nothing)
         Globals.FerliDB.Open()
-        AM0001Fyr.Open(Globals.FerliDB, CType(128, AccessMode), False, False, CType(0, ServerCursors))
+        AM0001Fyr.Open(Globals.FerliDB, AccessMode.Read, False, False, ServerCursors.Default)
         ATISNR = "     "
         ATISLY = "                               "
         AM0003P = New AM0003P_f("AMFIL/AM0003P", "*FIRST", -1, "*FILE", True, -2, "*NONE", "*NONE", "*NAME", False, True, Nothing)
         Globals.FerliDB.Open()
-        AM0003P.Open(Globals.FerliDB, CType(128, AccessMode), False, False, CType(0, ServerCursors))
+        AM0003P.Open(Globals.FerliDB, AccessMode.Read, False, False, ServerCursors.Default)
         ASSVNR = "    "
         ASSVFE = "                              "
         ASSVTG = "                              "
         AM0004P = New AM0004P_f("AMFIL/AM0004P", "*FIRST", -1, "*FILE", True, -2, "*NONE", "*NONE", "*NAME", False, True, Nothing)
         Globals.FerliDB.Open()
-        AM0004P.Open(Globals.FerliDB, CType(128, AccessMode), False, False, CType(0, ServerCursors))
+        AM0004P.Open(Globals.FerliDB, AccessMode.Read, False, False, ServerCursors.Default)
         APPOST = "                     "
         AM0005P = New AM0005P_f("AMFIL/AM0005P", "*FIRST", -1, "*FILE", True, -2, "*NONE", "*NONE", "*NAME", False, True, Nothing)
         Globals.FerliDB.Open()
-        AM0005P.Open(Globals.FerliDB, CType(128, AccessMode), False, False, CType(0, ServerCursors))
+        AM0005P.Open(Globals.FerliDB, AccessMode.Read, False, False, ServerCursors.Default)
         AMAUTH = " "
         AMTEXT = "                                                  "
         AMSTUS = "          "
         AM0008P = New AM0008P_f("AMFIL/AM0008P", "*FIRST", -1, "*FILE", True, -2, "*NONE", "*NONE", "*NAME", False, True, Nothing)
         Globals.FerliDB.Open()
-        AM0008P.Open(Globals.FerliDB, CType(192, AccessMode), False, False, CType(0, ServerCursors))
+        AM0008P.Open(Globals.FerliDB, AccessMode.Read Or AccessMode.Write, False, False, ServerCursors.Default)
         ALTEXT = "                              "
         ALSTUS = "                    "
         ' GetLoggskra reads this file. It must be opened here before any log listing is built.
         AM0016P = New AM0016P_f("AMFIL/AM0016P", "*FIRST", -1, "*FILE", True, -2, "*NONE", "*NONE", "*NAME", False, True, Nothing)
         Globals.FerliDB.Open()
-        AM0016P.Open(Globals.FerliDB, CType(192, AccessMode), False, False, CType(0, ServerCursors))
+        AM0016P.Open(Globals.FerliDB, AccessMode.Read Or AccessMode.Write, False, False, ServerCursors.Default)
         ATSIST = " "
         ATSILY = "                                        "
         ATSIBA = " "
         ATSIFE = " "
         AM0011P = New AM0011P_f("AMFIL/AM0011P", "*FIRST", 0, "*FILE", True, -2, "*NONE", "*NONE", "*NAME", False, True, Nothing)
         Globals.FerliDB.Open()
-        AM0011P.Open(Globals.FerliDB, CType(204, AccessMode), False, False, CType(0, ServerCursors))
+        AM0011P.Open(Globals.FerliDB, AccessMode.RWCD, False, False, ServerCursors.Default)
         AREKST = "  "
         ARSKYR = "                                                  "
         AM0014P = New AM0014P_f("AMFIL/AM0014P", "*FIRST", -1, "*FILE", True, -2, "*NONE", "*NONE", "*NAME", False, True, Nothing)
         Globals.FerliDB.Open()
-        AM0014P.Open(Globals.FerliDB, CType(128, AccessMode), False, False, CType(0, ServerCursors))
+        AM0014P.Open(Globals.FerliDB, AccessMode.Read, False, False, ServerCursors.Default)
         ATSIST = " "
         ATSITE = "        "
         AM0015P = New AM0015P_f("AMFIL/AM0015P", "*FIRST", -1, "*FILE", True, -2, "*NONE", "*NONE", "*NAME", False, True, Nothing)
         Globals.FerliDB.Open()
-        AM0015P.Open(Globals.FerliDB, CType(128, AccessMode), False, False, CType(0, ServerCursors))
+        AM0015P.Open(Globals.FerliDB, AccessMode.Read, False, False, ServerCursors.Default)
         AMDAGSC = "          "
         AMSKRA = "          "
         AM0018P = New AM0018P_f("AMFIL/AM0018P", "*FIRST", -1, "*FILE", True, -2, "*NONE", "*NONE", "*NAME", False, True, Nothing)
         Globals.FerliDB.Open()
-        AM0018P.Open(Globals.FerliDB, CType(128, AccessMode), False, False, CType(0, ServerCursors))
+        AM0018P.Open(Globals.FerliDB, AccessMode.Read, False, False, ServerCursors.Default)
         ALSNAF = "                               "
         ALBNAF = "                                                                                                                                                      "
         AM0050P = New AM0050P_f("AMFIL/AM0050P", "*FIRST", -1, "*FILE", True, -2, "*NONE", "*NONE", "*NAME", False, True, Nothing)
         Globals.FerliDB.Open()
-        AM0050P.Open(Globals.FerliDB, CType(128, AccessMode), False, False, CType(0, ServerCursors))
+        AM0050P.Open(Globals.FerliDB, AccessMode.Read, False, False, ServerCursors.Default)
     End Sub
 
     ''' <summary>

@@ -577,7 +577,7 @@ Partial Public Class Utangards
         ' lines.
         AM0001P = New Utangards.AM0001P_f("AMFIL/AM0001P", "*FIRST", -1, "*FILE", True, -2, "*NONE", "*NONE", "*NAME", False, True, Nothing)
         Globals.FerliDB.Open()
-        AM0001P.Open(Globals.FerliDB, CType(128, ASNA.DataGate.Common.AccessMode), False, False, CType(0, ASNA.DataGate.Common.ServerCursors))
+        AM0001P.Open(Globals.FerliDB, ASNA.DataGate.Common.AccessMode.Read, False, False, ASNA.DataGate.Common.ServerCursors.Default)
         ATEIN2 = "  "
         ATSVSK = "    "
         ATSVPO = "    "
@@ -595,7 +595,7 @@ Partial Public Class Utangards
         ATATH2 = "                "
         AM0040P = New Utangards.AM0040P_f("AMFIL/AM0040P", "*FIRST", -1, "*FILE", True, -2, "*NONE", "*NONE", "*NAME", False, True, Nothing)
         Globals.FerliDB.Open()
-        AM0040P.Open(Globals.FerliDB, CType(128, ASNA.DataGate.Common.AccessMode), False, False, CType(0, ASNA.DataGate.Common.ServerCursors))
+        AM0040P.Open(Globals.FerliDB, ASNA.DataGate.Common.AccessMode.Read, False, False, ASNA.DataGate.Common.ServerCursors.Default)
         ATEIN2 = "  "
         ATSVSK = "    "
         ATSVPO = "    "
@@ -612,60 +612,60 @@ Partial Public Class Utangards
         ' Repeats the AM0040P defaults so AM0041L also opens with blank shared fields.
         AM0041L = New Utangards.AM0041L_f("AMFIL/AM0041L", "*FIRST", -1, "*FILE", True, -2, "*NONE", "*NONE", "*NAME", False, True, Nothing)
         Globals.FerliDB.Open()
-        AM0041L.Open(Globals.FerliDB, CType(128, ASNA.DataGate.Common.AccessMode), False, False, CType(0, ASNA.DataGate.Common.ServerCursors))
+        AM0041L.Open(Globals.FerliDB, ASNA.DataGate.Common.AccessMode.Read, False, False, ASNA.DataGate.Common.ServerCursors.Default)
         ASSVNR = "    "
         ASSVFE = "                              "
         ASSVTG = "                              "
         AM0004P = New Utangards.AM0004P_f("AMFIL/AM0004P", "*FIRST", -1, "*FILE", True, -2, "*NONE", "*NONE", "*NAME", False, True, Nothing)
         Globals.FerliDB.Open()
-        AM0004P.Open(Globals.FerliDB, CType(128, ASNA.DataGate.Common.AccessMode), False, False, CType(0, ASNA.DataGate.Common.ServerCursors))
+        AM0004P.Open(Globals.FerliDB, ASNA.DataGate.Common.AccessMode.Read, False, False, ASNA.DataGate.Common.ServerCursors.Default)
         APPOST = "                     "
         AM0005P = New Utangards.AM0005P_f("AMFIL/AM0005P", "*FIRST", -1, "*FILE", True, -2, "*NONE", "*NONE", "*NAME", False, True, Nothing)
         Globals.FerliDB.Open()
-        AM0005P.Open(Globals.FerliDB, CType(128, ASNA.DataGate.Common.AccessMode), False, False, CType(0, ASNA.DataGate.Common.ServerCursors))
+        AM0005P.Open(Globals.FerliDB, ASNA.DataGate.Common.AccessMode.Read, False, False, ASNA.DataGate.Common.ServerCursors.Default)
         ARIFKO = "  "
         ARFANG = "                     "
         AM0006P = New Utangards.AM0006P_f("AMFIL/AM0006P", "*FIRST", -1, "*FILE", True, -2, "*NONE", "*NONE", "*NAME", False, True, Nothing)
         Globals.FerliDB.Open()
-        AM0006P.Open(Globals.FerliDB, CType(128, ASNA.DataGate.Common.AccessMode), False, False, CType(0, ASNA.DataGate.Common.ServerCursors))
+        AM0006P.Open(Globals.FerliDB, ASNA.DataGate.Common.AccessMode.Read, False, False, ASNA.DataGate.Common.ServerCursors.Default)
         AMAUTH = " "
         AMTEXT = "                                                  "
         AMSTUS = "          "
         AM0008P = New Utangards.AM0008P_f("AMFIL/AM0008P", "*FIRST", -1, "*FILE", True, -2, "*NONE", "*NONE", "*NAME", False, True, Nothing)
         Globals.FerliDB.Open()
-        ' AM0008P and AM0016P are opened with access mode 192 rather than the 128 used for most
+        ' AM0008P and AM0016P are opened for Read Or Write rather than the Read used for most
         ' files. When copying a neighbouring block, keep the value belonging to the file being
         ' opened.
-        AM0008P.Open(Globals.FerliDB, CType(192, ASNA.DataGate.Common.AccessMode), False, False, CType(0, ASNA.DataGate.Common.ServerCursors))
+        AM0008P.Open(Globals.FerliDB, ASNA.DataGate.Common.AccessMode.Read Or ASNA.DataGate.Common.AccessMode.Write, False, False, ASNA.DataGate.Common.ServerCursors.Default)
         ALTEXT = "                              "
         ALSTUS = "                    "
         AM0016P = New Utangards.AM0016P_f("AMFIL/AM0016P", "*FIRST", -1, "*FILE", True, -2, "*NONE", "*NONE", "*NAME", False, True, Nothing)
         Globals.FerliDB.Open()
-        AM0016P.Open(Globals.FerliDB, CType(192, ASNA.DataGate.Common.AccessMode), False, False, CType(0, ASNA.DataGate.Common.ServerCursors))
+        AM0016P.Open(Globals.FerliDB, ASNA.DataGate.Common.AccessMode.Read Or ASNA.DataGate.Common.AccessMode.Write, False, False, ASNA.DataGate.Common.ServerCursors.Default)
         ATSIST = " "
         ATSILY = "                                        "
         ATSIBA = " "
         ATSIFE = " "
         ' AM0011P passes 0 as the record length where every other file passes -1, and it opens
-        ' with mode 204. Keep both values when editing nearby blocks.
+        ' with RWCD. Keep both values when editing nearby blocks.
         AM0011P = New Utangards.AM0011P_f("AMFIL/AM0011P", "*FIRST", 0, "*FILE", True, -2, "*NONE", "*NONE", "*NAME", False, True, Nothing)
         Globals.FerliDB.Open()
-        AM0011P.Open(Globals.FerliDB, CType(204, ASNA.DataGate.Common.AccessMode), False, False, CType(0, ASNA.DataGate.Common.ServerCursors))
+        AM0011P.Open(Globals.FerliDB, ASNA.DataGate.Common.AccessMode.RWCD, False, False, ASNA.DataGate.Common.ServerCursors.Default)
         ATSIST = " "
         ATSITE = "        "
         AM0015P = New Utangards.AM0015P_f("AMFIL/AM0015P", "*FIRST", -1, "*FILE", True, -2, "*NONE", "*NONE", "*NAME", False, True, Nothing)
         Globals.FerliDB.Open()
-        AM0015P.Open(Globals.FerliDB, CType(128, ASNA.DataGate.Common.AccessMode), False, False, CType(0, ASNA.DataGate.Common.ServerCursors))
+        AM0015P.Open(Globals.FerliDB, ASNA.DataGate.Common.AccessMode.Read, False, False, ASNA.DataGate.Common.ServerCursors.Default)
         AMDAGSC = "          "
         AMSKRA = "          "
         AM0018P = New Utangards.AM0018P_f("AMFIL/AM0018P", "*FIRST", -1, "*FILE", True, -2, "*NONE", "*NONE", "*NAME", False, True, Nothing)
         Globals.FerliDB.Open()
-        AM0018P.Open(Globals.FerliDB, CType(128, ASNA.DataGate.Common.AccessMode), False, False, CType(0, ASNA.DataGate.Common.ServerCursors))
+        AM0018P.Open(Globals.FerliDB, ASNA.DataGate.Common.AccessMode.Read, False, False, ASNA.DataGate.Common.ServerCursors.Default)
         ALSNAF = "                               "
         ALBNAF = "                                                                                                                                                      "
         AM0050P = New Utangards.AM0050P_f("AMFIL/AM0050P", "*FIRST", -1, "*FILE", True, -2, "*NONE", "*NONE", "*NAME", False, True, Nothing)
         Globals.FerliDB.Open()
-        AM0050P.Open(Globals.FerliDB, CType(128, ASNA.DataGate.Common.AccessMode), False, False, CType(0, ASNA.DataGate.Common.ServerCursors))
+        AM0050P.Open(Globals.FerliDB, ASNA.DataGate.Common.AccessMode.Read, False, False, ASNA.DataGate.Common.ServerCursors.Default)
     End Sub
     ''' <summary>
     ''' Instance initializer run by the constructor: memory files, data structures, cell styles and
