@@ -44,7 +44,7 @@ Partial Public Class Horfinna
             buffer = New FileData.Horfinna_AM0011P
             KeyAM0011P1 = New FileData.Horfinna_AM0011P.AM0011P1.Key()
             KezAM0011P1 = New FileData.Horfinna_AM0011P.AM0011P1.Key()
-            Return CType(buffer, ASNA.DataGate.Client.AdgDataSet)
+            Return buffer
         End Function
 
         ''' <summary>
@@ -167,7 +167,7 @@ Partial Public Class Horfinna
             ' Both keys are re-created on every allocation, the same as in AM0011P_f.
             KeyAM0014P1 = New FileData.Horfinna_AM0014P.AM0014P1.Key()
             KezAM0014P1 = New FileData.Horfinna_AM0014P.AM0014P1.Key()
-            Return CType(buffer, ASNA.DataGate.Client.AdgDataSet)
+            Return buffer
         End Function
 
         Protected Overrides Sub populateBuffer(tableName As String)
@@ -241,7 +241,7 @@ Partial Public Class Horfinna
             buffer = New FileData.Horfinna_AM0015P
             KeyAM0015P1 = New FileData.Horfinna_AM0015P.AM0015P1.Key()
             KezAM0015P1 = New FileData.Horfinna_AM0015P.AM0015P1.Key()
-            Return CType(buffer, ASNA.DataGate.Client.AdgDataSet)
+            Return buffer
         End Function
 
         Protected Overrides Sub populateBuffer(tableName As String)
@@ -392,7 +392,7 @@ Partial Public Class Horfinna
             buffer = New FileData.Horfinna_AM0018P
             KeyAM0018P1 = New FileData.Horfinna_AM0018P.AM0018P1.Key()
             KezAM0018P1 = New FileData.Horfinna_AM0018P.AM0018P1.Key()
-            Return CType(buffer, ASNA.DataGate.Client.AdgDataSet)
+            Return buffer
         End Function
 
         Protected Overrides Sub populateBuffer(tableName As String)
@@ -491,7 +491,7 @@ Partial Public Class Horfinna
             buffer = New FileData.Horfinna_AM0050P
             KeyAM0050P1 = New FileData.Horfinna_AM0050P.AM0050P1.Key()
             KezAM0050P1 = New FileData.Horfinna_AM0050P.AM0050P1.Key()
-            Return CType(buffer, ASNA.DataGate.Client.AdgDataSet)
+            Return buffer
         End Function
 
         Protected Overrides Sub populateBuffer(tableName As String)
@@ -572,7 +572,7 @@ Partial Public Class Horfinna
 
         Protected Overrides Function allocateBuffer() As ASNA.DataGate.Client.AdgDataSet
             buffer = New MemoryData.Horfinna_MemFileH1
-            Return CType(buffer, ASNA.DataGate.Client.AdgDataSet)
+            Return buffer
         End Function
 
         ''' <summary>
@@ -701,7 +701,7 @@ Partial Public Class Horfinna
 
         Protected Overrides Function allocateBuffer() As ASNA.DataGate.Client.AdgDataSet
             buffer = New MemoryData.Horfinna_MemFileH2
-            Return CType(buffer, ASNA.DataGate.Client.AdgDataSet)
+            Return buffer
         End Function
 
         ''' <summary>
@@ -800,7 +800,7 @@ Partial Public Class Horfinna
 
         Protected Overrides Function allocateBuffer() As ASNA.DataGate.Client.AdgDataSet
             buffer = New MemoryData.Horfinna_MemFileH3
-            Return CType(buffer, ASNA.DataGate.Client.AdgDataSet)
+            Return buffer
         End Function
 
         ''' <summary>
@@ -886,7 +886,7 @@ Partial Public Class Horfinna
 
         Protected Overrides Function allocateBuffer() As ASNA.DataGate.Client.AdgDataSet
             buffer = New MemoryData.Horfinna_MemFileLoggH
-            Return CType(buffer, ASNA.DataGate.Client.AdgDataSet)
+            Return buffer
         End Function
 
         ''' <summary>

@@ -19,7 +19,7 @@ Partial Public Class Horfinna
             .ATKENN = wKtala
             .KeyPartCount = 1
         End With
-        Call DirectCast(AM0020P, RpgFile).ChainKey("*FILE", DirectCast(AM0020P, AM0020P_f).KeyAM0020P1, False)
+        Call AM0020P.ChainKey("*FILE", DirectCast(AM0020P, AM0020P_f).KeyAM0020P1, False)
         ' Sets ahg to "1" when the chain finds no record, otherwise to "0". %notfound is only
         ' checked while ahg is "0", so ahg must be reset just before each chain or an earlier miss
         ' would carry over.
@@ -71,7 +71,7 @@ Partial Public Class Horfinna
             .ALKENN = wKtala
             .KeyPartCount = 1
         End With
-        Call DirectCast(AM0050P, RpgFile).ChainKey("*FILE", DirectCast(AM0050P, AM0050P_f).KeyAM0050P1, False)
+        Call AM0050P.ChainKey("*FILE", DirectCast(AM0050P, AM0050P_f).KeyAM0050P1, False)
         Me.ahf = If(Not If(ahf = "0", CBool(System.Threading.Thread.GetData(System.Threading.Thread.GetNamedDataSlot("%notfound"))), True), "0"c, "1"c)
 
         If ahf = "1" Then
@@ -93,7 +93,7 @@ Partial Public Class Horfinna
                 .ASSVNR = ATSVFE
                 .KeyPartCount = 1
             End With
-            Call DirectCast(AM0004P, RpgFile).ChainKey("*FILE", DirectCast(AM0004P, AM0004P_f).KeyAM0004P1, False)
+            Call AM0004P.ChainKey("*FILE", DirectCast(AM0004P, AM0004P_f).KeyAM0004P1, False)
             Me.ahg = If(Not If(ahg = "0", CBool(System.Threading.Thread.GetData(System.Threading.Thread.GetNamedDataSlot("%notfound"))), True), "0"c, "1"c)
             If ahg = "0" Then
                 Me.txtESvfelag.Text = ATSVFE + " " + ASSVFE
@@ -203,7 +203,7 @@ Partial Public Class Horfinna
                 .ATKENN = Globals.xgblMaki
                 .KeyPartCount = 1
             End With
-            Call DirectCast(AM0001P, RpgFile).ChainKey("*FILE", DirectCast(AM0001P, AM0001P_f).KeyAM0001P1, False)
+            Call AM0001P.ChainKey("*FILE", DirectCast(AM0001P, AM0001P_f).KeyAM0001P1, False)
             Me.ahi = If(Not If(ahi = "0", CBool(System.Threading.Thread.GetData(System.Threading.Thread.GetNamedDataSlot("%notfound"))), True), "0"c, "1"c)
             ' The spouse is shown plainly only when found in AM0001P with ATEINK "E". Otherwise
             ' AM0020P is tried and a hit is marked "/ Látin(n)"; a miss in both hides the field.
@@ -217,7 +217,7 @@ Partial Public Class Horfinna
                     .ATKENN = Globals.xgblMaki
                     .KeyPartCount = 1
                 End With
-                Call DirectCast(AM0020P, RpgFile).ChainKey("*FILE", DirectCast(AM0020P, AM0020P_f).KeyAM0020P1, False)
+                Call AM0020P.ChainKey("*FILE", DirectCast(AM0020P, AM0020P_f).KeyAM0020P1, False)
                 Me.ahj = If(Not If(ahj = "0", CBool(System.Threading.Thread.GetData(System.Threading.Thread.GetNamedDataSlot("%notfound"))), True), "0"c, "1"c)
                 If ahj = "0" Then
                     WKENNI = "          "
@@ -242,7 +242,7 @@ Partial Public Class Horfinna
                 .ATKENN = Globals.xgblFjolsk
                 .KeyPartCount = 1
             End With
-            Call DirectCast(AM0001P, RpgFile).ChainKey("*FILE", DirectCast(AM0001P, AM0001P_f).KeyAM0001P1, False)
+            Call AM0001P.ChainKey("*FILE", DirectCast(AM0001P, AM0001P_f).KeyAM0001P1, False)
             Me.ahi = If(Not If(ahi = "0", CBool(System.Threading.Thread.GetData(System.Threading.Thread.GetNamedDataSlot("%notfound"))), True), "0"c, "1"c)
             ' Unlike the spouse, the family head needs only an AM0001P hit, with no ATEINK check.
             If ahi = "0" Then
@@ -256,7 +256,7 @@ Partial Public Class Horfinna
                     .ATKENN = Globals.xgblFjolsk
                     .KeyPartCount = 1
                 End With
-                Call DirectCast(AM0020P, RpgFile).ChainKey("*FILE", DirectCast(AM0020P, AM0020P_f).KeyAM0020P1, False)
+                Call AM0020P.ChainKey("*FILE", DirectCast(AM0020P, AM0020P_f).KeyAM0020P1, False)
                 Me.ahj = If(Not If(ahj = "0", CBool(System.Threading.Thread.GetData(System.Threading.Thread.GetNamedDataSlot("%notfound"))), True), "0"c, "1"c)
                 If ahj = "0" Then
                     WKENNI = "          "
@@ -393,7 +393,7 @@ Partial Public Class Horfinna
                 .ATSIST = ATSIST
                 .KeyPartCount = 1
             End With
-            Call DirectCast(AM0015P, RpgFile).ChainKey("*FILE", DirectCast(AM0015P, AM0015P_f).KeyAM0015P1, False)
+            Call AM0015P.ChainKey("*FILE", DirectCast(AM0015P, AM0015P_f).KeyAM0015P1, False)
             Me.ahl = If(Not If(ahl = "0", CBool(System.Threading.Thread.GetData(System.Threading.Thread.GetNamedDataSlot("%notfound"))), True), "0"c, "1"c)
             ' A phone type missing from AM0015P shows as "Óþekkt" with a blank ATSIST instead of
             ' stopping the listing.
@@ -410,7 +410,7 @@ Partial Public Class Horfinna
             yATSIBR = FixedString.AdjustRightLength(HelperFunctions.DoBuiltInSubSt(wDags6, 1, 2) + "." + HelperFunctions.DoBuiltInSubSt(wDags6, 3, 2) + "." + HelperFunctions.DoBuiltInSubSt(wDags6, 5, 2), 8)
             ' Row number, kept to 5 digits.
             yRRN1 = FixedDecimal.Truncate(yRRN1 + 1, 5, 0, False)
-            Call DirectCast(MemFileH2, RpgFile).Write("MemFile2Fmt", fh)
+            Call MemFileH2.Write("MemFile2Fmt", fh)
 
 
             ahk = "0"

@@ -17,7 +17,7 @@ Partial Public Class Horfinna
         cRRN1 = FixedDecimal.Truncate(AVRConvert.ToDecimal(dataGrid2.SelectedRows(0).Cells("zRRN1").Value.ToString()), 5, 0, False)
         ' The yATSIMI, yATSILY and yATSIST values below are read from the record at that relative
         ' record number.
-        DirectCast(MemFileH2, RpgFile).ChainRRN("*FILE", AVRConvert.ToInt32(cRRN1), False)
+        MemFileH2.ChainRRN("*FILE", AVRConvert.ToInt32(cRRN1), False)
         txtwNumer.Text = yATSIMI.Trim()
         txtwLysing.Text = yATSILY.Trim()
         x = FixedDecimal.Truncate(AVRConvert.ToDecimal(cbogSimaTeg.Items.Add(yATSIST)), 3, 0, False)
@@ -206,13 +206,13 @@ Partial Public Class Horfinna
             .KeyPartCount = 2
         End With
         Dim fileStatus As Char = "0"c
-        DirectCast(AM0011P, RpgFile).ChainKey("*FILE", TryCast(AM0011P, AM0011P_f).KeyAM0011P1, False, fileStatus)
+        AM0011P.ChainKey("*FILE", TryCast(AM0011P, AM0011P_f).KeyAM0011P1, False, fileStatus)
         Thread.SetData(Thread.GetNamedDataSlot("%error"), If(Not Convert.ToBoolean(Thread.GetData(Thread.GetNamedDataSlot("%error"))), Not (fileStatus = "0"c), True))
 
-        If DirectCast(AM0011P, RpgFile).IsFound Then
+        If AM0011P.IsFound Then
             LoadSimaFields()
             Thread.SetData(Thread.GetNamedDataSlot("%error"), False)
-            DirectCast(AM0011P, RpgFile).Update("*FILE", fh, fileStatus)
+            AM0011P.Update("*FILE", fh, fileStatus)
             Thread.SetData(Thread.GetNamedDataSlot("%error"), If(Not Convert.ToBoolean(Thread.GetData(Thread.GetNamedDataSlot("%error"))), Not (fileStatus = "0"c), True))
 
             If Convert.ToBoolean(Thread.GetData(Thread.GetNamedDataSlot("%error"))) Then
@@ -252,10 +252,10 @@ Partial Public Class Horfinna
             .KeyPartCount = 2
         End With
         Dim fileStatus As Char = "0"c
-        DirectCast(AM0011P, RpgFile).ChainKey("*FILE", TryCast(AM0011P, AM0011P_f).KeyAM0011P1, False, fileStatus)
+        AM0011P.ChainKey("*FILE", TryCast(AM0011P, AM0011P_f).KeyAM0011P1, False, fileStatus)
         Thread.SetData(Thread.GetNamedDataSlot("%error"), If(Not Convert.ToBoolean(Thread.GetData(Thread.GetNamedDataSlot("%error"))), Not (fileStatus = "0"c), True))
 
-        If DirectCast(AM0011P, RpgFile).IsFound Then
+        If AM0011P.IsFound Then
             Thread.SetData(Thread.GetNamedDataSlot("%error"), False)
             ' Deletes the record the chain above positioned on.
             AM0011P.DeleteCurrent("AM0011P1", fileStatus)
@@ -321,17 +321,17 @@ Partial Public Class Horfinna
             .KeyPartCount = 2
         End With
         Dim fileStatus As Char = "0"c
-        DirectCast(AM0011P, RpgFile).ChainKey("*FILE", TryCast(AM0011P, AM0011P_f).KeyAM0011P1, False, fileStatus)
+        AM0011P.ChainKey("*FILE", TryCast(AM0011P, AM0011P_f).KeyAM0011P1, False, fileStatus)
         Thread.SetData(Thread.GetNamedDataSlot("%error"), If(Not Convert.ToBoolean(Thread.GetData(Thread.GetNamedDataSlot("%error"))), Not (fileStatus = "0"c), True))
 
         ' The record is written only when no record has the same ID number and phone number, so a
         ' person cannot get the same number twice.
-        If Not DirectCast(AM0011P, RpgFile).IsFound Then
+        If Not AM0011P.IsFound Then
             Call LoadSimaFields()
             ' LoadSimaFields does not set ATSKEN, so it is set here before the write.
             ATSKEN = Globals.xgblKennitala
             Thread.SetData(Thread.GetNamedDataSlot("%error"), False)
-            DirectCast(AM0011P, RpgFile).Write("AM0011P1", fh, fileStatus)
+            AM0011P.Write("AM0011P1", fh, fileStatus)
             Thread.SetData(Thread.GetNamedDataSlot("%error"), If(Not Convert.ToBoolean(Thread.GetData(Thread.GetNamedDataSlot("%error"))), Not (fileStatus = "0"c), True))
 
             If Convert.ToBoolean(Thread.GetData(Thread.GetNamedDataSlot("%error"))) Then
@@ -409,7 +409,7 @@ Partial Public Class Horfinna
         AMSTUS = FixedString.AdjustRightLength(Environment.UserName.Trim(), 10)
         ' The counter is kept to 5 digits.
         xAMRRN1 = FixedDecimal.Truncate(xAMRRN1 + 1D, 5, 0, False)
-        DirectCast(AM0008P, RpgFile).Write("AM0008P1", fh)
+        AM0008P.Write("AM0008P1", fh)
         txtAnnall.Text = ""
         ' Reloads the note list so the new entry shows.
         GetAnnall()
@@ -443,7 +443,7 @@ Partial Public Class Horfinna
         If dataGrid1.SelectedRows.Count = 0 Then Exit Sub
         cRRN1 = FixedDecimal.Truncate(AVRConvert.ToDecimal(dataGrid1.SelectedRows(0).Cells("wRRN1").Value.ToString()), 5, 0, False)
 
-        DirectCast(MemFileH1, RpgFile).ChainRRN("*FILE", AVRConvert.ToInt32(cRRN1), False)
+        MemFileH1.ChainRRN("*FILE", AVRConvert.ToInt32(cRRN1), False)
         ' Details from the previously shown person are cleared. They are filled again only on a
         ' double-click, as the message below says.
         HreinsaEinst()
@@ -492,7 +492,7 @@ Partial Public Class Horfinna
         ALSTAA = FixedDecimal.Truncate(AVRConvert.ToDecimal(Date.Now.Year), 4, 0, False)
         ALSTTT = FixedDecimal.Truncate(AVRConvert.ToDecimal(Date.Now.ToString("HHmmss")), 6, 0, False)
         ALSTUS = FixedString.AdjustRightLength(Environment.UserName.Trim(), 20)
-        DirectCast(AM0016P, RpgFile).Write("AM0016P1", fh)
+        AM0016P.Write("AM0016P1", fh)
     End Sub
 #End Region
 

@@ -22,7 +22,7 @@ Partial Public Class Horfinna
             xALRRN1 = 0D
             ' Rows from an earlier listing are removed so they do not mix with this person's
             ' history.
-            CType(MemFileLoggH.DataSet, DataSet).Clear()
+            MemFileLoggH.DataSet.Clear()
             dataGridLoggH.Visible = True
             label32.Visible = True
             Dim seekFile As DBFile = AM0016P
@@ -61,7 +61,7 @@ Partial Public Class Horfinna
                 xALRRN1 = FixedDecimal.Truncate(xALRRN1 + 1D, 5, 0, False)
                 ' This writes one grid row from the current x fields. The indicator array fh is
                 ' passed with the write, so the current indicator values go with it.
-                CType(MemFileLoggH, RpgFile).Write("MemFileLoggFmtH", fh)
+                MemFileLoggH.Write("MemFileLoggFmtH", fh)
                 In68 = "0"c
                 Dim nextFile As DBFile = AM0016P
                 Dim nextKey = TryCast(nextFile, AM0016P_f).KeyAM0016P1
@@ -77,7 +77,7 @@ Partial Public Class Horfinna
             Loop
             ' The grid is bound only after all rows are written, so it shows the whole history at
             ' once.
-            dataGridLoggH.DataSource = CType(MemFileLoggH.DataSet, DataSet).Tables(0)
+            dataGridLoggH.DataSource = MemFileLoggH.DataSet.Tables(0)
             ' This clears the selection so no row is highlighted after binding.
             dataGridLoggH.ClearSelection()
         Else

@@ -10,7 +10,7 @@ Namespace BrinoRen
             ' does not append to the old rows. yRRN1 stays 0 when the person has no numbers, which
             ' the change and delete menus check.
             yRRN1 = 0D
-            DirectCast(MemFileU2.DataSet, DataSet).Clear()
+            MemFileU2.DataSet.Clear()
 
             Dim simaFile As DBFile = AM0011P
             Dim simaKey = TryCast(simaFile, AM0011P_f).KeyAM0011P1
@@ -42,7 +42,7 @@ Namespace BrinoRen
                 Dim tegKey = TryCast(tegFile, AM0015P_f).KeyAM0015P1
                 tegKey.ATSIST = ATSIST
                 tegKey.KeyPartCount = 1
-                DirectCast(tegFile, RpgFile).ChainKey("*FILE", TryCast(AM0015P, AM0015P_f).KeyAM0015P1, False)
+                tegFile.ChainKey("*FILE", TryCast(AM0015P, AM0015P_f).KeyAM0015P1, False)
                 ' A phone type missing from AM0015P is shown as "Óþekkt" with a blank type code,
                 ' and the list carries on.
                 agt = If(agt <> "0"c OrElse CBool(Thread.GetData(Thread.GetNamedDataSlot("%notfound"))), "1"c, "0"c)
@@ -66,7 +66,7 @@ Namespace BrinoRen
                 ' Goes up by one for each row written and is kept to 5 digits. After the loop it
                 ' holds the number of rows in the grid.
                 yRRN1 = FixedDecimal.Truncate(yRRN1 + 1D, 5, 0, False)
-                DirectCast(MemFileU2, RpgFile).Write("MemFile2Fmt", c)
+                MemFileU2.Write("MemFile2Fmt", c)
 
                 ags = "0"c
                 Dim naestaFile As DBFile = AM0011P
@@ -76,7 +76,7 @@ Namespace BrinoRen
                 naestaFile.ReadEqualKey("*FILE", TryCast(AM0011P, AM0011P_f).KeyAM0011P1, False, False)
                 ags = If(ags <> "0"c OrElse CBool(Thread.GetData(Thread.GetNamedDataSlot("%eof"))), "1"c, "0"c)
             Loop
-            dataGrid2.DataSource = DirectCast(MemFileU2.DataSet, DataSet).Tables(0)
+            dataGrid2.DataSource = MemFileU2.DataSet.Tables(0)
 
         End Sub
 
@@ -91,7 +91,7 @@ Namespace BrinoRen
                 cRRN1 = FixedDecimal.Truncate(AVRConvert.ToDecimal(dataGrid2.SelectedRows(0).Cells("zRRN1").Value.ToString()), 5, 0, False)
                 ' Reads the memory-file row back, which refills yATSIMI, yATSILY and yATSIST with
                 ' the values of the chosen grid row.
-                DirectCast(MemFileU2, RpgFile).ChainRRN("*FILE", AVRConvert.ToInt32(cRRN1), False)
+                MemFileU2.ChainRRN("*FILE", AVRConvert.ToInt32(cRRN1), False)
                 txtwNumer.Text = yATSIMI.Trim()
                 txtwLysing.Text = yATSILY.Trim()
                 ' If the list is sorted, the bare code added here lands just before its "code -
@@ -254,16 +254,16 @@ Namespace BrinoRen
                     simaKey.ATSIMI = wSimanumer
                     simaKey.KeyPartCount = 2
                     Dim status As Char = "0"c
-                    DirectCast(simaFile, RpgFile).ChainKey("*FILE", TryCast(AM0011P, AM0011P_f).KeyAM0011P1, False, status)
+                    simaFile.ChainKey("*FILE", TryCast(AM0011P, AM0011P_f).KeyAM0011P1, False, status)
                     Thread.SetData(Thread.GetNamedDataSlot("%error"), CBool(Thread.GetData(Thread.GetNamedDataSlot("%error"))) OrElse status <> "0"c)
-                    If DirectCast(AM0011P, RpgFile).IsFound Then
+                    If AM0011P.IsFound Then
                         ' This must come after the chain. The chain refills the record fields from
                         ' the file, and LoadSimaFields then overwrites them with the form values
                         ' before Update writes them back.
                         LoadSimaFields()
                         Thread.SetData(Thread.GetNamedDataSlot("%error"), False)
 
-                        DirectCast(AM0011P, RpgFile).Update("*FILE", c, status)
+                        AM0011P.Update("*FILE", c, status)
                         Thread.SetData(Thread.GetNamedDataSlot("%error"), CBool(Thread.GetData(Thread.GetNamedDataSlot("%error"))) OrElse status <> "0"c)
                         If CBool(Thread.GetData(Thread.GetNamedDataSlot("%error"))) Then
                             MessageBox.Show(Me, "Ekki var hægt að breyta færslu !", "Uppfærsluvilla", MessageBoxButtons.OK, MessageBoxIcon.Error, MessageBoxDefaultButton.Button1)
@@ -293,10 +293,10 @@ Namespace BrinoRen
             simaKey.ATSIMI = wSimanumer
             simaKey.KeyPartCount = 2
             Dim status As Char = "0"c
-            DirectCast(simaFile, RpgFile).ChainKey("*FILE", TryCast(AM0011P, AM0011P_f).KeyAM0011P1, False, status)
+            simaFile.ChainKey("*FILE", TryCast(AM0011P, AM0011P_f).KeyAM0011P1, False, status)
             Thread.SetData(Thread.GetNamedDataSlot("%error"), CBool(Thread.GetData(Thread.GetNamedDataSlot("%error"))) OrElse status <> "0"c)
 
-            If DirectCast(AM0011P, RpgFile).IsFound Then
+            If AM0011P.IsFound Then
                 Thread.SetData(Thread.GetNamedDataSlot("%error"), False)
 
                 ' Deletes the record the chain above just read.
@@ -333,18 +333,18 @@ Namespace BrinoRen
                     simaKey.ATSIMI = wSimanumer
                     simaKey.KeyPartCount = 2
                     Dim status As Char = "0"c
-                    DirectCast(simaFile, RpgFile).ChainKey("*FILE", TryCast(AM0011P, AM0011P_f).KeyAM0011P1, False, status)
+                    simaFile.ChainKey("*FILE", TryCast(AM0011P, AM0011P_f).KeyAM0011P1, False, status)
                     Thread.SetData(Thread.GetNamedDataSlot("%error"), CBool(Thread.GetData(Thread.GetNamedDataSlot("%error"))) OrElse status <> "0"c)
                     ' Not found means this person has no record with that number yet. An existing
                     ' number is rejected with "Símanúmer til fyrir...".
-                    If Not DirectCast(AM0011P, RpgFile).IsFound Then
+                    If Not AM0011P.IsFound Then
                         LoadSimaFields()
                         ' LoadSimaFields does not fill the kennitala, so it is set here before the
                         ' write.
                         ATSKEN = Globals.xgblKennitala
                         Thread.SetData(Thread.GetNamedDataSlot("%error"), False)
 
-                        DirectCast(AM0011P, RpgFile).Write("AM0011P1", c, status)
+                        AM0011P.Write("AM0011P1", c, status)
                         Thread.SetData(Thread.GetNamedDataSlot("%error"), CBool(Thread.GetData(Thread.GetNamedDataSlot("%error"))) OrElse status <> "0"c)
                         If CBool(Thread.GetData(Thread.GetNamedDataSlot("%error"))) Then
                             MessageBox.Show(Me, "Ekki var hægt að stofna færslu !", "Uppfærsluvilla", MessageBoxButtons.OK, MessageBoxIcon.Error, MessageBoxDefaultButton.Button1)

@@ -77,7 +77,7 @@ Partial Public Class Sveitarfelag
         MemSvfe.Open()
         LoadGrid()
         ' Binding happens after LoadGrid, so the grid first shows the loaded rows.
-        dataGridSvfe.DataSource = CType(MemSvfe.DataSet, DataSet).Tables(0)
+        dataGridSvfe.DataSource = MemSvfe.DataSet.Tables(0)
         Cursor = Cursors.Default
         tbxSvfe.Focus()
     End Sub
@@ -90,7 +90,7 @@ Partial Public Class Sveitarfelag
     End Sub
 
     Private Sub MainForm_FormClosing(ByVal sender As System.Object, ByVal e As FormClosingEventArgs) Handles MyBase.FormClosing
-        DirectCast(AM0004P, RpgFile).Close()
+        AM0004P.Close()
         ' VB removes a delegate that matches by target and method, so the new delegate here
         ' removes the one added in the constructor.
         RemoveHandler SystemEvents.UserPreferenceChanged, New UserPreferenceChangedEventHandler(AddressOf SystemEvents_UserPreferenceChanged)
@@ -244,13 +244,13 @@ Partial Public Class Sveitarfelag
         ' Each reload restarts the inactivity countdown. That includes every keystroke in tbxSvfe.
         UpDateTimer()
         mRRN1 = 0D
-        CType(MemSvfe.DataSet, DataSet).Clear()
+        MemSvfe.DataSet.Clear()
         Dim RN As Integer = 0
         ' Reads at most 501 records (RN 0 to 500) from the current file position. Refresh_Grid
         ' seeks first, so the grid starts at the sought number rather than at the top.
         While RN <= 500
             AM0004P.ReadSeq("*FILE", False, False)
-            If DirectCast(AM0004P, RpgFile).IsEof Then
+            If AM0004P.IsEof Then
                 Exit While
             End If
             mSvfe = ASSVNR
@@ -260,7 +260,7 @@ Partial Public Class Sveitarfelag
             ' 3, which LoadData later passes to ChainRRN. Five packed digits allow up to 99999,
             ' well above the 501-row cap.
             mRRN1 = FixedDecimal.Truncate(mRRN1 + 1D, 5, 0, False)
-            DirectCast(MemSvfe, RpgFile).Write("MemFileFmt", mp)
+            MemSvfe.Write("MemFileFmt", mp)
             RN += 1
         End While
     End Sub
@@ -271,7 +271,7 @@ Partial Public Class Sveitarfelag
             ' The hidden wRRN1 column carries the memory-file record number. This requires at
             ' least one selected row, otherwise SelectedRows(0) throws.
             cRRN1 = FixedDecimal.Truncate(AVRConvert.ToDecimal(dataGridSvfe.SelectedRows(0).Cells("wRRN1").Value.ToString()), 5, 0, False)
-            DirectCast(MemSvfe, RpgFile).ChainRRN("*FILE", AVRConvert.ToInt32(cRRN1), False)
+            MemSvfe.ChainRRN("*FILE", AVRConvert.ToInt32(cRRN1), False)
             txtwSvfe.Text = mSvfe
             txtwSveitarf.Text = mSveitarf.Trim()
             TxtwSveittgf.Text = mSveittgf.Trim()
@@ -293,18 +293,18 @@ Partial Public Class Sveitarfelag
         key.ASSVNR = ASSVNR
         key.KeyPartCount = 1
         Dim resultInd As Char = "0"c
-        DirectCast(AM0004P, RpgFile).ChainKey("*FILE", CType(key, AdgKeyTable), False, resultInd)
+        AM0004P.ChainKey("*FILE", CType(key, AdgKeyTable), False, resultInd)
         ' Sets the "%error" slot to True when resultInd is not '0'. Once True it stays True until
         ' the next explicit reset to False.
         Thread.SetData(Thread.GetNamedDataSlot("%error"), If(Not Convert.ToBoolean(Thread.GetData(Thread.GetNamedDataSlot("%error"))), resultInd <> "0"c, True))
-        If DirectCast(AM0004P, RpgFile).IsFound Then
+        If AM0004P.IsFound Then
             ' LoadFields must run after the chain, because the chain copies the stored record into
             ' ASSVNR, ASSVFE and ASSVTG and would overwrite the edited values.
             LoadFields()
             Thread.SetData(Thread.GetNamedDataSlot("%error"), False)
             ' Update rewrites the record just read by ChainKey. If the chain did not find the
             ' record, this line is never reached.
-            DirectCast(AM0004P, RpgFile).Update("*FILE", mp, resultInd)
+            AM0004P.Update("*FILE", mp, resultInd)
             Thread.SetData(Thread.GetNamedDataSlot("%error"), If(Not Convert.ToBoolean(Thread.GetData(Thread.GetNamedDataSlot("%error"))), resultInd <> "0"c, True))
             If Convert.ToBoolean(Thread.GetData(Thread.GetNamedDataSlot("%error"))) Then
                 MessageBox.Show(Me, "Ekki var hægt að breyta færslu !", "Uppfærsluvilla", _
@@ -326,7 +326,7 @@ Partial Public Class Sveitarfelag
         Thread.SetData(Thread.GetNamedDataSlot("%error"), False)
         Dim resultInd As Char = "0"c
         ' A rejected write leaves resultInd non-'0' and is reported below.
-        DirectCast(AM0004P, RpgFile).Write("AM0004P1", mp, resultInd)
+        AM0004P.Write("AM0004P1", mp, resultInd)
         Thread.SetData(Thread.GetNamedDataSlot("%error"), If(Not Convert.ToBoolean(Thread.GetData(Thread.GetNamedDataSlot("%error"))), resultInd <> "0"c, True))
         If Convert.ToBoolean(Thread.GetData(Thread.GetNamedDataSlot("%error"))) Then
             MessageBox.Show(Me, "Færslu ekki bætt við!", "Villa - Færsla þegar til", _

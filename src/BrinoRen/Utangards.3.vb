@@ -111,7 +111,7 @@ Partial Public Class Utangards
     Private Sub MemFile1Clear()
         DataGrid1RRN = 0
         xRRN1 = DataGrid1RRN
-        DirectCast(MemFileU1.DataSet, DataSet).Clear()
+        MemFileU1.DataSet.Clear()
     End Sub
 
     Private Sub MemFile1Load()
@@ -166,7 +166,7 @@ Partial Public Class Utangards
 
         Loop
         ' The grid is bound only after all rows of the batch have been written.
-        dataGrid1.DataSource = DirectCast(MemFileU1.DataSet, DataSet).Tables(0)
+        dataGrid1.DataSource = MemFileU1.DataSet.Tables(0)
         NuMaLeita = True
         If aio = "1"c Then
             IOKENN.Focus()

@@ -42,7 +42,7 @@ Partial Public Class Utangards
         yRRN1 = 0
         'Leggja gögn inn......................................................
 
-        CType(MemFileU2.DataSet, System.Data.DataSet).Clear()
+        MemFileU2.DataSet.Clear()
         With TryCast(CObj(AM0011P), AM0011P_f).KeyAM0011P1
             .ATSKEN = Globals.xgblKennitala
             .KeyPartCount = 1
@@ -70,7 +70,7 @@ Partial Public Class Utangards
                 .ATSIST = ATSIST
                 .KeyPartCount = 1
             End With
-            DirectCast(AM0015P, RpgFile).ChainKey("*FILE", CType(TryCast(CObj(AM0015P), AM0015P_f).KeyAM0015P1, ASNA.DataGate.Client.AdgKeyTable), False)
+            AM0015P.ChainKey("*FILE", CType(TryCast(CObj(AM0015P), AM0015P_f).KeyAM0015P1, ASNA.DataGate.Client.AdgKeyTable), False)
             aiz = If(Not (If(aiz = "0"c, CBool(System.Threading.Thread.GetData(System.Threading.Thread.GetNamedDataSlot("%notfound"))), True)), "0"c, "1"c)
             If aiz = "0"c Then
                 yTEGUND = ATSITE
@@ -88,7 +88,7 @@ Partial Public Class Utangards
             ' yRRN1 counts the written rows from 1 after the reset above. The change and delete
             ' menus refuse to open when it is 0.
             yRRN1 = FixedDecimal.Truncate(yRRN1 + 1D, 5, 0, False)
-            DirectCast(MemFileU2, RpgFile).Write("MemFile2Fmt", zo)
+            MemFileU2.Write("MemFile2Fmt", zo)
             aiy = "0"c
             With TryCast(CObj(AM0011P), AM0011P_f).KeyAM0011P1
                 .ATSKEN = Globals.xgblKennitala
@@ -97,7 +97,7 @@ Partial Public Class Utangards
             AM0011P.ReadEqualKey("*FILE", CType(TryCast(CObj(AM0011P), AM0011P_f).KeyAM0011P1, ASNA.DataGate.Client.AdgKeyTable), False, False)
             aiy = If(Not (If(aiy = "0"c, CBool(System.Threading.Thread.GetData(System.Threading.Thread.GetNamedDataSlot("%eof"))), True)), "0"c, "1"c)
         Loop
-        dataGrid2.DataSource = CType(MemFileU2.DataSet, System.Data.DataSet).Tables(0)
+        dataGrid2.DataSource = MemFileU2.DataSet.Tables(0)
     End Sub
 
     Private Sub dataGrid2_MouseClick(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles dataGrid2.MouseClick
@@ -108,7 +108,7 @@ Partial Public Class Utangards
         ' mouse handlers hide the panel.
         If HelperFunctions.CompareStrings(System.Convert.ToString(System.Convert.ToInt32(groupBoxSimi.Visible)), System.Convert.ToString("1"c)) = 0 Then
             cRRN1 = FixedDecimal.Truncate(AVRConvert.ToDecimal(dataGrid2.SelectedRows(0).Cells("zRRN1").Value.ToString()), 5, 0, False)
-            DirectCast(MemFileU2, RpgFile).ChainRRN("*FILE", AVRConvert.ToInt32(cRRN1), False)
+            MemFileU2.ChainRRN("*FILE", AVRConvert.ToInt32(cRRN1), False)
             txtwNumer.Text = yATSIMI.Trim()
             txtwLysing.Text = yATSILY.Trim()
             'setja í þokkalegt lag...........................
@@ -276,15 +276,15 @@ Partial Public Class Utangards
             .KeyPartCount = 2
         End With
         Dim wStada As Char = "0"c
-        DirectCast(AM0011P, RpgFile).ChainKey("*FILE", CType(TryCast(CObj(AM0011P), AM0011P_f).KeyAM0011P1, ASNA.DataGate.Client.AdgKeyTable), False, wStada)
+        AM0011P.ChainKey("*FILE", CType(TryCast(CObj(AM0011P), AM0011P_f).KeyAM0011P1, ASNA.DataGate.Client.AdgKeyTable), False, wStada)
         ' %error is reset before each file call and becomes True when wStada is not "0". This
         ' means only the status of that one call counts.
         System.Threading.Thread.SetData(System.Threading.Thread.GetNamedDataSlot("%error"), If(Not CBool(System.Threading.Thread.GetData(System.Threading.Thread.GetNamedDataSlot("%error"))), Not (wStada = "0"c), True))
-        If DirectCast(AM0011P, RpgFile).IsFound Then
+        If AM0011P.IsFound Then
             LoadSimaFields()
             System.Threading.Thread.SetData(System.Threading.Thread.GetNamedDataSlot("%error"), False)
             ' Update rewrites the record that the chain above found.
-            DirectCast(AM0011P, RpgFile).Update("*FILE", zo, wStada)
+            AM0011P.Update("*FILE", zo, wStada)
             System.Threading.Thread.SetData(System.Threading.Thread.GetNamedDataSlot("%error"), If(Not CBool(System.Threading.Thread.GetData(System.Threading.Thread.GetNamedDataSlot("%error"))), Not (wStada = "0"c), True))
             If CBool(System.Threading.Thread.GetData(System.Threading.Thread.GetNamedDataSlot("%error"))) Then
                 MessageBox.Show(Me, "Ekki var hægt að breyta færslu !", "Uppfærsluvilla", MessageBoxButtons.OK, MessageBoxIcon.Hand)
@@ -314,9 +314,9 @@ Partial Public Class Utangards
             .KeyPartCount = 2
         End With
         Dim wStada As Char = "0"c
-        DirectCast(AM0011P, RpgFile).ChainKey("*FILE", CType(TryCast(CObj(AM0011P), AM0011P_f).KeyAM0011P1, ASNA.DataGate.Client.AdgKeyTable), False, wStada)
+        AM0011P.ChainKey("*FILE", CType(TryCast(CObj(AM0011P), AM0011P_f).KeyAM0011P1, ASNA.DataGate.Client.AdgKeyTable), False, wStada)
         System.Threading.Thread.SetData(System.Threading.Thread.GetNamedDataSlot("%error"), If(Not CBool(System.Threading.Thread.GetData(System.Threading.Thread.GetNamedDataSlot("%error"))), Not (wStada = "0"c), True))
-        If DirectCast(AM0011P, RpgFile).IsFound Then
+        If AM0011P.IsFound Then
             System.Threading.Thread.SetData(System.Threading.Thread.GetNamedDataSlot("%error"), False)
             ' DeleteCurrent removes the record the chain above positioned on, so the chain has to
             ' come first.
@@ -359,18 +359,18 @@ Partial Public Class Utangards
             .KeyPartCount = 2
         End With
         Dim wStada As Char = "0"c
-        DirectCast(AM0011P, RpgFile).ChainKey("*FILE", CType(TryCast(CObj(AM0011P), AM0011P_f).KeyAM0011P1, ASNA.DataGate.Client.AdgKeyTable), False, wStada)
+        AM0011P.ChainKey("*FILE", CType(TryCast(CObj(AM0011P), AM0011P_f).KeyAM0011P1, ASNA.DataGate.Client.AdgKeyTable), False, wStada)
         System.Threading.Thread.SetData(System.Threading.Thread.GetNamedDataSlot("%error"), If(Not CBool(System.Threading.Thread.GetData(System.Threading.Thread.GetNamedDataSlot("%error"))), Not (wStada = "0"c), True))
 
         ' The chain on person plus number acts as a duplicate check. A write happens only when no
         ' record with that key exists.
-        If Not DirectCast(AM0011P, RpgFile).IsFound Then
+        If Not AM0011P.IsFound Then
             LoadSimaFields()
             ' LoadSimaFields does not set ATSKEN, so the person's number is filled in here before
             ' the write.
             ATSKEN = Globals.xgblKennitala
             System.Threading.Thread.SetData(System.Threading.Thread.GetNamedDataSlot("%error"), False)
-            DirectCast(AM0011P, RpgFile).Write("AM0011P1", zo, wStada)
+            AM0011P.Write("AM0011P1", zo, wStada)
             System.Threading.Thread.SetData(System.Threading.Thread.GetNamedDataSlot("%error"), If(Not CBool(System.Threading.Thread.GetData(System.Threading.Thread.GetNamedDataSlot("%error"))), Not (wStada = "0"c), True))
             If CBool(System.Threading.Thread.GetData(System.Threading.Thread.GetNamedDataSlot("%error"))) Then
                 MessageBox.Show(Me, "Ekki var hægt að stofna færslu !", "Uppfærsluvilla", MessageBoxButtons.OK, MessageBoxIcon.Hand)
