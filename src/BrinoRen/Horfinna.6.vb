@@ -65,8 +65,7 @@ Partial Public Class Horfinna
     Private Sub toolStripMnuBreyta_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles toolStripMnuBreyta.Click
         ' A zero yRRN1 means there is no phone record to act on, so the panel is not opened.
         If yRRN1 = CDec(0) Then
-            Dim WindowTarget As IWin32Window = Me
-            MessageBox.Show(WindowTarget, "Engar færslur til að breyta", _
+            MessageBox.Show(Me, "Engar færslur til að breyta", _
             "Ekki hægt.... ", _
             MessageBoxButtons.OK, _
             MessageBoxIcon.None, _
@@ -92,8 +91,7 @@ Partial Public Class Horfinna
 
     Private Sub toolStripMnyEyda_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles toolStripMnyEyda.Click
         If yRRN1 = CDec(0) Then
-            Dim WindowTarget As IWin32Window = Me
-            MessageBox.Show(WindowTarget, "Engar færslur til að eyða", _
+            MessageBox.Show(Me, "Engar færslur til að eyða", _
             "Ekki hægt.... ", _
             MessageBoxButtons.OK, _
              MessageBoxIcon.None, _
@@ -167,8 +165,7 @@ Partial Public Class Horfinna
         wSimanumer = CDec(0)
         ' An empty or all-blank box is refused with a message (the comparison pads with blanks).
         If HelperFunctions.CompareStrings(txtwNumer.Text, "") = 0 Then
-            Dim WindowTarget As IWin32Window = Me
-            MessageBox.Show(WindowTarget, "ATH: Slá þarf inn símanúmer !", _
+            MessageBox.Show(Me, "ATH: Slá þarf inn símanúmer !", _
             "Setja þarf símanúmer", _
             MessageBoxButtons.OK, _
             MessageBoxIcon.Stop, _
@@ -179,8 +176,7 @@ Partial Public Class Horfinna
         If HelperFunctions.CompareStrings(txtwNumer.Text, " ") <> 0 Then
             AthugaTolurIsima()
             If HelperFunctions.CompareStrings(Convert.ToString(Convert.ToInt32(wBokstafurISima)), Convert.ToString("1"c)) = 0 Then
-                Dim WindowTarget As IWin32Window = Me
-                MessageBox.Show(WindowTarget, "ATH: Bara má slá inn tölustafi í símanúmer !", _
+                MessageBox.Show(Me, "ATH: Bara má slá inn tölustafi í símanúmer !", _
                "Laga þarf símanúmer", _
                MessageBoxButtons.OK, _
                MessageBoxIcon.Stop, _
@@ -216,8 +212,7 @@ Partial Public Class Horfinna
             Thread.SetData(Thread.GetNamedDataSlot("%error"), If(Not Convert.ToBoolean(Thread.GetData(Thread.GetNamedDataSlot("%error"))), Not (fileStatus = "0"c), True))
 
             If Convert.ToBoolean(Thread.GetData(Thread.GetNamedDataSlot("%error"))) Then
-                Dim WindowTarget As IWin32Window = Me
-                MessageBox.Show(WindowTarget, "Ekki var hægt að breyta færslu !", _
+                MessageBox.Show(Me, "Ekki var hægt að breyta færslu !", _
                "Uppfærsluvilla", _
                MessageBoxButtons.OK, _
                MessageBoxIcon.Stop, _
@@ -230,8 +225,7 @@ Partial Public Class Horfinna
             MSG.Text = "Búið að uppfæra færsluna"
             groupBoxSimi.Visible = False
         Else
-            Dim WindowTarget As IWin32Window = Me
-            MessageBox.Show(WindowTarget, "Færsla fannst ekki ...", _
+            MessageBox.Show(Me, "Færsla fannst ekki ...", _
                  "Villa við uppfærslu á færslu", _
                  MessageBoxButtons.OK, _
                  MessageBoxIcon.None, _
@@ -262,8 +256,7 @@ Partial Public Class Horfinna
             Thread.SetData(Thread.GetNamedDataSlot("%error"), If(Not Convert.ToBoolean(Thread.GetData(Thread.GetNamedDataSlot("%error"))), Not (fileStatus = "0"c), True))
 
             If Convert.ToBoolean(Thread.GetData(Thread.GetNamedDataSlot("%error"))) Then
-                Dim WindowTarget As IWin32Window = Me
-                MessageBox.Show(WindowTarget, "Ekki var hægt að eyða færslu !", _
+                MessageBox.Show(Me, "Ekki var hægt að eyða færslu !", _
                "Uppfærsluvilla", _
                MessageBoxButtons.OK, _
                MessageBoxIcon.Stop, _
@@ -275,8 +268,7 @@ Partial Public Class Horfinna
             MSG.Text = "Búið að eyða færslunnni"
             groupBoxSimi.Visible = False
         Else
-            Dim WindowTarget As IWin32Window = Me
-            MessageBox.Show(WindowTarget, "Færsla fannst ekki ...", _
+            MessageBox.Show(Me, "Færsla fannst ekki ...", _
                  "Villa við uppfærslu á færslu", _
                  MessageBoxButtons.OK, _
                 MessageBoxIcon.None, _
@@ -288,8 +280,7 @@ Partial Public Class Horfinna
     Private Sub btnSimiAdd_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnSimiAdd.Click
         wSimanumer = CDec(0)
         If HelperFunctions.CompareStrings(txtwNumer.Text, " ") = 0 OrElse HelperFunctions.CompareStrings(txtwNumer.Text, "") = 0 Then
-            Dim WindowTarget As IWin32Window = Me
-            MessageBox.Show(WindowTarget, "ATH: Slá þarf inn símanúmer !", _
+            MessageBox.Show(Me, "ATH: Slá þarf inn símanúmer !", _
               "Setja þarf símanúmer", _
               MessageBoxButtons.OK, _
               MessageBoxIcon.Stop, _
@@ -300,8 +291,7 @@ Partial Public Class Horfinna
         If HelperFunctions.CompareStrings(txtwNumer.Text, " ") <> 0 Then
             AthugaTolurIsima()
             If HelperFunctions.CompareStrings(Convert.ToString(Convert.ToInt32(wBokstafurISima)), Convert.ToString("1"c)) = 0 Then
-                Dim WindowTarget As IWin32Window = Me
-                MessageBox.Show(WindowTarget, "ATH: Bara má slá inn tölustafi í símanúmer !", _
+                MessageBox.Show(Me, "ATH: Bara má slá inn tölustafi í símanúmer !", _
                    "Laga þarf símanúmer", _
                    MessageBoxButtons.OK, _
                    MessageBoxIcon.Stop, _
@@ -335,8 +325,7 @@ Partial Public Class Horfinna
             Thread.SetData(Thread.GetNamedDataSlot("%error"), If(Not Convert.ToBoolean(Thread.GetData(Thread.GetNamedDataSlot("%error"))), Not (fileStatus = "0"c), True))
 
             If Convert.ToBoolean(Thread.GetData(Thread.GetNamedDataSlot("%error"))) Then
-                Dim WindowTarget As IWin32Window = Me
-                MessageBox.Show(WindowTarget, "Ekki var hægt að stofna færslu !", _
+                MessageBox.Show(Me, "Ekki var hægt að stofna færslu !", _
                "Uppfærsluvilla", _
                MessageBoxButtons.OK, _
                MessageBoxIcon.Stop, _
@@ -348,8 +337,7 @@ Partial Public Class Horfinna
             MSG.Text = "Búið að stofna nýja færslu"
             groupBoxSimi.Visible = False
         Else
-            Dim WindowTarget As IWin32Window = Me
-            MessageBox.Show(WindowTarget, "Símanúmer til fyrir...", _
+            MessageBox.Show(Me, "Símanúmer til fyrir...", _
                "Ekki hægt að stofna færslu", _
                MessageBoxButtons.OK, _
                MessageBoxIcon.None, _
@@ -389,8 +377,7 @@ Partial Public Class Horfinna
     End Sub
     Private Sub btnAddAnnall_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnAddAnnall.Click
         If HelperFunctions.CompareStrings(txtAnnall.Text, "") = 0 Then
-            Dim WindowTarget As IWin32Window = Me
-            MessageBox.Show(WindowTarget, "Þú þarft að setja einhvern texta í færsluna", _
+            MessageBox.Show(Me, "Þú þarft að setja einhvern texta í færsluna", _
             "Texta vantar... ", _
             MessageBoxButtons.OK, _
             MessageBoxIcon.Asterisk, _

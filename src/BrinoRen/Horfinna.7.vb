@@ -25,19 +25,17 @@ Partial Public Class Horfinna
             MemFileLoggH.DataSet.Clear()
             dataGridLoggH.Visible = True
             label32.Visible = True
-            Dim seekFile As DBFile = AM0016P
-            Dim seekKey = TryCast(seekFile, AM0016P_f).KeyAM0016P1
+            Dim seekKey = TryCast(AM0016P, AM0016P_f).KeyAM0016P1
             seekKey.ALKENN = Globals.xgblKennitala
             ' Only the first key field takes part, so every AM0016P record with this national ID
             ' matches, whatever the later key fields hold.
             seekKey.KeyPartCount = 1
-            seekFile.Seek("*FILE", CType(TryCast(AM0016P, AM0016P_f).KeyAM0016P1, AdgKeyTable), 47)
+            AM0016P.Seek("*FILE", CType(TryCast(AM0016P, AM0016P_f).KeyAM0016P1, AdgKeyTable), 47)
             In68 = "0"c
-            Dim readFile As DBFile = AM0016P
-            Dim readKey = TryCast(readFile, AM0016P_f).KeyAM0016P1
+            Dim readKey = TryCast(AM0016P, AM0016P_f).KeyAM0016P1
             readKey.ALKENN = Globals.xgblKennitala
             readKey.KeyPartCount = 1
-            readFile.ReadEqualKey("*FILE", CType(TryCast(AM0016P, AM0016P_f).KeyAM0016P1, AdgKeyTable), False, False)
+            AM0016P.ReadEqualKey("*FILE", CType(TryCast(AM0016P, AM0016P_f).KeyAM0016P1, AdgKeyTable), False, False)
             ' In68 is always "0" here, so the inner If always reads the "%eof" thread slot left by
             ' the read above. The result is "1" at end of file or when no record has the key, and
             ' "0" when a record was read.
@@ -63,14 +61,13 @@ Partial Public Class Horfinna
                 ' passed with the write, so the current indicator values go with it.
                 MemFileLoggH.Write("MemFileLoggFmtH", fh)
                 In68 = "0"c
-                Dim nextFile As DBFile = AM0016P
-                Dim nextKey = TryCast(nextFile, AM0016P_f).KeyAM0016P1
+                Dim nextKey = TryCast(AM0016P, AM0016P_f).KeyAM0016P1
                 nextKey.ALKENN = Globals.xgblKennitala
                 nextKey.KeyPartCount = 1
                 ' The key is set again to the same ID. Each ReadEqualKey moves on to the next
                 ' record with that key, so the loop goes through the person's records in key
                 ' order.
-                nextFile.ReadEqualKey("*FILE", CType(TryCast(AM0016P, AM0016P_f).KeyAM0016P1, AdgKeyTable), False, False)
+                AM0016P.ReadEqualKey("*FILE", CType(TryCast(AM0016P, AM0016P_f).KeyAM0016P1, AdgKeyTable), False, False)
                 ' This is the same end-of-file test as after the first read. It must come right
                 ' after ReadEqualKey, because the loop stops only when In68 becomes "1".
                 In68 = If(Not (If(In68 = "0"c, Convert.ToBoolean(System.Threading.Thread.GetData(System.Threading.Thread.GetNamedDataSlot("%eof"))), True)), "0"c, "1"c)

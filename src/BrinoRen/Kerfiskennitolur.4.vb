@@ -12,19 +12,17 @@ Namespace BrinoRen
             yRRN1 = 0D
             MemFileU2.DataSet.Clear()
 
-            Dim simaFile As DBFile = AM0011P
-            Dim simaKey = TryCast(simaFile, AM0011P_f).KeyAM0011P1
+            Dim simaKey = TryCast(AM0011P, AM0011P_f).KeyAM0011P1
             simaKey.ATSKEN = Globals.xgblKennitala
             simaKey.KeyPartCount = 1
             ' Only the first key part, the kennitala, is used, so the seek and the reads that
             ' follow cover every phone number of that person.
-            simaFile.Seek("*FILE", TryCast(AM0011P, AM0011P_f).KeyAM0011P1, 47)
+            AM0011P.Seek("*FILE", TryCast(AM0011P, AM0011P_f).KeyAM0011P1, 47)
             ags = "0"c
-            Dim lesFile As DBFile = AM0011P
-            Dim lesKey = TryCast(lesFile, AM0011P_f).KeyAM0011P1
+            Dim lesKey = TryCast(AM0011P, AM0011P_f).KeyAM0011P1
             lesKey.ATSKEN = Globals.xgblKennitala
             lesKey.KeyPartCount = 1
-            lesFile.ReadEqualKey("*FILE", TryCast(AM0011P, AM0011P_f).KeyAM0011P1, False, False)
+            AM0011P.ReadEqualKey("*FILE", TryCast(AM0011P, AM0011P_f).KeyAM0011P1, False, False)
             ' The read just before sets %eof when no further record has this person's kennitala.
             ' Since ags was reset to "0", only that flag decides whether the loop runs again.
             ags = If(ags <> "0"c OrElse CBool(Thread.GetData(Thread.GetNamedDataSlot("%eof"))), "1"c, "0"c)
@@ -38,11 +36,10 @@ Namespace BrinoRen
                 yATSIMI = FixedString.AdjustRightLength(ATSIMI.ToString(), 15)
                 yATSILY = ATSILY
                 agt = "0"c
-                Dim tegFile As DBFile = AM0015P
-                Dim tegKey = TryCast(tegFile, AM0015P_f).KeyAM0015P1
+                Dim tegKey = TryCast(AM0015P, AM0015P_f).KeyAM0015P1
                 tegKey.ATSIST = ATSIST
                 tegKey.KeyPartCount = 1
-                tegFile.ChainKey("*FILE", TryCast(AM0015P, AM0015P_f).KeyAM0015P1, False)
+                AM0015P.ChainKey("*FILE", TryCast(AM0015P, AM0015P_f).KeyAM0015P1, False)
                 ' A phone type missing from AM0015P is shown as "Óþekkt" with a blank type code,
                 ' and the list carries on.
                 agt = If(agt <> "0"c OrElse CBool(Thread.GetData(Thread.GetNamedDataSlot("%notfound"))), "1"c, "0"c)
@@ -69,11 +66,10 @@ Namespace BrinoRen
                 MemFileU2.Write("MemFile2Fmt", c)
 
                 ags = "0"c
-                Dim naestaFile As DBFile = AM0011P
-                Dim naestaKey = TryCast(naestaFile, AM0011P_f).KeyAM0011P1
+                Dim naestaKey = TryCast(AM0011P, AM0011P_f).KeyAM0011P1
                 naestaKey.ATSKEN = Globals.xgblKennitala
                 naestaKey.KeyPartCount = 1
-                naestaFile.ReadEqualKey("*FILE", TryCast(AM0011P, AM0011P_f).KeyAM0011P1, False, False)
+                AM0011P.ReadEqualKey("*FILE", TryCast(AM0011P, AM0011P_f).KeyAM0011P1, False, False)
                 ags = If(ags <> "0"c OrElse CBool(Thread.GetData(Thread.GetNamedDataSlot("%eof"))), "1"c, "0"c)
             Loop
             dataGrid2.DataSource = MemFileU2.DataSet.Tables(0)
@@ -211,13 +207,12 @@ Namespace BrinoRen
 
         Private Sub FyllaSimaTeg()
             cbogSimaTeg.Items.Clear()
-            Dim tegFile As DBFile = AM0015P
-            Dim tegKey = TryCast(tegFile, AM0015P_f).KeyAM0015P1
+            Dim tegKey = TryCast(AM0015P, AM0015P_f).KeyAM0015P1
             ' A single null character sorts below any type code, so the sequential reads start at
             ' the first type.
             tegKey.ATSIST = "".PadLeft(1, ControlChars.NullChar)
             tegKey.KeyPartCount = 1
-            tegFile.Seek("*FILE", TryCast(AM0015P, AM0015P_f).KeyAM0015P1, 47)
+            AM0015P.Seek("*FILE", TryCast(AM0015P, AM0015P_f).KeyAM0015P1, 47)
             agm = "0"c
             AM0015P.ReadSeq("*FILE", True, False, c(99))
             agm = If(agm <> "0"c OrElse CBool(Thread.GetData(Thread.GetNamedDataSlot("%eof"))), "1"c, "0"c)
@@ -248,13 +243,12 @@ Namespace BrinoRen
                     ' Both key parts must match.
                     wSimanumer = MemUnit.MemUnitsToDecimal(MemUnit.MergeRight(MemUnit.CharToMemUnitsSigned(yATSIMI.Trim()), MemUnit.DecimalToMemUnitsSigned(wSimanumer, 15, 0)), 15, 0)
                     Thread.SetData(Thread.GetNamedDataSlot("%error"), False)
-                    Dim simaFile As DBFile = AM0011P
-                    Dim simaKey = TryCast(simaFile, AM0011P_f).KeyAM0011P1
+                    Dim simaKey = TryCast(AM0011P, AM0011P_f).KeyAM0011P1
                     simaKey.ATSKEN = Globals.xgblKennitala
                     simaKey.ATSIMI = wSimanumer
                     simaKey.KeyPartCount = 2
                     Dim status As Char = "0"c
-                    simaFile.ChainKey("*FILE", TryCast(AM0011P, AM0011P_f).KeyAM0011P1, False, status)
+                    AM0011P.ChainKey("*FILE", TryCast(AM0011P, AM0011P_f).KeyAM0011P1, False, status)
                     Thread.SetData(Thread.GetNamedDataSlot("%error"), CBool(Thread.GetData(Thread.GetNamedDataSlot("%error"))) OrElse status <> "0"c)
                     If AM0011P.IsFound Then
                         ' This must come after the chain. The chain refills the record fields from
@@ -287,13 +281,12 @@ Namespace BrinoRen
             ' this mode.
             wSimanumer = MemUnit.MemUnitsToDecimal(MemUnit.MergeRight(MemUnit.CharToMemUnitsSigned(yATSIMI.Trim()), MemUnit.DecimalToMemUnitsSigned(wSimanumer, 15, 0)), 15, 0)
             Thread.SetData(Thread.GetNamedDataSlot("%error"), False)
-            Dim simaFile As DBFile = AM0011P
-            Dim simaKey = TryCast(simaFile, AM0011P_f).KeyAM0011P1
+            Dim simaKey = TryCast(AM0011P, AM0011P_f).KeyAM0011P1
             simaKey.ATSKEN = Globals.xgblKennitala
             simaKey.ATSIMI = wSimanumer
             simaKey.KeyPartCount = 2
             Dim status As Char = "0"c
-            simaFile.ChainKey("*FILE", TryCast(AM0011P, AM0011P_f).KeyAM0011P1, False, status)
+            AM0011P.ChainKey("*FILE", TryCast(AM0011P, AM0011P_f).KeyAM0011P1, False, status)
             Thread.SetData(Thread.GetNamedDataSlot("%error"), CBool(Thread.GetData(Thread.GetNamedDataSlot("%error"))) OrElse status <> "0"c)
 
             If AM0011P.IsFound Then
@@ -327,13 +320,12 @@ Namespace BrinoRen
                 Else
                     wSimanumer = MemUnit.MemUnitsToDecimal(MemUnit.MergeRight(MemUnit.CharToMemUnitsSigned(txtwNumer.Text.Trim()), MemUnit.DecimalToMemUnitsSigned(wSimanumer, 15, 0)), 15, 0)
                     Thread.SetData(Thread.GetNamedDataSlot("%error"), False)
-                    Dim simaFile As DBFile = AM0011P
-                    Dim simaKey = TryCast(simaFile, AM0011P_f).KeyAM0011P1
+                    Dim simaKey = TryCast(AM0011P, AM0011P_f).KeyAM0011P1
                     simaKey.ATSKEN = Globals.xgblKennitala
                     simaKey.ATSIMI = wSimanumer
                     simaKey.KeyPartCount = 2
                     Dim status As Char = "0"c
-                    simaFile.ChainKey("*FILE", TryCast(AM0011P, AM0011P_f).KeyAM0011P1, False, status)
+                    AM0011P.ChainKey("*FILE", TryCast(AM0011P, AM0011P_f).KeyAM0011P1, False, status)
                     Thread.SetData(Thread.GetNamedDataSlot("%error"), CBool(Thread.GetData(Thread.GetNamedDataSlot("%error"))) OrElse status <> "0"c)
                     ' Not found means this person has no record with that number yet. An existing
                     ' number is rejected with "Símanúmer til fyrir...".

@@ -111,13 +111,12 @@ Partial Public Class Postnumer
         ' The "%error" slot is a per-thread flag. It is cleared before each file operation, then a
         ' non-'0' result is OR'd in, so the check reads only this operation.
         Thread.SetData(Thread.GetNamedDataSlot("%error"), False)
-        Dim file As DBFile = AM0005P
-        Dim key As DbBuffers.Postnumer_AM0005P.AM0005P1.Key = TryCast(file, AM0005P_f).KeyAM0005P1
+        Dim key As DbBuffers.Postnumer_AM0005P.AM0005P1.Key = TryCast(AM0005P, AM0005P_f).KeyAM0005P1
         key.APPONR = APPONR
         ' Only the first key part, APPONR, is used for positioning.
         key.KeyPartCount = 1
         Dim result As Char = "0"c
-        file.Seek("*FILE", TryCast(AM0005P, AM0005P_f).KeyAM0005P1, 47, result)
+        AM0005P.Seek("*FILE", TryCast(AM0005P, AM0005P_f).KeyAM0005P1, 47, result)
         Thread.SetData(Thread.GetNamedDataSlot("%error"), Convert.ToBoolean(Thread.GetData(Thread.GetNamedDataSlot("%error"))) OrElse result <> "0"c)
         LoadGrid()      'Les úr skránni inn í gridinn
     End Sub
@@ -172,12 +171,11 @@ Partial Public Class Postnumer
 
         APPONR = FixedDecimal.Truncate(AVRConvert.ToDecimal(txtwPonr.Text), 3, 0, False)
         Thread.SetData(Thread.GetNamedDataSlot("%error"), False)
-        Dim file As DBFile = AM0005P
-        Dim key As DbBuffers.Postnumer_AM0005P.AM0005P1.Key = TryCast(file, AM0005P_f).KeyAM0005P1
+        Dim key As DbBuffers.Postnumer_AM0005P.AM0005P1.Key = TryCast(AM0005P, AM0005P_f).KeyAM0005P1
         key.APPONR = APPONR
         key.KeyPartCount = 1
         Dim result As Char = "0"c
-        file.ChainKey("*FILE", TryCast(AM0005P, AM0005P_f).KeyAM0005P1, False, result)  'fær gögn úr Database
+        AM0005P.ChainKey("*FILE", TryCast(AM0005P, AM0005P_f).KeyAM0005P1, False, result)  'fær gögn úr Database
         Thread.SetData(Thread.GetNamedDataSlot("%error"), Convert.ToBoolean(Thread.GetData(Thread.GetNamedDataSlot("%error"))) OrElse result <> "0"c)
 
         If AM0005P.IsFound Then                       'Finna færsluna 
@@ -215,9 +213,8 @@ Partial Public Class Postnumer
         LoadFields()                'Bæta gögnum í pakka
         APUMBO = 0
         Thread.SetData(Thread.GetNamedDataSlot("%error"), False)
-        Dim file As DBFile = AM0005P
         Dim result As Char = "0"c
-        file.Write("AM0005P1", ln, result)
+        AM0005P.Write("AM0005P1", ln, result)
         Thread.SetData(Thread.GetNamedDataSlot("%error"), Convert.ToBoolean(Thread.GetData(Thread.GetNamedDataSlot("%error"))) OrElse result <> "0"c)
         If Convert.ToBoolean(Thread.GetData(Thread.GetNamedDataSlot("%error"))) Then                                  'Koma villu ef sama færsla er til 
             MessageBox.Show(Me, "Færslu ekki bætt við!", "Villa - Færsla þegar til",
@@ -235,12 +232,11 @@ Partial Public Class Postnumer
         'Eyða
         LoadFields()                'Bæta gögnum í pakka
         Thread.SetData(Thread.GetNamedDataSlot("%error"), False)
-        Dim file As DBFile = AM0005P
-        Dim key As DbBuffers.Postnumer_AM0005P.AM0005P1.Key = TryCast(file, AM0005P_f).KeyAM0005P1
+        Dim key As DbBuffers.Postnumer_AM0005P.AM0005P1.Key = TryCast(AM0005P, AM0005P_f).KeyAM0005P1
         key.APPONR = APPONR
         key.KeyPartCount = 1
         Dim result As Char = "0"c
-        file.DeleteByKey("AM0005P1", TryCast(AM0005P, AM0005P_f).KeyAM0005P1, result)
+        AM0005P.DeleteByKey("AM0005P1", TryCast(AM0005P, AM0005P_f).KeyAM0005P1, result)
         Thread.SetData(Thread.GetNamedDataSlot("%error"), Convert.ToBoolean(Thread.GetData(Thread.GetNamedDataSlot("%error"))) OrElse result <> "0"c)
 
         If Convert.ToBoolean(Thread.GetData(Thread.GetNamedDataSlot("%error"))) Then                                  'Koma villu ef færslan fannst ekki
