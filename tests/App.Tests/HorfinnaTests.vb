@@ -148,6 +148,12 @@ Public Class HorfinnaTests
         Assert.Equal({"Jón Páll Sigurðsson"}, Cells("wATNAFN"))
         Search("IONAFN", "ekkert")
         Assert.Equal(4, Cells("wATNAFN").Count)
+        ' Typed, then left for the Leita button: the blanked key is sought, not the last name.
+        Search("IONAFN", "Jón Páll Sigurðsson")
+        C(Of TextBox)("IONAFN").Text = "ekkert"
+        Raise(C(Of TextBox)("IONAFN"), "OnLostFocus", EventArgs.Empty)
+        Answering(Sub() C(Of Button)("btnLeita").PerformClick())
+        Assert.Equal(4, Cells("wATNAFN").Count)
     End Sub
 
     <Fact>
